@@ -1,0 +1,1198 @@
+Partial Public Class FrmDruck
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Draws one sheet per call. The pass (durchlauf), the copies left (nochzudrucken) and the
+    ''' poster piece (posterStück2) are kept outside this method, so each call carries on from where
+    ''' the previous sheet stopped. Every coordinate below is in millimetres.
+    ''' </summary>
+    Private Sub PrintDocumentKarte_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentKarte.PrintPage
+        ' l and m are locals, so every sheet starts at column 0 and row 0. l counts cards within a
+        ' row and m counts rows.
+        Dim l As Integer
+        Dim m As Integer
+        Dim absoluteX As Double
+        Dim absoluteY As Double
+        Dim seitenWidth As Double
+        Dim seitenHeigth As Double
+        Dim zeichenflaecheX As Double
+        Dim zeichenflaecheY As Double
+
+        ' prg.drucken is set before any face is painted and cleared at the end of this handler.
+        prg.drucken = True
+
+        ' jetzt umrechnen in mm
+        seitenHeigth = (Me.PrintDocumentKarte.DefaultPageSettings.Bounds.Height) * 0.254 ' in mm
+
+        ' jetzt umrechnen in mm
+        seitenWidth = (Me.PrintDocumentKarte.DefaultPageSettings.Bounds.Width) * 0.254 ' in mm
+
+        ' Bounds are in hundredths of an inch, so the factor 0.254 gives millimetres. For example,
+        ' a width of 827 gives 210.06 mm.
+        absoluteY = seitenHeigth
+        absoluteX = seitenWidth
+
+        ' oberrand und unterrand abziehen
+        zeichenflaecheY = absoluteY - seite(index_seite).randoben - seite(index_seite).randunten
+        ' The drawable area is the sheet minus the margins of seite(index_seite). For example, a
+        ' height of 297 mm with margins of 10 and 15 leaves 272 mm.
+        zeichenflaecheX = absoluteX - seite(index_seite).randlinks - seite(index_seite).randrechts
+
+        '... jetzt die Information des zu zeichnenden Bereiches
+
+        'Graphics-Objekt aus der Ereigniseigenschaft holen und
+        'die Qualität der Darstellung festlegen, die gespeichert wird
+        Dim g As Graphics = e.Graphics
+        'Pen-Objekt erstellen, mit dem gedruckt wird
+        Dim p As Pen = New Pen(Color.Black, 0.1)
+
+        ' p draws the solid fold marks and ps draws the dash-dot cut lines. The width 0.1 is in
+        ' page units, so it becomes 0.1 mm once PageUnit is set to millimetres.
+        Dim ps As Pen = New Pen(Color.Black, 0.1)
+
+
+        ' These zero margins belong to PrintDocumentJustification, not to the document whose page
+        ' is being drawn here.
+        Me.PrintDocumentJustification.DefaultPageSettings.Margins.Bottom = 0
+        Me.PrintDocumentJustification.DefaultPageSettings.Margins.Left = 0
+        Me.PrintDocumentJustification.DefaultPageSettings.Margins.Right = 0
+        Me.PrintDocumentJustification.DefaultPageSettings.Margins.Top = 0
+
+        ps.DashStyle = System.Drawing.Drawing2D.DashStyle.DashDot
+        ' All layouts below assume an upright sheet. Landscape content is produced by rotating the
+        ' Graphics, not by changing the page orientation.
+        Me.PrintDocumentKarte.DefaultPageSettings.Landscape = False
+
+        'Qualität auf hoch einstellen
+        g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
+
+        ' From here on, every number passed to the transforms and to DrawLine is in millimetres.
+        ' 210 and 297 are the sheet width and height, and the L variants use 216 in place of 210
+        ' and 279 in place of 297.
+        g.PageUnit = GraphicsUnit.Millimeter
+
+        ' Starting from the identity makes every offset below count from the sheet's top left
+        ' corner.
+        g.ResetTransform()
+
+
+        'Koordinatenursprung 
+        Dim DC As IntPtr
+        Dim leftMargin As Integer
+        Dim topMargin As Integer
+
+        'ändert den ursprung in die ECHTEN Druckkoordinaten
+        'CAPTY_PHYSICALOFFSETX  112
+        'CAPTY_PHYSICALOFFSETY  113
+        If Not vorschau Then
+            Try
+                ' The printer's origin lies at the corner of its printable area. Shifting back by
+                ' the physical offset puts (0, 0) at the paper corner. GetDeviceCaps returns
+                ' device pixels, and dividing by dpi / 25.4 converts them to mm: 100 px at 600 dpi
+                ' is 4.23 mm.
+                DC = e.Graphics.GetHdc()
+                leftMargin = GetDeviceCaps(DC, 112)
+                topMargin = GetDeviceCaps(DC, 113)
+                ' The Graphics object cannot draw while its device handle is held, so the handle
+                ' is released before the translation.
+                e.Graphics.ReleaseHdc(DC)
+                'Move Coordinate origin to align grid to (0,0) of printable area
+                e.Graphics.TranslateTransform( _
+                     -leftMargin / (e.Graphics.DpiX / 25.4), _
+                     -topMargin / (e.Graphics.DpiY / 25.4))
+
+            Catch ex As Exception
+                ' If this fails, the sheet is still printed, just without the offset correction.
+                sf.fehlerLog("getdc - " & ex.Message)
+            End Try
+
+
+            ' A factor of 1 means unchanged. Transforms added later are applied to points first,
+            ' so the calibration shift below is itself scaled: a 2 mm X shift at factor 1.02 moves
+            ' the content 2.04 mm. The physical-offset shift above is not scaled.
+            If prg.DruckProzentX <> 1 Or prg.DruckProzentY <> 1 Then
+                g.ScaleTransform(prg.DruckProzentX, prg.DruckProzentY)
+            End If
+            If prg.DruckKalibrierungX <> 0 Or prg.DruckKalibrierungY <> 0 Then
+                g.TranslateTransform(prg.DruckKalibrierungX, prg.DruckKalibrierungY)
+            End If
+
+
+        End If
+
+
+        ' hier die Dokumentengröße einarbeiten
+        Select Case dokument(1).Key
+
+            ' One face per sheet: seite(1) on the front and seite(2) on the back. For the quer
+            ' keys, translating by the sheet width and then rotating 90° maps layout (x, y) to
+            ' sheet (210 − y, x). So layout (0, 0) lands on the top right corner.
+            Case "A4", "LA4", "A4quer", "LA4quer" '   A4
+                If dokument(1).Key = "A4quer" Or dokument(1).Key = "LA4quer" Then
+                    If dokument(1).Key = "LA4quer" Then
+                        g.TranslateTransform(216, 0)
+                    Else
+                        g.TranslateTransform(210, 0)
+                    End If
+
+                    g.RotateTransform(90)
+                End If
+                ' durchlauf 1 prints the fronts and 2 prints the backs. nochzudrucken counts the
+                ' copies still to draw in the current pass.
+                If durchlauf = 1 Then
+
+                    If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+                    nochzudrucken = nochzudrucken - 1
+                    ' If copies remain, another page is requested. If the front pass is finished
+                    ' and a back exists, the printer job ends here with the counter refilled to
+                    ' gesamtDruckAnzahl for the back pass. The preview instead appends a single
+                    ' back page by switching to durchlauf 2 with one copy. If there is no back,
+                    ' HasMorePages stays False.
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    ElseIf seite(2).rahmenAnzahl > 0 And Not e.HasMorePages Then
+                        If Not vorschau Then
+                            nochzudrucken = gesamtDruckAnzahl
+                            e.HasMorePages = False
+                        Else
+                            e.HasMorePages = True
+                            durchlauf = 2
+                            nochzudrucken = 1
+                        End If
+
+                    End If
+                ElseIf durchlauf = 2 Then
+                    seite(2).paint(g)
+                    nochzudrucken = nochzudrucken - 1
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    Else
+                        e.HasMorePages = False
+                    End If
+                End If
+            ' Two faces on one sheet, both turned 90°: seite(4) on the upper half and seite(1) on
+            ' the lower half, split at 148.5 (139 for LA5).
+            Case "A5", "LA5"
+                ' Seite1
+                If durchlauf = 1 Then
+                    If dokument(1).Key = "LA5" Then
+                        g.TranslateTransform(216, 0)
+                    Else
+                        g.TranslateTransform(210, 0)
+                    End If
+
+                    g.RotateTransform(90)
+
+                    If seite(4).rahmenAnzahl > 0 Then seite(4).paint(g)
+                    ' The rotation is undone before moving down, so the shift runs along the
+                    ' sheet's y axis. Under the rotation, the same shift would move the face
+                    ' sideways.
+                    g.RotateTransform(-90)
+                    If dokument(1).Key = "LA5" Then
+                        g.TranslateTransform(0, 139)
+                    Else
+                        g.TranslateTransform(0, 148.5)
+                    End If
+
+                    g.RotateTransform(90)
+                    If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+                    ' In this rotated frame, layout (0, 10) maps to sheet (200, 148.5). These
+                    ' marks are therefore 2 mm dashes on the middle fold, 10 to 12 mm in from each
+                    ' side edge. For LA5, 206 and 204 give the same 10 to 12 mm on the 216 mm
+                    ' sheet.
+                    If prg.knickmarken Then
+                        ' Knickmarke oben links
+                        g.DrawLine(p, 0, 10, 0, 12)
+                        If dokument(1).Key = "LA5" Then
+                            g.DrawLine(p, 0, 206, 0, 204)
+                        Else
+                            ' Knickmarke unten links
+                            g.DrawLine(p, 0, 200, 0, 198)
+                        End If
+                    End If
+
+                    'Seite1 
+                    nochzudrucken = nochzudrucken - 1
+                    ' This follows the same end-of-pass rule as A4, except that a back exists when
+                    ' seite(2) or seite(3) has frames.
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    ElseIf seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0 Then
+                        If Not vorschau Then
+                            nochzudrucken = gesamtDruckAnzahl
+                            e.HasMorePages = False
+                        Else
+                            e.HasMorePages = True
+                            durchlauf = 2
+                            nochzudrucken = 1
+                        End If
+                    End If
+                ElseIf durchlauf = 2 Then
+                    ' The backs take the same positions as the fronts: seite(2) on top and
+                    ' seite(3) below.
+                    If dokument(1).Key = "LA5" Then
+                        g.TranslateTransform(216, 0)
+                    Else
+                        g.TranslateTransform(210, 0)
+                    End If
+
+                    g.RotateTransform(90)
+
+                    If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+                    g.RotateTransform(-90)
+                    If dokument(1).Key = "LA5" Then
+                        g.TranslateTransform(0, 139)
+                    Else
+                        g.TranslateTransform(0, 148.5)
+                    End If
+
+                    g.RotateTransform(90)
+                    If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+                    nochzudrucken = nochzudrucken - 1
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    Else
+                        e.HasMorePages = False
+                    End If
+                End If
+            ' Two faces turned 90° and stacked in 100 mm strips (93 mm for LLang): seite(4) above
+            ' and seite(1) below.
+            Case "Lang", "LLang"
+                'Seite1
+                If durchlauf = 1 Then
+                    If dokument(1).Key = "LLang" Then
+                        g.TranslateTransform(216, 0)
+                    Else
+                        g.TranslateTransform(210, 0)
+                    End If
+
+                    g.RotateTransform(90)
+
+                    If seite(4).rahmenAnzahl > 0 Then seite(4).paint(g)
+                    g.RotateTransform(-90)
+                    If dokument(1).Key = "LLang" Then
+                        g.TranslateTransform(0, 93)
+                    Else
+                        g.TranslateTransform(0, 100)
+                    End If
+
+                    g.RotateTransform(90)
+
+                    If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+
+                    ' This undoes every front transform, so the marks below use plain sheet
+                    ' millimetres.
+                    g.RotateTransform(-90)
+                    If dokument(1).Key = "LLang" Then
+                        g.TranslateTransform(-216, -93)
+                    Else
+                        g.TranslateTransform(-210, -100)
+                    End If
+
+                    ' The fold marks sit on the line between the two strips, 10 to 12 mm in from
+                    ' each side edge.
+                    If prg.knickmarken Then
+                        ' Knickmarke links oben                          
+                        If dokument(1).Key = "LLang" Then
+                            g.DrawLine(p, 10, 93, 12, 93)
+                            ' Knickmarke rechts oben
+                            g.DrawLine(p, 216 - 10, 93, 216 - 12, 93)
+                        Else
+                            g.DrawLine(p, 10, 100, 12, 100)
+                            ' Knickmarke rechts oben
+                            g.DrawLine(p, 210 - 10, 100, 198, 100)
+                        End If
+                    End If
+                    ' The cut line runs across the full sheet width below the two strips.
+                    If prg.schnittmarken Then
+                        If dokument(1).Key = "LLang" Then
+                            ' Schnittmarke
+                            g.DrawLine(ps, 0, 186, 216, 186)
+                        Else
+                            ' Schnittmarke
+                            g.DrawLine(ps, 0, 198, 210, 198)
+                        End If
+                    End If
+                    nochzudrucken = nochzudrucken - 1
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    ElseIf seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0 Then
+                        If Not vorschau Then
+                            nochzudrucken = gesamtDruckAnzahl
+                            e.HasMorePages = False
+                        Else
+                            e.HasMorePages = True
+                            durchlauf = 2
+                            nochzudrucken = 1
+                        End If
+                    End If
+
+
+                ElseIf durchlauf = 2 Then
+                    ' The backs turn −90°, the opposite of the fronts, so layout (x, y) maps to
+                    ' sheet (y, 100 − x). The second 100 mm shift moves seite(3) into the lower
+                    ' strip.
+                    If dokument(1).Key = "LLang" Then
+                        g.TranslateTransform(0, 93)
+                    Else
+                        g.TranslateTransform(0, 100)
+                    End If
+
+                    g.RotateTransform(-90)
+
+                    If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+                    g.RotateTransform(90)
+                    If dokument(1).Key = "LLang" Then
+                        g.TranslateTransform(0, 93)
+                    Else
+                        g.TranslateTransform(0, 100)
+                    End If
+
+                    g.RotateTransform(-90)
+
+                    If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+
+                    nochzudrucken = nochzudrucken - 1
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    Else
+                        e.HasMorePages = False
+                    End If
+                End If
+            ' Each card is two faces side by side in a 105 × 148 slot (108 × 139 for LA6):
+            ' seite(4) on the left and seite(1) on the right. In Rückseite mode two cards share a
+            ' sheet, one in each row. In EineSeite mode one card fills the sheet, with its inside
+            ' faces in the lower half.
+            Case "A6", "LA6"
+
+                If durchlauf = 1 Then
+
+                    While (True)
+                        If dokument(1).Key = "LA6" Then
+                            ' Each row body nets to zero, so m = 0 adds nothing and m = 1 places
+                            ' the second row 148 mm down.
+                            g.TranslateTransform(0, m * 139)
+                        Else
+                            g.TranslateTransform(0, m * 148)
+                        End If
+
+                        If seite(4).rahmenAnzahl > 0 Then seite(4).paint(g)
+
+                        If dokument(1).Key = "LA6" Then
+                            g.TranslateTransform(108, 0)
+                        Else
+                            g.TranslateTransform(105, 0)
+                        End If
+
+                        If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+
+
+                        If RadioButtonKarteAufEineSeite.Checked Then
+
+                            ' With the 105 shift, the 297 shift and the 180° rotation, seite(3)
+                            ' maps layout (x, y) to sheet (105 − x, 297 − y). After its −105
+                            ' shift, seite(2) maps to (210 − x, 297 − y), so both appear upside
+                            ' down. The steps after them undo this block.
+                            If dokument(1).Key = "LA6" Then
+                                g.TranslateTransform(0, 279)
+                            Else
+                                g.TranslateTransform(0, 297)
+                            End If
+                            g.RotateTransform(180)
+                            If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+
+                            If dokument(1).Key = "LA6" Then
+                                g.TranslateTransform(-108, 0)
+                            Else
+                                g.TranslateTransform(-105, 0)
+                            End If
+
+                            If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+
+                            If dokument(1).Key = "LA6" Then
+                                g.TranslateTransform(108, 0)
+                            Else
+                                g.TranslateTransform(105, 0)
+                            End If
+
+                            g.RotateTransform(-180)
+
+                            If dokument(1).Key = "LA6" Then
+                                g.TranslateTransform(0, -279)
+                            Else
+                                g.TranslateTransform(0, -297)
+                            End If
+
+
+                        End If
+                        If dokument(1).Key = "LA6" Then
+                            g.TranslateTransform(-108, 0)
+                        Else
+                            g.TranslateTransform(-105, 0)
+                        End If
+                        ' The marks at x = 105 are for the vertical fold. The horizontal fold at
+                        ' mid height exists only when one card fills the sheet.
+                        If prg.knickmarken Then
+                            If dokument(1).Key = "LA6" Then
+                                ' Knickmarke oben links
+                                g.DrawLine(p, 108, 8, 108, 5)
+                                ' Knickmarke unten links   
+                                g.DrawLine(p, 108, 131, 108, 134)
+                                If RadioButtonKarteAufEineSeite.Checked Then
+                                    'Seite 1 Knickmarke
+                                    g.DrawLine(p, 10, 139, 12, 139)
+                                    'Seite 1 Knickmarke
+                                    g.DrawLine(p, 210 - 4, 139, 210 - 6, 139)
+                                End If
+                            Else
+                                ' Knickmarke oben links
+                                g.DrawLine(p, 105, 10, 105, 12)
+                                ' Knickmarke unten links   
+                                g.DrawLine(p, 105, 138, 105, 136)
+                                If RadioButtonKarteAufEineSeite.Checked Then
+                                    'Seite 1 Knickmarke
+                                    g.DrawLine(p, 10, 148.5, 12, 148.5)
+                                    'Seite 1 Knickmarke
+                                    g.DrawLine(p, 210 - 10, 148.5, 210 - 12, 148.5)
+                                End If
+                            End If
+                        End If
+                        ' The cut is drawn on the first row only. In the second row the frame is
+                        ' 148 mm lower, so a line there would fall at 296.5.
+                        If prg.schnittmarken And RadioButtonKarteAufRückseite.Checked And m = 0 Then
+                            If dokument(1).Key = "LA6" Then
+                                ' Schnittmarke
+                                g.DrawLine(ps, 0, 139, 216, 139)
+                            Else
+                                ' Schnittmarke
+                                g.DrawLine(ps, 0, 148.5, 210, 148.5)
+                            End If
+                        End If
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+
+                            setDataIndex()
+                        End If
+                        ' In EineSeite mode the whole sheet holds one card, so the loop runs once.
+                        If nochzudrucken = 0 Or RadioButtonKarteAufEineSeite.Checked Then Exit While
+                        m = m + 1
+                        If m > 1 Then Exit While
+
+                    End While
+                    ' Backs already printed in EineSeite mode end the job. Only Rückseite mode
+                    ' leads to a back pass.
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    ElseIf (seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0) And RadioButtonKarteAufRückseite.Checked Then
+                        If Not vorschau Then
+                            nochzudrucken = gesamtDruckAnzahl
+                            e.HasMorePages = False
+                        Else
+                            e.HasMorePages = True
+                            durchlauf = 2
+                            nochzudrucken = 1
+                        End If
+                    Else
+                        e.HasMorePages = False
+                    End If
+                ElseIf durchlauf = 2 Then
+                    ' Back pass: seite(2) on the left and seite(3) on the right, with the same row
+                    ' stepping as the front.
+                    While (True)
+                        If dokument(1).Key = "LA6" Then
+                            g.TranslateTransform(0, m * 139)
+                        Else
+                            g.TranslateTransform(0, m * 148)
+                        End If
+
+                        If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+
+                        If dokument(1).Key = "LA6" Then
+                            g.TranslateTransform(108, 0)
+                        Else
+                            g.TranslateTransform(105, 0)
+                        End If
+
+                        If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+
+                        If dokument(1).Key = "LA6" Then
+                            g.TranslateTransform(-108, 0)
+                        Else
+                            g.TranslateTransform(-105, 0)
+                        End If
+
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+
+                            setDataIndex()
+                        End If
+                        If nochzudrucken = 0 Or RadioButtonKarteAufEineSeite.Checked Then Exit While
+
+                        m = m + 1
+                        If m > 1 Then Exit While
+
+                    End While
+
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    Else
+                        e.HasMorePages = False
+                    End If
+
+                End If
+            ' Each card takes a 105 × 148 slot (108 × 140 for LA7): seite(4) upside down above the
+            ' fold and seite(1) upright below it. Rückseite mode places 2 × 2 cards per sheet.
+            ' EineSeite mode places one card per row, with seite(3) and seite(2) upside down in
+            ' the right column.
+            Case "A7", "LA7"
+                If durchlauf = 1 Then
+                    'Seite 4
+                    If dokument(1).Key = "LA7" Then
+                        g.TranslateTransform(108, 0)
+                    Else
+                        ' A 180° rotation pivots each face about its origin, so the frame starts
+                        ' at the slot's right edge. With this start, layout (x, y) of seite(4)
+                        ' lands at sheet (105 − x, 78 − y).
+                        g.TranslateTransform(105, 4)
+                    End If
+
+
+                    While (True)
+
+                        If dokument(1).Key = "LA7" Then
+                            g.TranslateTransform(0, 70)
+                        Else
+                            g.TranslateTransform(0, 74)
+                        End If
+
+                        g.RotateTransform(180)
+                        If seite(4).rahmenAnzahl > 0 Then seite(4).paint(g)
+                        g.RotateTransform(-180)
+                        'Seite 1
+                        If dokument(1).Key = "LA7" Then
+                            g.TranslateTransform(-108, 0)
+                        Else
+                            g.TranslateTransform(-105, 0)
+                        End If
+                        If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+
+                        ' The frame is now at the slot's top left. The marks and cut lines below
+                        ' use slot coordinates.
+                        If dokument(1).Key = "LA7" Then
+                            g.TranslateTransform(0, -70)
+                        Else
+                            g.TranslateTransform(0, -74)
+                        End If
+
+                        If RadioButtonKarteAufEineSeite.Checked Then
+
+                            If dokument(1).Key = "LA7" Then
+                                ' Relative to the slot, seite(3) lands at (210 − x, 74 − y) and
+                                ' seite(2) sits 74 mm lower. The block nets to zero.
+                                g.TranslateTransform(216, 70)
+                            Else
+                                g.TranslateTransform(210, 74)
+                            End If
+
+                            g.RotateTransform(180)
+
+                            If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+                            g.RotateTransform(-180)
+                            If dokument(1).Key = "LA7" Then
+                                g.TranslateTransform(0, 70)
+                            Else
+                                g.TranslateTransform(0, 74)
+                            End If
+                            g.RotateTransform(180)
+
+                            If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+
+                            g.RotateTransform(-180)
+
+
+                            If dokument(1).Key = "LA7" Then
+                                g.TranslateTransform(-216, -140)
+                            Else
+                                g.TranslateTransform(-210, -148)
+                            End If
+                        End If
+
+                        If prg.knickmarken Then
+                            If dokument(1).Key = "LA7" Then
+                                'Knickmarken
+                                ' Knickmarke links oben seite 1
+                                g.DrawLine(p, 10, 70, 12, 70)
+                                ' Knickmarke rechts oben seite 1
+                                g.DrawLine(p, 108 - 10, 70, 108 - 12, 70)
+
+                                ' Schnitt rechts
+                                g.DrawLine(p, 108, 10, 108, 12)
+
+                                ' Knickmarke rechts unten seite 4
+                                g.DrawLine(p, 108, 131 - 1, 108, 128)
+
+                            Else
+                                'Knickmarken
+                                ' Knickmarke links oben seite 1
+                                g.DrawLine(p, 10, 74, 12, 74)
+                                ' Knickmarke rechts oben seite 1
+                                g.DrawLine(p, 105 - 10, 74, 105 - 12, 74)
+
+                                ' Schnitt rechts
+                                g.DrawLine(p, 105, 10, 105, 12)
+
+                                ' Knickmarke rechts unten seite 4
+                                g.DrawLine(p, 105, 138, 105, 136)
+                            End If
+                        End If
+
+
+                        ' The horizontal cut between rows is drawn on the first row only. The
+                        ' vertical cut is drawn for every card.
+                        If prg.schnittmarken Then
+                            If RadioButtonKarteAufEineSeite.Checked Then
+                                If dokument(1).Key = "LA7" Then
+                                    If m = 0 Then g.DrawLine(ps, 0, 140, 216, 140)
+                                Else
+                                    If m = 0 Then g.DrawLine(ps, 0, 148, 210, 148)
+                                End If
+                            Else
+                                If dokument(1).Key = "LA7" Then
+                                    If m = 0 Then g.DrawLine(ps, 0, 140, 108, 140)
+                                    g.DrawLine(ps, 108, 0, 108, 140)
+                                Else
+                                    If m = 0 Then g.DrawLine(ps, 0, 148, 105, 148)
+                                    g.DrawLine(ps, 105, 0, 105, 148)
+                                End If
+                            End If
+                        End If
+
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+
+                            setDataIndex()
+                        End If
+                        ' In Rückseite mode, after the first column the frame moves 210 mm to the
+                        ' second column's right edge. After the second column it moves +105, +148
+                        ' and then −105. For example, from the top left of column 1 at (105, 4)
+                        ' this gives (105, 152), the first column one row down.
+                        If nochzudrucken = 0 Then Exit While
+                        l = l + 1
+                        If l > 1 Or RadioButtonKarteAufEineSeite.Checked Then
+                            l = 0
+                            m = m + 1
+                            If m > 1 Then Exit While
+                            If dokument(1).Key = "LA7" Then
+                                g.TranslateTransform(108, 140)
+                            Else
+                                g.TranslateTransform(105, 148)
+                            End If
+                            If RadioButtonKarteAufRückseite.Checked Then
+
+                                If dokument(1).Key = "LA7" Then
+                                    g.TranslateTransform(-108, 0)
+                                Else
+                                    g.TranslateTransform(-105, 0)
+                                End If
+
+                            End If
+                        Else
+                            If dokument(1).Key = "LA7" Then
+                                g.TranslateTransform(216, 0)
+                            Else
+                                g.TranslateTransform(210, 0)
+                            End If
+                        End If
+                    End While
+
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+
+                    ElseIf (seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0) And RadioButtonKarteAufRückseite.Checked Then
+                        If Not vorschau Then
+                            nochzudrucken = gesamtDruckAnzahl
+                            e.HasMorePages = False
+                        Else
+                            e.HasMorePages = True
+                            durchlauf = 2
+                            nochzudrucken = 1
+                        End If
+                    Else
+                        e.HasMorePages = False
+                    End If
+                ElseIf durchlauf = 2 Then
+                    'Seite1
+                    If dokument(1).Key = "LA7" Then
+                        g.TranslateTransform(216, 0)
+                    Else
+                        g.TranslateTransform(210, 0)
+                    End If
+
+                    ' Starting at the right edge puts the turned seite(3) in the right column,
+                    ' with seite(2) 74 mm below it. The columns are filled right to left, the
+                    ' mirror of the front pass.
+                    While (True)
+
+
+                        If dokument(1).Key = "LA7" Then
+                            g.TranslateTransform(0, 70)
+                        Else
+                            g.TranslateTransform(0, 74)
+                        End If
+
+                        g.RotateTransform(180)
+                        If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+                        g.RotateTransform(-180)
+                        'Seite 1
+                        If dokument(1).Key = "LA7" Then
+                            g.TranslateTransform(0, 70)
+                        Else
+                            g.TranslateTransform(0, 74)
+                        End If
+
+                        g.RotateTransform(180)
+
+                        If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+
+                        g.RotateTransform(-180)
+
+
+                        If dokument(1).Key = "LA7" Then
+                            g.TranslateTransform(0, -140)
+                        Else
+                            g.TranslateTransform(0, -148)
+                        End If
+
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+
+                            setDataIndex()
+                        End If
+                        If nochzudrucken = 0 Then Exit While
+                        l = l + 1
+
+                        ' After the left column, the frame at 105 moves +105 and +148, giving
+                        ' (210, 148), the right column of the next row.
+                        If l = 2 Then
+                            l = 0
+                            m = m + 1
+                            If m > 1 Then Exit While
+                            If dokument(1).Key = "LA7" Then
+                                g.TranslateTransform(108, 140)
+                            Else
+                                g.TranslateTransform(105, 148)
+                            End If
+
+                        Else
+                            If dokument(1).Key = "LA7" Then
+                                g.TranslateTransform(-108, 0)
+                            Else
+                                g.TranslateTransform(-105, 0)
+                            End If
+                        End If
+
+
+                    End While
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    Else
+                        e.HasMorePages = False
+                    End If
+
+                End If
+
+            ' The faces stay upright. A card is seite(4) and seite(1) side by side, 52 mm each (54
+            ' for LA8), folded between them. Rows are 74 mm deep (70 for LA8), with up to four
+            ' rows, m = 0 to 3. Rückseite mode puts two cards per row, eight per sheet. EineSeite
+            ' mode puts one card per row with seite(2) and seite(3) following, four per sheet.
+            Case "A8", "LA8"
+                If durchlauf = 1 Then
+
+                    While (True)
+                        'oberes blatt/Seite 4
+                        If seite(4).rahmenAnzahl > 0 Then seite(4).paint(g)
+                        If dokument(1).Key = "LA8" Then
+                            g.TranslateTransform(54, 0)
+                        Else
+                            g.TranslateTransform(52, 0)
+                        End If
+
+                        'Seite 1
+                        If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+
+                        If RadioButtonKarteAufEineSeite.Checked Then
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(54, 0)
+                            Else
+                                g.TranslateTransform(52, 0)
+                            End If
+
+                            If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(54, 0)
+                            Else
+                                g.TranslateTransform(52, 0)
+                            End If
+
+                            If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(-108, 0)
+                            Else
+                                g.TranslateTransform(-105, 0)
+                            End If
+
+                        End If
+                        If dokument(1).Key = "LA8" Then
+                            g.TranslateTransform(-54, 0)
+                        Else
+                            g.TranslateTransform(-52, 0)
+                        End If
+
+                        ' The fold marks lie on each card's middle line, 10 to 12 mm from the top
+                        ' and 2 mm above half the row depth. In EineSeite mode there is also a
+                        ' mark between seite(1) and seite(2).
+                        If dokument(1).Key = "LA8" Then
+                            If prg.knickmarken Then
+
+                                ' Knickmarke linke Seite
+                                g.DrawLine(p, 108 / 2, 10, 108 / 2, 12)
+                                ' Knickmarke linke Seite
+                                g.DrawLine(p, 108 / 2, 120 / 2, 108 / 2, 120 / 2 - 2)
+
+                                If RadioButtonKarteAufEineSeite.Checked Then
+                                    ' Knickmarke linke Seite
+                                    g.DrawLine(p, 108, 10, 108, 12)
+                                    ' Knickmarke linke Seite
+                                    g.DrawLine(p, 108, 120 / 2, 108, 120 / 2 - 2)
+                                End If
+                            End If
+
+
+                            ' The horizontal cut is drawn below rows 0 to 2 only, not below the
+                            ' fourth row.
+                            If prg.schnittmarken And m < 3 Then
+                                If RadioButtonKarteAufEineSeite.Checked Then
+                                    If m < 3 Then
+                                        ' Schnittmarke rechte Seite
+                                        g.DrawLine(ps, 0, 140 / 2, 216, 140 / 2)
+                                    End If
+                                Else
+                                    ' Schnittmarke rechte Seite
+                                    If m < 3 Then
+                                        g.DrawLine(ps, 0, 140 / 2, 108, 140 / 2)
+                                    End If
+                                    g.DrawLine(ps, 108, 0, 108, 140 / 2)
+
+                                End If
+                            End If
+
+                        Else
+                            If prg.knickmarken Then
+
+                                ' Knickmarke linke Seite
+                                g.DrawLine(p, 104 / 2, 10, 104 / 2, 12)
+                                ' Knickmarke linke Seite
+                                g.DrawLine(p, 104 / 2, 128 / 2, 104 / 2, 128 / 2 - 2)
+
+                                If RadioButtonKarteAufEineSeite.Checked Then
+                                    ' Knickmarke linke Seite
+                                    g.DrawLine(p, 210 / 2, 10, 210 / 2, 12)
+                                    ' Knickmarke linke Seite
+                                    g.DrawLine(p, 210 / 2, 128 / 2, 210 / 2, 128 / 2 - 2)
+                                End If
+                            End If
+
+
+                            If prg.schnittmarken Then
+                                If RadioButtonKarteAufEineSeite.Checked Then
+                                    If m < 3 Then
+                                        ' Schnittmarke rechte Seite
+                                        g.DrawLine(ps, 0, 148 / 2, 210, 148 / 2)
+                                    End If
+                                Else
+                                    ' Schnittmarke rechte Seite
+                                    If m < 3 Then
+                                        g.DrawLine(ps, 0, 148 / 2, 210 / 2, 148 / 2)
+                                    End If
+                                    g.DrawLine(ps, 210 / 2, 0, 210 / 2, 148 / 2)
+
+                                End If
+                            End If
+
+                        End If
+
+                        nochzudrucken = nochzudrucken - 1
+                        ' The loop stops before setDataIndex once no copies remain.
+                        If nochzudrucken = 0 Then Exit While
+                        setDataIndex()
+                        l = l + 1
+
+                        ' 4 / 2 is 2, the number of cards per row in Rückseite mode.
+                        If l = 4 / 2 Or RadioButtonKarteAufEineSeite.Checked Then
+                            l = 0
+                            m = m + 1
+                            If m > 4 - 1 Then Exit While
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(0, 70)
+                            Else
+                                g.TranslateTransform(0, 74)
+                            End If
+
+                            If RadioButtonKarteAufRückseite.Checked Then
+                                If dokument(1).Key = "LA8" Then
+                                    g.TranslateTransform(-108, 0)
+                                Else
+                                    g.TranslateTransform(-105, 0)
+                                End If
+                            End If
+
+                        Else
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(108, 0)
+                            Else
+                                g.TranslateTransform(105, 0)
+                            End If
+                        End If
+                    End While
+
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    ElseIf (seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0) And RadioButtonKarteAufRückseite.Checked Then
+                        If Not vorschau Then
+                            nochzudrucken = gesamtDruckAnzahl
+                            e.HasMorePages = False
+
+                        Else
+                            e.HasMorePages = True
+                            durchlauf = 2
+                            nochzudrucken = 1
+                        End If
+
+                    End If
+                ElseIf durchlauf = 2 Then
+                    'oberes blatt/Seite 4
+                    If dokument(1).Key = "LA8" Then
+                        ' The back pass starts at the right card's position and steps left by the
+                        ' same amount, so the backs fill each row right to left. Moving +104 and
+                        ' +74 reaches the next row's right card.
+                        g.TranslateTransform(108, 0)
+                    Else
+                        g.TranslateTransform(104, 0)
+                    End If
+
+                    'Seite 1
+                    While (True)
+
+                        If seite(2).rahmenAnzahl > 0 Then seite(2).paint(g)
+
+                        'Seite 2
+                        If dokument(1).Key = "LA8" Then
+                            g.TranslateTransform(54, 0)
+                        Else
+                            g.TranslateTransform(52, 0)
+                        End If
+
+                        If seite(3).rahmenAnzahl > 0 Then seite(3).paint(g)
+                        If dokument(1).Key = "LA8" Then
+                            g.TranslateTransform(-54, 0)
+                        Else
+                            g.TranslateTransform(-52, 0)
+                        End If
+
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+                            setDataIndex()
+                        End If
+                        If nochzudrucken = 0 Then Exit While
+
+                        l = l + 1
+                        If l = 4 / 2 Then
+                            l = 0
+                            m = m + 1
+                            If m > 4 - 1 Then Exit While
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(108, 70)
+                            Else
+                                g.TranslateTransform(104, 74)
+                            End If
+
+                        Else
+                            If dokument(1).Key = "LA8" Then
+                                g.TranslateTransform(-108, 0)
+                            Else
+                                g.TranslateTransform(-104, 0)
+                            End If
+
+                        End If
+
+                    End While
+                    If nochzudrucken > 0 Then
+                        setDataIndex()
+                        e.HasMorePages = True
+                    Else
+                        e.HasMorePages = False
+                    End If
+                End If
+
+            ' On actual A3 paper, one face is printed per page. On any other paper the poster is
+            ' split over two sheets.
+            Case "A3"
+                If e.PageSettings.PaperSize.Kind = Printing.PaperKind.A3 Then
+                    If durchlauf = 1 Then
+                        If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+                            setDataIndex()
+                            e.HasMorePages = True
+                        ElseIf seite(2).rahmenAnzahl > 0 Then
+                            If Not vorschau Then
+                                nochzudrucken = gesamtDruckAnzahl
+                                e.HasMorePages = False
+                            Else
+                                e.HasMorePages = True
+                                durchlauf = 2
+                                nochzudrucken = 1
+
+                            End If
+                        End If
+
+                    ElseIf durchlauf = 2 Then
+                        seite(2).paint(g)
+                        nochzudrucken = nochzudrucken - 1
+
+                        If nochzudrucken > 0 Then
+                            setDataIndex()
+                            e.HasMorePages = True
+                        Else
+                            e.HasMorePages = False
+                        End If
+
+                    End If
+                Else
+
+
+
+                    ' Each piece is the layout turned 90°. The first piece maps (x, y) to (210 −
+                    ' y, x), covering layout y from 0 to 210. The second piece shifts by 420 −
+                    ' Überlappung, so it starts at layout y 210 − Überlappung. With an Überlappung
+                    ' of 10, both sheets show layout y 200 to 210.
+                    If durchlauf = 1 Then
+                        If posterStück2 Then
+
+                            g.TranslateTransform(420 - dokument(1).Überlappung, 0)
+
+                        Else
+                            g.TranslateTransform(210, 0)
+
+                        End If
+                        g.RotateTransform(90)
+
+
+                        If seite(1).rahmenAnzahl > 0 Then seite(1).paint(g)
+
+
+                        ' posterStück2 persists between pages. After every copy of the first piece
+                        ' it turns True and the job continues with the counter refilled for the
+                        ' second piece. After the second piece it returns to False, and the A4
+                        ' end-of-pass rule then decides about the back.
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+                            setDataIndex()
+                            e.HasMorePages = True
+                        ElseIf posterStück2 Then
+
+                            posterStück2 = False
+                            If seite(2).rahmenAnzahl > 0 Then
+                                If Not vorschau Then
+                                    nochzudrucken = gesamtDruckAnzahl
+                                    e.HasMorePages = False
+                                Else
+                                    e.HasMorePages = True
+                                    durchlauf = 2
+                                    nochzudrucken = 1
+                                End If
+                            End If
+                        Else
+                            posterStück2 = True
+
+                            If Not vorschau Then
+                                nochzudrucken = gesamtDruckAnzahl
+                                e.HasMorePages = True
+                            Else
+                                nochzudrucken = 1
+                                e.HasMorePages = True
+                            End If
+                        End If
+                    ElseIf durchlauf = 2 Then
+                        If posterStück2 Then
+
+                            g.TranslateTransform(420 - dokument(1).Überlappung, 0)
+
+                        Else
+                            g.TranslateTransform(210, 0)
+
+                        End If
+                        g.RotateTransform(90)
+
+                        seite(2).paint(g)
+
+
+                        nochzudrucken = nochzudrucken - 1
+                        If nochzudrucken > 0 Then
+                            setDataIndex()
+                            e.HasMorePages = True
+                        ElseIf posterStück2 Then
+
+                            posterStück2 = False
+                            e.HasMorePages = False
+
+                        Else
+
+                            posterStück2 = True
+                            If Not vorschau Then
+                                nochzudrucken = gesamtDruckAnzahl
+                                e.HasMorePages = True
+                            Else
+                                nochzudrucken = 1
+                                e.HasMorePages = True
+                            End If
+                        End If
+
+                    End If
+
+
+                End If
+
+        End Select
+
+
+        ' This draws horizontal lines every 10 mm, from 10 to 290, across 210 mm over the cards.
+        ' It happens when DruckStart exceeds 20 and the value of Rechnungsnummer lies outside
+        ' 1030000 to 1040000. The lines are drawn before ResetTransform, so they follow whatever
+        ' transform the chosen layout left in place.
+        If My.Settings.DruckStart > 20 And (Val(setting.Rechnungsnummer) < 1030000 Or Val(setting.Rechnungsnummer) > 1040000) Then
+            Dim leer As Integer
+            ' 10 für raster
+            For leer = 10 To 290 Step 10 ' A4-Hoehe
+
+                e.Graphics.DrawLine(Pens.Black, 0, leer, 210, leer)
+            Next
+        End If
+
+        g.ResetTransform()
+        prg.drucken = False
+    End Sub
+
+End Class

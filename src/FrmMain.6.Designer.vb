@@ -1,0 +1,51 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuItemConGroupRight As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConGroupTop As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConGroupButton As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConGroupHeight As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConGroupWidht As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConPosition As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConFront As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConBack As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConOneFront As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConOneBack As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem25 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConLeft As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConRight As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConTop As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem30 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConHor As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConVert As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemConFullSize As System.Windows.Forms.MenuItem
+    Friend WithEvents ButtonNeu As System.Windows.Forms.Button
+    Friend WithEvents ButtonLaden As System.Windows.Forms.Button
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents TrackBarClipping As System.Windows.Forms.TrackBar
+    Friend WithEvents PanelClipping As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxClipping As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxClipPosition As System.Windows.Forms.PictureBox
+    Friend WithEvents ContextMenuTextCodes As System.Windows.Forms.ContextMenu
+    Friend WithEvents MenuItemInsDatum As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsZeit As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsTag As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsMonat As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsJahr As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsWochentag As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsSeriennummer As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemInsDatabase As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns0 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns7 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns9 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns10 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns11 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns12 As System.Windows.Forms.MenuItem
+End Class

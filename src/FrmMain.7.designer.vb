@@ -1,0 +1,51 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuItemIns13 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns14 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns15 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns16 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns17 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns18 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns19 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns20 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns21 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns22 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns23 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns24 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns25 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns26 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns27 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns28 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns29 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns30 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns31 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemIns32 As System.Windows.Forms.MenuItem
+    Friend WithEvents NumericUpDownGridHeight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownGridWidht As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxGridSize As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents NumericUpDownKarteRandOben As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteRandLinks As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteHöhe As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteBreite As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteAbstandY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteAbstandX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteAnzahlY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownKarteAnzahlX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabelEditDatagrid As System.Windows.Forms.LinkLabel
+    Friend WithEvents ButtonDataVor As System.Windows.Forms.Button
+    Friend WithEvents ButtonDataZurück As System.Windows.Forms.Button
+    Friend WithEvents ButtonNew As System.Windows.Forms.Button
+    Friend WithEvents ButtonDelete As System.Windows.Forms.Button
+End Class
