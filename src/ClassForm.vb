@@ -7,6 +7,20 @@ Imports System.Drawing.Imaging
 ''' </summary>
 Public Class ClassForm
 
+    ''' <summary>
+    ''' Fill kinds of füllungFarbart, with the values the fill Select Case in paint tests.
+    ''' </summary>
+    Public Enum MyFüllartTyp
+        Farbe = 1
+        VerlaufHorizontal = 2
+        VerlaufVertikal = 3
+        VerlaufDiagonal = 4
+        VerlaufDiagonalRückwärts = 5
+        Schraffur = 6
+        Bild = 7
+        VerlaufPfad = 8
+    End Enum
+
     Property id As Integer
         Get
             Return i1
@@ -611,6 +625,7 @@ Public Class ClassForm
         neu.füllungColor3 = form.füllungColor3
         neu.füllungColorWinkel = form.füllungColorWinkel
         neu.füllungFarbart = form.füllungFarbart
+        neu.füllungFarbverschiebung = form.füllungFarbverschiebung
         neu.füllungHatchmuster = form.füllungHatchmuster
         neu.füllungLinienart = form.füllungLinienart
         neu.füllungSichtbar = form.füllungSichtbar
@@ -665,7 +680,7 @@ Public Class ClassForm
         formen(count) = New ClassForm
         With formen(count)
             .id = p_id
-            ' Shape 21 is looked up through prg.get_path when the element is painted.
+            ' Shape 21 is looked up through prg.path when the element is painted.
             .formtyp = 21
             .füllungColor1 = Color.DarkOrange
             .füllungColor2 = Color.White
@@ -850,8 +865,8 @@ Public Class ClassForm
         With rahmen(rahmen(0).getIndex(id))
             If .clipProzente > 0 Then
                 ' Cloned because GraphicsPath.Transform changes the path in place; without the
-                ' clone, the path returned by prg.get_pathClip would be altered.
-                pfad_Container = CType(prg.get_pathClip(.clipPath).Clone, Drawing2D.GraphicsPath)
+                ' clone, the path returned by prg.pathClip would be altered.
+                pfad_Container = CType(prg.pathClip(.clipPath).Clone, Drawing2D.GraphicsPath)
                 ' Matrix calls prepend, so the scale at the end is applied to the path first and
                 ' all the translations then work in page units.
                 matClip.Translate(rec_Container.X, rec_Container.Y)
@@ -885,7 +900,7 @@ Public Class ClassForm
         End With
 
         'container zeichnen
-        Dim pfad As Drawing2D.GraphicsPath = CType(prg.get_path(formtyp).Clone, Drawing2D.GraphicsPath)
+        Dim pfad As Drawing2D.GraphicsPath = CType(prg.path(formtyp).Clone, Drawing2D.GraphicsPath)
         mat.Translate(rec_Container.X, rec_Container.Y)
         mat.Scale(rec_Container.Width / 100, rec_Container.Height / 100)
         pfad.Transform(mat)
@@ -919,7 +934,7 @@ Public Class ClassForm
                 Case 8
                     rec_Schatten.Y = rec_Schatten.Y - schattenStärke
             End Select
-            pfad_Schatten = CType(prg.get_path(formtyp).Clone, Drawing2D.GraphicsPath)
+            pfad_Schatten = CType(prg.path(formtyp).Clone, Drawing2D.GraphicsPath)
             mat_schattenPfad.Translate(rec_Schatten.X, rec_Schatten.Y)
             mat_schattenPfad.Scale(rec_Schatten.Width / 100, rec_Schatten.Height / 100)
             pfad_Schatten.Transform(mat_schattenPfad)
@@ -1086,7 +1101,7 @@ Public Class ClassForm
                             End If
 
                             Dim pfad_Schatten3D As Drawing2D.GraphicsPath
-                            pfad_Schatten3D = CType(prg.get_path(formtyp).Clone, Drawing2D.GraphicsPath)
+                            pfad_Schatten3D = CType(prg.path(formtyp).Clone, Drawing2D.GraphicsPath)
                             Dim mat_schatten3D As New Drawing2D.Matrix
                             mat_schatten3D.Translate(rec_Schatten.X, rec_Schatten.Y)
                             mat_schatten3D.Scale(rec_Schatten.Width / 100, rec_Schatten.Height / 100)

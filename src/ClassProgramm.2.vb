@@ -18,7 +18,7 @@ Partial Public Class ClassProgramm
             ' Given a path, the writer creates the file or overwrites it, so each save replaces
             ' the whole file.
             Dim xmlWriter As System.Xml.XmlTextWriter
-            dateiPfadXml = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Beispielsoft\" & My.MySettings.Default.Programmname & "\config.xml"
+            dateiPfadXml = pfadEinstellungen("config.xml")
             ' GetParent gives the Programmname folder. DirectoryInfo.Create also creates a missing
             ' Beispielsoft folder above it.
             xmlDirectoryInfo = Directory.GetParent(dateiPfadXml)
@@ -67,7 +67,7 @@ Partial Public Class ClassProgramm
             Call xmlWriter.WriteElementString("AusrichtenMMRaster", AusrichtenMMRaster.ToString)
             Call xmlWriter.WriteElementString("AusrichtenRasterlinien", AusrichtenRasterlinien.ToString)
             Call xmlWriter.WriteElementString("RasterlinienX", rasterLinieX.ToString)
-            Call xmlWriter.WriteElementString("RasterlinienY", rasterLinieX.ToString)
+            Call xmlWriter.WriteElementString("RasterlinienY", rasterLinieY.ToString)
             Call xmlWriter.WriteElementString("Inch", inch.ToString)
             Call xmlWriter.WriteElementString("RahmenAlleAnzeigen", RahmenAlleAnzeigen.ToString)
             Call xmlWriter.WriteElementString("RasterlinienAnzeigen", RasterlinienAnzeigen.ToString)
@@ -251,6 +251,166 @@ Partial Public Class ClassProgramm
             sf.fehlerLog("SpeichernXML - " & ex.Message)
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads back what parameterSpeichern wrote. A missing file or element keeps the value set before
+    ''' the call. Numbers and dates were written in the current culture and are read in it too. Any
+    ''' error goes to the error log and ends the reading there.
+    ''' </summary>
+    Public Sub parameterLaden()
+        Try
+            Dim dateiPfadXml As String = pfadEinstellungen("config.xml")
+            If Not File.Exists(dateiPfadXml) Then Exit Sub
+            Dim xmlDokument As New System.Xml.XmlDocument
+            xmlDokument.Load(dateiPfadXml)
+            Dim p As System.Xml.XmlNode = xmlDokument.SelectSingleNode("/SFKonfigurationsdatei/Parameter")
+            If p Is Nothing Then Exit Sub
+
+            FensterX = wert(p, "FensterpositionX", FensterX)
+            FensterY = wert(p, "FensterpositionY", FensterY)
+            FensterBreite = wert(p, "Fensterbreite", FensterBreite)
+            FensterHöhe = wert(p, "Fensterhöhe", FensterHöhe)
+            fensterMaximize = wert(p, "Fenstermaximize", fensterMaximize)
+            AusrichtenMMRaster = wert(p, "AusrichtenMMRaster", AusrichtenMMRaster)
+            AusrichtenRasterlinien = wert(p, "AusrichtenRasterlinien", AusrichtenRasterlinien)
+            rasterLinieX = wert(p, "RasterlinienX", rasterLinieX)
+            rasterLinieY = wert(p, "RasterlinienY", rasterLinieY)
+            ' Assigned through the property, so the setter also sets InchWert.
+            inch = wert(p, "Inch", inch)
+            RahmenAlleAnzeigen = wert(p, "RahmenAlleAnzeigen", RahmenAlleAnzeigen)
+            RasterlinienAnzeigen = wert(p, "RasterlinienAnzeigen", RasterlinienAnzeigen)
+            DateiDefault = wert(p, "DateiDefault", DateiDefault)
+            MailAdresse = wert(p, "Mailadresse", MailAdresse)
+            MailBenutzer = wert(p, "MailBenutzer", MailBenutzer)
+            MailPasswort = wert(p, "MailPasswort", MailPasswort)
+            MailServer = wert(p, "MailServer", MailServer)
+            MailVon = wert(p, "MailVon", MailVon)
+            MailOutlook = wert(p, "MailOutlook", MailOutlook)
+            DpiExport = wert(p, "DpiExport", DpiExport)
+            DpiMail = wert(p, "DpiMail", DpiMail)
+            DateiLast1 = wert(p, "DateiLast1", DateiLast1)
+            DateiLast2 = wert(p, "DateiLast2", DateiLast2)
+            DateiLast3 = wert(p, "DateiLast3", DateiLast3)
+            DateiLast4 = wert(p, "DateiLast4", DateiLast4)
+            DateiLast5 = wert(p, "DateiLast5", DateiLast5)
+            sf.MeinungSendenNichtAnzeigen = wert(p, "MeinungSenden", sf.MeinungSendenNichtAnzeigen)
+            schnittmarken = wert(p, "Schnittmarken", schnittmarken)
+            knickmarken = wert(p, "Knickmarken", knickmarken)
+            DruckKalibrierungX = wert(p, "DruckKalibrierungX", DruckKalibrierungX)
+            DruckKalibrierungY = wert(p, "DruckKalibrierungY", DruckKalibrierungY)
+            DruckerName = wert(p, "Druckername", DruckerName)
+            karteAnzahlX = wert(p, "KarteAnzahlX", karteAnzahlX)
+            karteAnzahlY = wert(p, "KarteAnzahlY", karteAnzahlY)
+            KarteAbstandX = wert(p, "KarteAbstandX", KarteAbstandX)
+            KarteAbstandY = wert(p, "KarteAbstandY", KarteAbstandY)
+            KarteRandLinks = wert(p, "KarteRandLinks", KarteRandLinks)
+            KarteRandOben = wert(p, "KarteRandOben", KarteRandOben)
+            KarteBreite = wert(p, "KarteBreite", KarteBreite)
+            KarteHöhe = wert(p, "KarteHöhe", KarteHöhe)
+            ' The holiday elements, feiertageAn and the own holidays with their texts and dates
+            ' are named exactly like the Shared ClassKalender properties they were written from.
+            For Each element As System.Xml.XmlNode In p.ChildNodes
+                If element.Name.StartsWith("feiertag") Then
+                    Dim eigenschaft As Reflection.PropertyInfo = GetType(ClassKalender).GetProperty(element.Name)
+                    eigenschaft.SetValue(Nothing, CTypeDynamic(element.InnerText, eigenschaft.PropertyType), Nothing)
+                End If
+            Next
+            ClassKalender.jahr = wert(p, "jahr", ClassKalender.jahr)
+            druckSeitenweise = wert(p, "druckseitenweise", druckSeitenweise)
+            tabDrucken = wert(p, "tabDrucken", tabDrucken)
+            tabPosition = wert(p, "tabPosition", tabPosition)
+            tabText = wert(p, "tabText", tabText)
+            tabColor = Color.FromArgb(CInt(wert(p, "tabColor", tabColor.ToArgb)))
+            sprachKultur = wert(p, "sprachkultur", sprachKultur)
+            alleKalender = wert(p, "alleKalender", alleKalender)
+            papierart = wert(p, "papierart", papierart)
+            ReRechnungsnummer = wert(p, "Rechnungsnummer", ReRechnungsnummer)
+            ReBemerkung = wert(p, "Bemerkung", ReBemerkung)
+            MwSt = wert(p, "MwSt", MwSt)
+            ReWährung = wert(p, "Währung", ReWährung)
+            rtfText = wert(p, "RTFText", rtfText)
+            sf.FileStandard = wert(p, "FileStandard", sf.FileStandard)
+            sf.FileImmerSpeichern = wert(p, "FileImmerSpeichern", sf.FileImmerSpeichern)
+            nettopreise = wert(p, "Nettopreise", nettopreise)
+            ReFirma = wert(p, "ReFirma", ReFirma)
+            ReName = wert(p, "ReName", ReName)
+            RePostfach = wert(p, "RePostfach", RePostfach)
+            ' The street is stored under the misspelt tag that parameterSpeichern writes.
+            ReStraße = wert(p, "ReStaße", ReStraße)
+            ReOrt = wert(p, "ReOrt", ReOrt)
+            ReArtikel1 = wert(p, "ReArtikel1", ReArtikel1)
+            ReArtikel2 = wert(p, "ReArtikel2", ReArtikel2)
+            ReArtikel3 = wert(p, "ReArtikel3", ReArtikel3)
+            ReArtikel4 = wert(p, "ReArtikel4", ReArtikel4)
+            ReArtikel5 = wert(p, "ReArtikel5", ReArtikel5)
+            ReArtikel6 = wert(p, "ReArtikel6", ReArtikel6)
+            ReArtikel7 = wert(p, "ReArtikel7", ReArtikel7)
+            ReArtikel8 = wert(p, "ReArtikel8", ReArtikel8)
+            RePreis1 = wert(p, "RePreis1", RePreis1)
+            RePreis2 = wert(p, "RePreis2", RePreis2)
+            RePreis3 = wert(p, "RePreis3", RePreis3)
+            RePreis4 = wert(p, "RePreis4", RePreis4)
+            RePreis5 = wert(p, "RePreis5", RePreis5)
+            RePreis6 = wert(p, "RePreis6", RePreis6)
+            RePreis7 = wert(p, "RePreis7", RePreis7)
+            RePreis8 = wert(p, "RePreis8", RePreis8)
+            erststart = wert(p, "erststart", erststart)
+
+        Catch ex As Exception
+            sf.fehlerLog("LadenXML - " & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' MyDocuments\Beispielsoft\&lt;Programmname&gt;\datei, the folder of the settings files.
+    ''' </summary>
+    Private Function pfadEinstellungen(ByVal datei As String) As String
+        Return My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Beispielsoft\" & My.MySettings.Default.Programmname & "\" & datei
+    End Function
+
+    ''' <summary>
+    ''' The text of the child element name, or vorgabe when there is no such element. The caller's
+    ''' assignment converts the text to the type of the setting.
+    ''' </summary>
+    Private Function wert(ByVal p As System.Xml.XmlNode, ByVal name As String, ByVal vorgabe As Object) As Object
+        If p(name) Is Nothing Then Return vorgabe
+        Return p(name).InnerText
+    End Function
+
+    ''' <summary>
+    ''' Looks for newer version information. There is no update server: only a local file or a
+    ''' loopback address in My.Settings.UpdatePfad is read. It is plain text: the version on the
+    ''' first line, the download link on the second, the news on the lines after. Nothing is sent,
+    ''' and every error is ignored, because this runs on each start.
+    ''' </summary>
+    Public Sub GetUpdate()
+        Try
+            Dim pfad As String = My.Settings.UpdatePfad
+            Dim adresse As Uri = Nothing
+            Dim text As String
+            If File.Exists(pfad) Then
+                text = File.ReadAllText(pfad)
+            ElseIf Uri.TryCreate(pfad, UriKind.Absolute, adresse) AndAlso adresse.IsLoopback Then
+                text = New System.Net.WebClient().DownloadString(adresse)
+            Else
+                Exit Sub
+            End If
+            Dim zeilen() As String = text.Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+            VersionAktuell = zeilen(0).Trim
+            If zeilen.Length > 1 Then VersionAktuellLink = zeilen(1).Trim
+            VersionNews = String.Join(vbCrLf, zeilen.Skip(2))
+            ' frmmain compares this with Programmversion to offer the update.
+            My.Settings.UpdateVorhanden = VersionAktuell
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Called by Load for the full version. Load itself hides the order items, and nothing else is
+    ''' unlocked here.
+    ''' </summary>
+    Public Sub freischalten()
     End Sub
 
 End Class

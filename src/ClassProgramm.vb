@@ -1282,4 +1282,264 @@ Partial Public Class ClassProgramm
         farbauswahlbox_click = farbe
     End Function
 
+#Region "Undo"
+    ''' <summary>
+    ''' Kind of element an undo step holds a copy of. Every step also keeps the frame's position,
+    ''' size and visibility, so Rahmenänderung needs no copy of its own.
+    ''' </summary>
+    Public Enum MyUndotyp
+        Rahmenänderung
+        Schriftänderung
+        Kalenderänderung
+        Formänderung
+    End Enum
+
+    ''' <summary>
+    ''' One entry of listUndo or listRedo: the state of the element with this id at the time the
+    ''' entry was made.
+    ''' </summary>
+    Private Class UndoEintrag
+        Public typ As MyUndotyp
+        Public id As Integer
+        Public x, y, breite, höhe As Single
+        Public sichtbar As Boolean
+        ' A copy of the ClassSchrift, ClassKalender or ClassForm content; Nothing for a frame step.
+        Public inhalt As Object
+    End Class
+
+    ''' <summary>
+    ''' Records the state of the element with this id before a change, so callers must call it before
+    ''' they change anything. A new change makes the redo history invalid. n1 and n2 are not used.
+    ''' </summary>
+    Public Sub undoAdd(ByVal typ As MyUndotyp, ByVal id As Integer, ByVal n1 As Single, ByVal n2 As Single)
+        listUndo.Add(undoSichern(typ, id))
+        listRedo.Clear()
+        undoButtons()
+        speichernFragen = True
+    End Sub
+
+    ''' <summary>
+    ''' Takes back the last recorded change. Its current state goes onto listRedo.
+    ''' </summary>
+    Public Sub undo()
+        undoSchritt(listUndo, listRedo)
+    End Sub
+
+    ''' <summary>
+    ''' Repeats the last change taken back by undo. Its current state goes onto listUndo.
+    ''' </summary>
+    Public Sub redo()
+        undoSchritt(listRedo, listUndo)
+    End Sub
+
+    Private Function undoSichern(ByVal typ As MyUndotyp, ByVal id As Integer) As UndoEintrag
+        Dim eintrag As New UndoEintrag
+        eintrag.typ = typ
+        eintrag.id = id
+        With rahmen(rahmen(0).getIndex(id))
+            eintrag.x = .x
+            eintrag.y = .y
+            eintrag.breite = .breite
+            eintrag.höhe = .höhe
+            eintrag.sichtbar = .sichtbar
+        End With
+        Select Case typ
+            Case MyUndotyp.Schriftänderung
+                eintrag.inhalt = schrift(0).copy(schrift(schrift(0).getIndex(id)))
+            Case MyUndotyp.Kalenderänderung
+                eintrag.inhalt = kalender(0).copy(kalender(kalender(0).getIndex(id)))
+            Case MyUndotyp.Formänderung
+                eintrag.inhalt = formen(0).copy(formen(formen(0).getIndex(id)))
+        End Select
+        Return eintrag
+    End Function
+
+    ''' <summary>
+    ''' Moves the last entry of von back into the document and puts the state it replaces onto nach.
+    ''' An entry whose frame no longer exists is dropped.
+    ''' </summary>
+    Private Sub undoSchritt(ByVal von As ArrayList, ByVal nach As ArrayList)
+        If von.Count = 0 Then Exit Sub
+        Dim eintrag As UndoEintrag = CType(von(von.Count - 1), UndoEintrag)
+        von.RemoveAt(von.Count - 1)
+        If rahmen(0).getIndex(eintrag.id) >= 0 Then
+            nach.Add(undoSichern(eintrag.typ, eintrag.id))
+            With rahmen(rahmen(0).getIndex(eintrag.id))
+                .x = eintrag.x
+                .y = eintrag.y
+                .breite = eintrag.breite
+                .höhe = eintrag.höhe
+                .sichtbar = eintrag.sichtbar
+            End With
+            ' The stored copy itself goes into the array; it is no longer held by either list.
+            Select Case eintrag.typ
+                Case MyUndotyp.Schriftänderung
+                    schrift(schrift(0).getIndex(eintrag.id)) = CType(eintrag.inhalt, ClassSchrift)
+                Case MyUndotyp.Kalenderänderung
+                    kalender(kalender(0).getIndex(eintrag.id)) = CType(eintrag.inhalt, ClassKalender)
+                Case MyUndotyp.Formänderung
+                    formen(formen(0).getIndex(eintrag.id)) = CType(eintrag.inhalt, ClassForm)
+            End Select
+        End If
+        undoButtons()
+        anzeige.paint()
+    End Sub
+
+    Private Sub undoButtons()
+        formmain.ToolStripButtonUndo.Enabled = listUndo.Count > 0
+        formmain.ToolStripMenuItemUndo.Enabled = listUndo.Count > 0
+        formmain.ToolStripButtonRedo.Enabled = listRedo.Count > 0
+        formmain.ToolStripMenuItemRedo.Enabled = listRedo.Count > 0
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Binds the data entry fields TextBoxData0 to TextBoxData32 of the main window to the columns
+    ''' of the first table, by column name, and shows each field with its caption as
+    ''' dataColumnVisible says. It is called again after columns are renamed. The record position
+    ''' goes back to the first record.
+    ''' </summary>
+    Public Sub SetDatababind()
+        Dim tabelle As DataTable = dataset.Tables(0)
+        ' Same height rule as the column choice in FrmDatenauswahl: 355 pixels plus 43 for each
+        ' visible column, and 43 more each for columns 31 and 32.
+        Dim höhe As Integer = 355
+        For i As Integer = 0 To 32
+            Dim feld As Control = formmain.PanelDatenfelder.Controls("TextBoxData" & i)
+            Dim beschriftung As Control
+            Select Case i
+                Case 0
+                    beschriftung = formmain.Label37
+                Case 30
+                    beschriftung = formmain.LinkLabelBilddatei
+                Case Else
+                    beschriftung = formmain.PanelDatenfelder.Controls("LabelData" & i)
+            End Select
+            feld.DataBindings.Clear()
+            feld.DataBindings.Add("Text", tabelle, tabelle.Columns(i).ColumnName)
+            beschriftung.Text = tabelle.Columns(i).ColumnName
+            feld.Visible = dataColumnVisible(i)
+            beschriftung.Visible = dataColumnVisible(i)
+            If dataColumnVisible(i) Then höhe += 43
+        Next
+        If dataColumnVisible(31) Then höhe += 43
+        If dataColumnVisible(32) Then höhe += 43
+        formmain.PanelDatenfelder.Height = höhe
+        formmain.BindingContext(tabelle).Position = 0
+        dataIndex = 0
+        formmain.TextBoxDataPos.Text = "1"
+    End Sub
+
+#Region "Etiketten"
+    ''' <summary>
+    ''' Fills the label presets from etiketten.dat beside config.xml, one line per preset: the name,
+    ''' then columns 1 to 9 (width, height, count across, count down, spacing X and Y, left and top
+    ''' margin, all lengths in tenths of a millimetre, and the round flag 1 or 0). Without the file
+    ''' the built-in presets are used. Rows 1 to 5 are the ones the user may change.
+    ''' </summary>
+    Public Sub etikettenLaden()
+        Dim datei As String = pfadEinstellungen("etiketten.dat")
+        If Not File.Exists(datei) Then
+            etikettSetzen(1, "Visitenkarte 85 x 54 (2 x 5)", 850, 540, 2, 5, 100, 0, 150, 135, 0)
+            etikettSetzen(2, "Etikett 70 x 58 (3 x 5)", 700, 580, 3, 5, 0, 0, 0, 0, 0)
+            etikettSetzen(3, "Etikett 70 x 37 (3 x 8)", 700, 370, 3, 8, 0, 0, 0, 5, 0)
+            etikettSetzen(4, "Etikett 105 x 148 (2 x 2)", 1050, 1480, 2, 2, 0, 0, 0, 5, 0)
+            etikettSetzen(5, "CD-Etikett 117 rund (1 x 2)", 1170, 1170, 1, 2, 0, 200, 465, 215, 1)
+            etikettSetzen(6, "Visitenkarte 85 x 55 (2 x 5)", 850, 550, 2, 5, 100, 0, 150, 110, 0)
+            etikettSetzen(7, "Etikett 63,5 x 38,1 (3 x 7)", 635, 381, 3, 7, 25, 0, 72, 151.5!, 0)
+            etikettSetzen(8, "Etikett 48,5 x 25,4 (4 x 10)", 485, 254, 4, 10, 0, 0, 80, 215, 0)
+            etikettSetzen(9, "Etikett 210 x 297 (1 x 1)", 2100, 2970, 1, 1, 0, 0, 0, 0, 0)
+            Exit Sub
+        End If
+        Dim nr As Integer = FreeFile()
+        Try
+            FileOpen(nr, datei, OpenMode.Input)
+            Dim zeile As Integer = 0
+            Do Until EOF(nr) Or zeile = 1000
+                zeile += 1
+                Input(nr, etikettenName(zeile))
+                For spalte As Integer = 1 To 9
+                    Input(nr, etiketten(zeile, spalte))
+                Next
+            Loop
+        Catch ex As Exception
+            sf.fehlerLog("Etiketten " & ex.Message)
+        End Try
+        FileClose(nr)
+    End Sub
+
+    Private Sub etikettSetzen(ByVal zeile As Integer, ByVal name As String, ByVal ParamArray werte() As Single)
+        etikettenName(zeile) = name
+        For spalte As Integer = 1 To 9
+            etiketten(zeile, spalte) = werte(spalte - 1)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes every named preset, from row 1 up to the first row without a name, in the format
+    ''' etikettenLaden reads.
+    ''' </summary>
+    Public Sub etikettenSpeichern()
+        Dim datei As String = pfadEinstellungen("etiketten.dat")
+        Dim nr As Integer = FreeFile()
+        Try
+            Directory.GetParent(datei).Create()
+            FileOpen(nr, datei, OpenMode.Output)
+            Dim zeile As Integer = 1
+            Do While zeile <= 1000 AndAlso etikettenName(zeile) <> ""
+                WriteLine(nr, etikettenName(zeile), etiketten(zeile, 1), etiketten(zeile, 2), etiketten(zeile, 3), etiketten(zeile, 4), _
+                          etiketten(zeile, 5), etiketten(zeile, 6), etiketten(zeile, 7), etiketten(zeile, 8), etiketten(zeile, 9))
+                zeile += 1
+            Loop
+        Catch ex As Exception
+            sf.fehlerLog("Etiketten " & ex.Message)
+        End Try
+        FileClose(nr)
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Draws the selection pictures of the libraries: one cell per entry, entry 1 in the first
+    ''' cell. Templates show their shape outline in their fill and border colours, fonts a sample
+    ''' in their font. imageFarbwahl and imageMusterwahl use the 8 × 6 grid of 14 × 15 pixel cells
+    ''' that farbauswahlbox_click maps back; the other pictures are one column of 60 × 60 cells.
+    ''' </summary>
+    Public Sub createImages()
+        Dim zelle As New Size(60, 60)
+        Dim wahl As New Size(14, 15)
+        imageFarbwahl = bildListe(48, 8, wahl, Sub(g, r, nr) g.FillRectangle(New SolidBrush(farbauswahlbox_click(r.X, r.Y)), r))
+        imageMusterwahl = bildListe(countMuster, 8, wahl, Sub(g, r, nr) g.DrawImage(muster(nr), r))
+        imageMuster = bildListe(countMuster, 1, zelle, Sub(g, r, nr) g.DrawImage(muster(nr), r))
+        imageClipart = bildListe(countCliparts, 1, zelle, Sub(g, r, nr) g.DrawImage(clipart(nr), r))
+        imageBackground = bildListe(countHintergründe, 1, zelle, Sub(g, r, nr) formBild(g, r, FormHintergrund(nr)))
+        imageFrame = bildListe(countFrames, 1, zelle, Sub(g, r, nr) formBild(g, r, FormFrame(nr)))
+        imageDesign = bildListe(countDesign, 1, zelle, Sub(g, r, nr) formBild(g, r, FormDesign(nr)))
+        imageFont = bildListe(countFonts, 1, zelle, Sub(g, r, nr) g.DrawString("Abc", New System.Drawing.Font(Font(nr).fontName, 14), Brushes.Black, r))
+        imageTextDesign = bildListe(countFonts, 1, zelle, Sub(g, r, nr) g.DrawString("Abc", New System.Drawing.Font(Font(nr).fontName, 14), New SolidBrush(Font(nr).füllungColor1), r))
+    End Sub
+
+    Private Function bildListe(ByVal anzahl As Integer, ByVal spalten As Integer, ByVal zelle As Size, ByVal zeichnen As Action(Of Graphics, Rectangle, Integer)) As Bitmap
+        Dim bild As New Bitmap(spalten * zelle.Width, Math.Max(1, (anzahl + spalten - 1) \ spalten) * zelle.Height)
+        Using g As Graphics = Graphics.FromImage(bild)
+            g.Clear(Color.White)
+            For nr As Integer = 1 To anzahl
+                zeichnen(g, New Rectangle(((nr - 1) Mod spalten) * zelle.Width, ((nr - 1) \ spalten) * zelle.Height, zelle.Width, zelle.Height), nr)
+            Next
+        End Using
+        Return bild
+    End Function
+
+    ''' <summary>
+    ''' The shape of a form template (0–100 grid) scaled into the cell with a small margin.
+    ''' </summary>
+    Private Sub formBild(ByVal g As Graphics, ByVal r As Rectangle, ByVal form As ClassForm)
+        Dim pfad As GraphicsPath = CType(path(form.formtyp).Clone, GraphicsPath)
+        Dim matrix As New Matrix
+        matrix.Translate(r.X + 4, r.Y + 4)
+        matrix.Scale((r.Width - 8) / 100.0!, (r.Height - 8) / 100.0!)
+        pfad.Transform(matrix)
+        If form.füllungSichtbar Then g.FillPath(New SolidBrush(form.füllungColor1), pfad)
+        If form.rahmenSichtbar Then g.DrawPath(New Pen(form.rahmenColor1), pfad)
+    End Sub
+
 End Class

@@ -65,10 +65,12 @@ Public Class ClassRTF
         End If
 
         ClassRTF.count = ClassRTF.count - 1
-        ReDim Preserve formen(ClassRTF.count)
+        ReDim Preserve rtf(ClassRTF.count)
     End Sub
     Public Function copy(ByVal form As ClassRTF) As ClassRTF
         Dim tmp As New ClassRTF()
+        tmp.id = form.id
+        tmp.winkel = form.winkel
         Return tmp
     End Function
     Public Sub neu(p_id As Integer)
@@ -87,8 +89,8 @@ Public Class ClassRTF
     '----------------------------------------------------
     Public Sub clear()
         ClassRTF.count = 0
-        ReDim formen(ClassRTF.count)
-        formen(ClassRTF.count) = New ClassForm()
+        ReDim rtf(ClassRTF.count)
+        rtf(ClassRTF.count) = New ClassRTF()
     End Sub
     '----------------------------------------------------
     Public Sub save()

@@ -811,6 +811,8 @@ Public Class ClassSchrift
         copy.text = schrift.text
         copy.Underline = schrift.Underline
         copy.winkel = schrift.winkel
+        copy.drehung90 = schrift.drehung90
+        copy.dreiD = schrift.dreiD
         copy.gefüllt = schrift.gefüllt
         copy.transparent = schrift.transparent
         copy.stretch = schrift.stretch

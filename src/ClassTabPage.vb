@@ -679,6 +679,7 @@ Public Class ClassTabPage
             prg.listRedo.Clear()
             prg.listUndo.Clear()
             formmain.ToolStripButtonUndo.Enabled = False
+            formmain.ToolStripMenuItemUndo.Enabled = False
             formmain.ToolStripMenuItemRedo.Enabled = False
             formmain.ToolStripButtonRedo.Enabled = False
 

@@ -36,7 +36,7 @@ Public Class FrmDatenauswahl
             If e.NewValue = CheckState.Checked Then show = True Else show = False
             ' The choice is stored for the current page as well as in the shared visibility array
             ' below.
-            If prg.optionenSetzen = False Then seite.item(ClassSeite.index).addData(e.Index, e.NewValue)
+            If prg.optionenSetzen = False Then seite(ClassSeite.index).addData(e.Index, e.NewValue)
             prg.dataColumnVisible(e.Index) = show
             ' Indexes above 32 have no field on the main form, but their visibility is still
             ' recorded and counted in the panel height.

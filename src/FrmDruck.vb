@@ -1,6 +1,57 @@
 Partial Public Class FrmDruck
     Inherits System.Windows.Forms.Form
 
+    ' CAPTY_PHYSICALOFFSETX/Y (112/113) give the printer's unprintable left and top margin in
+    ' device pixels.
+    Private Declare Function GetDeviceCaps Lib "gdi32" (ByVal hdc As IntPtr, ByVal nIndex As Integer) As Integer
+
+    ''' <summary>
+    ''' 1 while the fronts are printed, 2 while the backs are printed.
+    ''' </summary>
+    Private durchlauf As Integer
+    ''' <summary>
+    ''' Copies still to print in the current pass.
+    ''' </summary>
+    Private nochzudrucken As Integer
+    ''' <summary>
+    ''' Copies requested for the job. Each pass prints this many.
+    ''' </summary>
+    Private gesamtDruckAnzahl As Integer
+    ''' <summary>
+    ''' True while the second sheet of a two-sheet A3 poster is printed.
+    ''' </summary>
+    Private posterStück2 As Boolean
+
+    ''' <summary>
+    ''' Moves on to the next copy. prg.seriennummer, which fills the serial number token, goes up
+    ''' by one. prg.dataIndex, the row of prg.dataset.Tables(0) that bound texts and images print,
+    ''' goes to the next record of the range chosen in GroupBoxDatabase. The print start sets the
+    ''' first record and serial number. After the last record of the range the range starts over.
+    ''' </summary>
+    Private Sub setDataIndex()
+        Dim rows As DataRowCollection = prg.dataset.Tables(0).Rows
+        Dim i As Integer
+
+        prg.seriennummer = prg.seriennummer + 1
+        If RadioButtonDataAll.Checked Then
+            prg.dataIndex = prg.dataIndex + 1
+            If prg.dataIndex >= rows.Count Then prg.dataIndex = 0
+        ElseIf RadioButtonDataFromTo.Checked Then
+            ' The from and to fields count records from 1.
+            prg.dataIndex = prg.dataIndex + 1
+            If prg.dataIndex >= NumericUpDownDataTo.Value Or prg.dataIndex >= rows.Count Then prg.dataIndex = NumericUpDownDataFrom.Value - 1
+        ElseIf RadioButtonDataFilter.Checked And DataViewDatabase.Count > 0 Then
+            ' DataViewDatabase holds the filtered rows in sort order. The next record is the view
+            ' row after the current one, or the first view row.
+            For i = 0 To DataViewDatabase.Count - 1
+                If rows.IndexOf(DataViewDatabase(i).Row) = prg.dataIndex Then Exit For
+            Next
+            If i >= DataViewDatabase.Count - 1 Then i = -1
+            prg.dataIndex = rows.IndexOf(DataViewDatabase(i + 1).Row)
+        End If
+        ' RadioButtonDataId prints the selected record on every copy, so prg.dataIndex stays.
+    End Sub
+
     ''' <summary>
     ''' Draws one sheet per call. The pass (durchlauf), the copies left (nochzudrucken) and the
     ''' poster piece (posterStück2) are kept outside this method, so each call carries on from where
@@ -84,7 +135,7 @@ Partial Public Class FrmDruck
         'ändert den ursprung in die ECHTEN Druckkoordinaten
         'CAPTY_PHYSICALOFFSETX  112
         'CAPTY_PHYSICALOFFSETY  113
-        If Not vorschau Then
+        If Not prg.vorschau Then
             Try
                 ' The printer's origin lies at the corner of its printable area. Shifting back by
                 ' the physical offset puts (0, 0) at the paper corner. GetDeviceCaps returns
@@ -152,7 +203,7 @@ Partial Public Class FrmDruck
                         setDataIndex()
                         e.HasMorePages = True
                     ElseIf seite(2).rahmenAnzahl > 0 And Not e.HasMorePages Then
-                        If Not vorschau Then
+                        If Not prg.vorschau Then
                             nochzudrucken = gesamtDruckAnzahl
                             e.HasMorePages = False
                         Else
@@ -221,7 +272,7 @@ Partial Public Class FrmDruck
                         setDataIndex()
                         e.HasMorePages = True
                     ElseIf seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0 Then
-                        If Not vorschau Then
+                        If Not prg.vorschau Then
                             nochzudrucken = gesamtDruckAnzahl
                             e.HasMorePages = False
                         Else
@@ -322,7 +373,7 @@ Partial Public Class FrmDruck
                         setDataIndex()
                         e.HasMorePages = True
                     ElseIf seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0 Then
-                        If Not vorschau Then
+                        If Not prg.vorschau Then
                             nochzudrucken = gesamtDruckAnzahl
                             e.HasMorePages = False
                         Else
@@ -457,9 +508,9 @@ Partial Public Class FrmDruck
                                 g.DrawLine(p, 105, 138, 105, 136)
                                 If RadioButtonKarteAufEineSeite.Checked Then
                                     'Seite 1 Knickmarke
-                                    g.DrawLine(p, 10, 148.5, 12, 148.5)
+                                    g.DrawLine(p, 10, 148.5!, 12, 148.5!)
                                     'Seite 1 Knickmarke
-                                    g.DrawLine(p, 210 - 10, 148.5, 210 - 12, 148.5)
+                                    g.DrawLine(p, 210 - 10, 148.5!, 210 - 12, 148.5!)
                                 End If
                             End If
                         End If
@@ -471,7 +522,7 @@ Partial Public Class FrmDruck
                                 g.DrawLine(ps, 0, 139, 216, 139)
                             Else
                                 ' Schnittmarke
-                                g.DrawLine(ps, 0, 148.5, 210, 148.5)
+                                g.DrawLine(ps, 0, 148.5!, 210, 148.5!)
                             End If
                         End If
                         nochzudrucken = nochzudrucken - 1
@@ -491,7 +542,7 @@ Partial Public Class FrmDruck
                         setDataIndex()
                         e.HasMorePages = True
                     ElseIf (seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0) And RadioButtonKarteAufRückseite.Checked Then
-                        If Not vorschau Then
+                        If Not prg.vorschau Then
                             nochzudrucken = gesamtDruckAnzahl
                             e.HasMorePages = False
                         Else
@@ -718,7 +769,7 @@ Partial Public Class FrmDruck
                         e.HasMorePages = True
 
                     ElseIf (seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0) And RadioButtonKarteAufRückseite.Checked Then
-                        If Not vorschau Then
+                        If Not prg.vorschau Then
                             nochzudrucken = gesamtDruckAnzahl
                             e.HasMorePages = False
                         Else
@@ -866,15 +917,15 @@ Partial Public Class FrmDruck
                             If prg.knickmarken Then
 
                                 ' Knickmarke linke Seite
-                                g.DrawLine(p, 108 / 2, 10, 108 / 2, 12)
+                                g.DrawLine(p, 108! / 2, 10, 108! / 2, 12)
                                 ' Knickmarke linke Seite
-                                g.DrawLine(p, 108 / 2, 120 / 2, 108 / 2, 120 / 2 - 2)
+                                g.DrawLine(p, 108! / 2, 120! / 2, 108! / 2, 120! / 2 - 2)
 
                                 If RadioButtonKarteAufEineSeite.Checked Then
                                     ' Knickmarke linke Seite
                                     g.DrawLine(p, 108, 10, 108, 12)
                                     ' Knickmarke linke Seite
-                                    g.DrawLine(p, 108, 120 / 2, 108, 120 / 2 - 2)
+                                    g.DrawLine(p, 108, 120! / 2, 108, 120! / 2 - 2)
                                 End If
                             End If
 
@@ -885,14 +936,14 @@ Partial Public Class FrmDruck
                                 If RadioButtonKarteAufEineSeite.Checked Then
                                     If m < 3 Then
                                         ' Schnittmarke rechte Seite
-                                        g.DrawLine(ps, 0, 140 / 2, 216, 140 / 2)
+                                        g.DrawLine(ps, 0, 140! / 2, 216, 140! / 2)
                                     End If
                                 Else
                                     ' Schnittmarke rechte Seite
                                     If m < 3 Then
-                                        g.DrawLine(ps, 0, 140 / 2, 108, 140 / 2)
+                                        g.DrawLine(ps, 0, 140! / 2, 108, 140! / 2)
                                     End If
-                                    g.DrawLine(ps, 108, 0, 108, 140 / 2)
+                                    g.DrawLine(ps, 108, 0, 108, 140! / 2)
 
                                 End If
                             End If
@@ -901,15 +952,15 @@ Partial Public Class FrmDruck
                             If prg.knickmarken Then
 
                                 ' Knickmarke linke Seite
-                                g.DrawLine(p, 104 / 2, 10, 104 / 2, 12)
+                                g.DrawLine(p, 104! / 2, 10, 104! / 2, 12)
                                 ' Knickmarke linke Seite
-                                g.DrawLine(p, 104 / 2, 128 / 2, 104 / 2, 128 / 2 - 2)
+                                g.DrawLine(p, 104! / 2, 128! / 2, 104! / 2, 128! / 2 - 2)
 
                                 If RadioButtonKarteAufEineSeite.Checked Then
                                     ' Knickmarke linke Seite
-                                    g.DrawLine(p, 210 / 2, 10, 210 / 2, 12)
+                                    g.DrawLine(p, 210! / 2, 10, 210! / 2, 12)
                                     ' Knickmarke linke Seite
-                                    g.DrawLine(p, 210 / 2, 128 / 2, 210 / 2, 128 / 2 - 2)
+                                    g.DrawLine(p, 210! / 2, 128! / 2, 210! / 2, 128! / 2 - 2)
                                 End If
                             End If
 
@@ -918,14 +969,14 @@ Partial Public Class FrmDruck
                                 If RadioButtonKarteAufEineSeite.Checked Then
                                     If m < 3 Then
                                         ' Schnittmarke rechte Seite
-                                        g.DrawLine(ps, 0, 148 / 2, 210, 148 / 2)
+                                        g.DrawLine(ps, 0, 148! / 2, 210, 148! / 2)
                                     End If
                                 Else
                                     ' Schnittmarke rechte Seite
                                     If m < 3 Then
-                                        g.DrawLine(ps, 0, 148 / 2, 210 / 2, 148 / 2)
+                                        g.DrawLine(ps, 0, 148! / 2, 210! / 2, 148! / 2)
                                     End If
-                                    g.DrawLine(ps, 210 / 2, 0, 210 / 2, 148 / 2)
+                                    g.DrawLine(ps, 210! / 2, 0, 210! / 2, 148! / 2)
 
                                 End If
                             End If
@@ -970,7 +1021,7 @@ Partial Public Class FrmDruck
                         setDataIndex()
                         e.HasMorePages = True
                     ElseIf (seite(2).rahmenAnzahl > 0 Or seite(3).rahmenAnzahl > 0) And RadioButtonKarteAufRückseite.Checked Then
-                        If Not vorschau Then
+                        If Not prg.vorschau Then
                             nochzudrucken = gesamtDruckAnzahl
                             e.HasMorePages = False
 
@@ -1057,7 +1108,7 @@ Partial Public Class FrmDruck
                             setDataIndex()
                             e.HasMorePages = True
                         ElseIf seite(2).rahmenAnzahl > 0 Then
-                            If Not vorschau Then
+                            If Not prg.vorschau Then
                                 nochzudrucken = gesamtDruckAnzahl
                                 e.HasMorePages = False
                             Else
@@ -1115,7 +1166,7 @@ Partial Public Class FrmDruck
 
                             posterStück2 = False
                             If seite(2).rahmenAnzahl > 0 Then
-                                If Not vorschau Then
+                                If Not prg.vorschau Then
                                     nochzudrucken = gesamtDruckAnzahl
                                     e.HasMorePages = False
                                 Else
@@ -1127,7 +1178,7 @@ Partial Public Class FrmDruck
                         Else
                             posterStück2 = True
 
-                            If Not vorschau Then
+                            If Not prg.vorschau Then
                                 nochzudrucken = gesamtDruckAnzahl
                                 e.HasMorePages = True
                             Else
@@ -1161,7 +1212,7 @@ Partial Public Class FrmDruck
                         Else
 
                             posterStück2 = True
-                            If Not vorschau Then
+                            If Not prg.vorschau Then
                                 nochzudrucken = gesamtDruckAnzahl
                                 e.HasMorePages = True
                             Else

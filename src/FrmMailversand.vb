@@ -29,7 +29,7 @@ Public Class FrmMailversand
                         ' out. For example, 8.27 at 100 dpi gives 8.27 * 96 * 100 / 96 ≈ 827
                         ' pixels. VB "/" divides as floating point, so a DpiMail under 96 is not
                         ' cut to zero.
-                        Dim BMPtemp As New Bitmap(CInt(sf.MMinZoll(seite(ClassSeite.index).breite) * 96.0! * (prg.DpiMail / 96)), CInt(sf.MMinZoll(seite(ClassSeite.index).höhe) * 96.0! * (prg.DpiMail / 96)), Imaging.PixelFormat.Format24bppRgb)
+                        Dim BMPtemp As New Bitmap(CInt(sf.MMinZoll(seite(i).breite) * 96.0! * (prg.DpiMail / 96)), CInt(sf.MMinZoll(seite(i).höhe) * 96.0! * (prg.DpiMail / 96)), Imaging.PixelFormat.Format24bppRgb)
                         Dim g As Graphics = Graphics.FromImage(BMPtemp)
                         g.Clear(Color.White)
                         g.PageUnit = GraphicsUnit.Millimeter

@@ -235,7 +235,7 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
-    Private Sub ToolStripContainer1_ContentPanel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripContainer1.Load
+    Private Sub ToolStripContainer1_ContentPanel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripContainer1.ContentPanel.Load
     End Sub
 
     Private Sub ToolStripButtonTextEinfügen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonTextEinfügen.Click

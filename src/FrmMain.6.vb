@@ -669,7 +669,7 @@ Partial Public Class FrmMain
         'NumericUpDownJahr
         Me.NumericUpDownJahr.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.NumericUpDownJahr.Location = New System.Drawing.Point(47, 29)
-        Me.NumericUpDownJahr.Maximum = New Decimal(New Integer() {2022, 0, 0, 0})
+        Me.NumericUpDownJahr.Maximum = New Decimal(New Integer() {2100, 0, 0, 0})
         Me.NumericUpDownJahr.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NumericUpDownJahr.Name = "NumericUpDownJahr"
         Me.NumericUpDownJahr.Size = New System.Drawing.Size(72, 22)

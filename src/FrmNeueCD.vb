@@ -101,7 +101,7 @@ Public Class FrmNeueCD
                     seite(1).breite = 121.5!
                     seite(1).höhe = 121.5!
 
-                    .addSeite("Inlay") 'Seite 2
+                    .addSeite("inlay") 'Seite 2
                     seite(2).breite = 121.5!
                     seite(2).höhe = 121.5!
 

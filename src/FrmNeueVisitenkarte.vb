@@ -131,7 +131,7 @@ Public Class FrmNeueVisitenkarte
             ' All columns are hidden first. Each field block below makes visible only the column
             ' it shows.
             For i = 0 To prg.dataset.Tables(0).Columns.Count
-                prg.set_dataColumnVisible(i, False)
+                prg.dataColumnVisible(i) = False
             Next i
 
             ' Page margins are zero. The sheet position comes from the Karte values instead.
@@ -172,7 +172,7 @@ Public Class FrmNeueVisitenkarte
                         ' The frame is 7 in from each side, so on an 84-wide card it is 70 wide.
                         .breite = seite(1).breite - 14
                         .höhe = 12
-                        prg.set_dataColumnVisible(2, True)
+                        prg.dataColumnVisible(2) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -195,7 +195,7 @@ Public Class FrmNeueVisitenkarte
                         .höhe = 7
                         .dataSpalte = 5
                         .löschbar = False
-                        prg.set_dataColumnVisible(5, True)
+                        prg.dataColumnVisible(5) = True
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
                         .Bold = True
@@ -213,7 +213,7 @@ Public Class FrmNeueVisitenkarte
                         .breite = seite(1).breite - 14
                         .höhe = 4
                         .dataSpalte = 7
-                        prg.set_dataColumnVisible(7, True)
+                        prg.dataColumnVisible(7) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -231,7 +231,7 @@ Public Class FrmNeueVisitenkarte
                         .y = 29
                         .breite = seite(1).breite - 14
                         .höhe = 4
-                        prg.set_dataColumnVisible(11, True)
+                        prg.dataColumnVisible(11) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -249,7 +249,7 @@ Public Class FrmNeueVisitenkarte
                         .y = 32
                         .breite = seite(1).breite - 14
                         .höhe = 4
-                        prg.set_dataColumnVisible(13, True)
+                        prg.dataColumnVisible(13) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -267,7 +267,7 @@ Public Class FrmNeueVisitenkarte
                         .y = 35
                         .breite = seite(1).breite - 14
                         .höhe = 4
-                        prg.set_dataColumnVisible(14, True)
+                        prg.dataColumnVisible(14) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -285,7 +285,7 @@ Public Class FrmNeueVisitenkarte
                         .y = 38
                         .breite = seite(1).breite - 14
                         .höhe = 4
-                        prg.set_dataColumnVisible(16, True)
+                        prg.dataColumnVisible(16) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -303,7 +303,7 @@ Public Class FrmNeueVisitenkarte
                         .y = 41
                         .breite = seite(1).breite - 14
                         .höhe = 4
-                        prg.set_dataColumnVisible(17, True)
+                        prg.dataColumnVisible(17) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -325,7 +325,7 @@ Public Class FrmNeueVisitenkarte
                             .breite = seite(1).breite / 3
                             .höhe = seite(1).höhe / 3
                             .dataSpalte = 31
-                            prg.set_dataColumnVisible(31, True)
+                            prg.dataColumnVisible(31) = True
                             .löschbar = False
                         End With
                         With schrift(schrift(0).getIndex(rahmenindex))
@@ -351,11 +351,11 @@ Public Class FrmNeueVisitenkarte
                             .höhe = seite(1).höhe / 3
                             .dataSpalte = 30
                             .proportional = False
-                            prg.set_dataColumnVisible(30, True)
+                            prg.dataColumnVisible(30) = True
                             .löschbar = False
                         End With
                         With formen(formen(0).getIndex(rahmenindex))
-                            .füllungFarbart = FuellungFarbart.dataBind
+                            .füllungFarbart = ClassForm.MyFüllartTyp.Bild
                             .imageCenter = True
                             .dataBind = 30
                         End With
@@ -365,8 +365,8 @@ Public Class FrmNeueVisitenkarte
                     .addSeite("Rückseite")
                 ElseIf sf.ProgrammName = "SF-Etikett" Then
                     ' Columns 0 and 1 are made visible without a field of their own.
-                    prg.set_dataColumnVisible(0, True)
-                    prg.set_dataColumnVisible(1, True)
+                    prg.dataColumnVisible(0) = True
+                    prg.dataColumnVisible(1) = True
 
                     rahmenindex = seite(1).addRahmen(ClassRahmen.MyRahmentyp.Schrift)
                     With rahmen(rahmen(0).getIndex(rahmenindex))
@@ -378,7 +378,7 @@ Public Class FrmNeueVisitenkarte
                         .breite = seite(1).breite - 10
                         .höhe = 4
                         .dataSpalte = 2
-                        prg.set_dataColumnVisible(2, True)
+                        prg.dataColumnVisible(2) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -399,7 +399,7 @@ Public Class FrmNeueVisitenkarte
                         .breite = seite(1).breite - 10
                         .höhe = 4
                         .dataSpalte = 3
-                        prg.set_dataColumnVisible(3, True)
+                        prg.dataColumnVisible(3) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -419,7 +419,7 @@ Public Class FrmNeueVisitenkarte
                         .breite = seite(1).breite - 10
                         .höhe = 4
                         .dataSpalte = 4
-                        prg.set_dataColumnVisible(4, True)
+                        prg.dataColumnVisible(4) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -439,7 +439,7 @@ Public Class FrmNeueVisitenkarte
                         .breite = seite(1).breite - 10
                         .höhe = 4
                         .dataSpalte = 5
-                        prg.set_dataColumnVisible(5, True)
+                        prg.dataColumnVisible(5) = True
                         .löschbar = False
                     End With
                     With schrift(schrift(0).getIndex(rahmenindex))
@@ -462,7 +462,7 @@ Public Class FrmNeueVisitenkarte
                             .breite = seite(1).breite - 10
                             .höhe = 4
                             .dataSpalte = 6
-                            prg.set_dataColumnVisible(6, True)
+                            prg.dataColumnVisible(6) = True
                             .löschbar = False
                         End With
                         With schrift(schrift(0).getIndex(rahmenindex))
@@ -484,7 +484,7 @@ Public Class FrmNeueVisitenkarte
                             .breite = seite(1).breite - 10
                             .höhe = 4
                             .dataSpalte = 7
-                            prg.set_dataColumnVisible(7, True)
+                            prg.dataColumnVisible(7) = True
                             .löschbar = False
                         End With
                         With schrift(schrift(0).getIndex(rahmenindex))
@@ -506,7 +506,7 @@ Public Class FrmNeueVisitenkarte
                             .breite = seite(1).breite - 10
                             .höhe = 4
                             .dataSpalte = 8
-                            prg.set_dataColumnVisible(8, True)
+                            prg.dataColumnVisible(8) = True
                             .löschbar = False
                         End With
                         With schrift(schrift(0).getIndex(rahmenindex))
@@ -528,7 +528,7 @@ Public Class FrmNeueVisitenkarte
                             .breite = seite(1).breite - 10
                             .höhe = 4
                             .dataSpalte = 9
-                            prg.set_dataColumnVisible(9, True)
+                            prg.dataColumnVisible(9) = True
                             .löschbar = False
                         End With
                         With schrift(schrift(0).getIndex(rahmenindex))
@@ -550,7 +550,7 @@ Public Class FrmNeueVisitenkarte
                             .breite = seite(1).breite / 3
                             .höhe = seite(1).höhe / 3
                             .dataSpalte = 31
-                            prg.set_dataColumnVisible(31, True)
+                            prg.dataColumnVisible(31) = True
                             .löschbar = False
                         End With
                         With schrift(schrift(0).getIndex(rahmenindex))
@@ -574,11 +574,11 @@ Public Class FrmNeueVisitenkarte
                             .höhe = seite(1).höhe / 3
                             .dataSpalte = 30
                             .proportional = False
-                            prg.set_dataColumnVisible(30, True)
+                            prg.dataColumnVisible(30) = True
                             .löschbar = False
                         End With
                         With formen(formen(0).getIndex(rahmenindex))
-                            .füllungFarbart = FuellungFarbart.dataBind
+                            .füllungFarbart = ClassForm.MyFüllartTyp.Bild
                             .imageCenter = True
                             .dataBind = 30
                         End With

@@ -267,8 +267,8 @@ Module ModInit
                                 ' like 2/30 that no real date uses.
                                 For monat = 1 To 12
                                     For tagFr = 1 To 31
-                                        ClassKalender.set_termin(monat, tagFr, "")
-                                        ClassKalender.set_terminFarbeHintergrund(monat, tagFr, Color.Transparent)
+                                        ClassKalender.termin(monat, tagFr) = ""
+                                        ClassKalender.terminFarbeHintergrund(monat, tagFr) = Color.Transparent
                                     Next
                                 Next
 
@@ -382,13 +382,13 @@ Module ModInit
             ' once, so the loop order does not matter.
             For tag = 1 To 31
                 For counter = 1 To 12
-                    ClassKalender.set_terminFarbeHintergrund(counter, tag, Color.Transparent)
+                    ClassKalender.terminFarbeHintergrund(counter, tag) = Color.Transparent
                 Next
             Next
 
             If sf.test = True Then
-                ClassKalender.set_termin(1, 3, "Termin 3.Jan")
-                ClassKalender.set_termin(2, 20, "Termin 2 Zeilen" & Chr(13) + Chr(10) & "2. Zeile")
+                ClassKalender.termin(1, 3) = "Termin 3.Jan"
+                ClassKalender.termin(2, 20) = "Termin 2 Zeilen" & Chr(13) + Chr(10) & "2. Zeile"
             End If
 
             design.Ziehpunkt_farbe = Color.Gray
@@ -1139,7 +1139,7 @@ Module ModInit
             tab.add(sprache.GetString("Kalenderschriften"))
             tab.add(sprache.GetString("Kalenderrahmen"))
             tab.add(sprache.GetString("RTF"))
-            tab.item(0) = sprache.GetString("Programminfo")
+            tab.text(0) = sprache.GetString("Programminfo")
 
             ' Run blocks until formmain closes, so everything above must be in place before this
             ' call.

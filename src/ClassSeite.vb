@@ -1,0 +1,274 @@
+Imports CALVILIN.ModInit
+Imports System.Drawing.Drawing2D
+
+''' <summary>
+''' One page of the open document. The pages live in seite(1..count); seite(0) is a blank page that
+''' is read while no document is open. A page's id equals its slot, and rahmen(k).idSeite stores
+''' that id. Frame ids are kept in feld1 from slot 1 up to rahmenAnzahl in drawing order, as in
+''' ClassGruppe. All sizes are in millimetres.
+''' </summary>
+Public Class ClassSeite
+
+    Private Shared i21 As Integer
+    Private Shared i22 As Integer
+
+    Private i1 As Integer
+    Private i2 As Integer
+    Private i3 As Single
+    Private i4 As Single
+    Private i5 As Single
+    Private i6 As Single
+    Private i7 As Single
+    Private i8 As Single
+    Private s1 As String = ""
+    Private bool1 As Boolean
+
+    Private feld1(0) As Integer
+    ''' <summary>
+    ''' Visibility of the data columns 0 to 50 on this page, as prg.dataColumnVisible.
+    ''' </summary>
+    Private feld2(50) As Boolean
+
+    Property id() As Integer
+        Get
+            Return i1
+        End Get
+        Set(ByVal value As Integer)
+            i1 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Number of frames on the page. 0 means an empty face, which printing skips.
+    ''' </summary>
+    ReadOnly Property rahmenAnzahl() As Integer
+        Get
+            Return i2
+        End Get
+    End Property
+
+    Property breite() As Single
+        Get
+            Return i3
+        End Get
+        Set(ByVal value As Single)
+            i3 = value
+        End Set
+    End Property
+
+    Property höhe() As Single
+        Get
+            Return i4
+        End Get
+        Set(ByVal value As Single)
+            i4 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Only a flag: breite and höhe are not swapped (a DVD box is 273 × 185 and landscape).
+    ''' </summary>
+    Property querformat() As Boolean
+        Get
+            Return bool1
+        End Get
+        Set(ByVal value As Boolean)
+            bool1 = value
+        End Set
+    End Property
+
+    Property randlinks() As Single
+        Get
+            Return i5
+        End Get
+        Set(ByVal value As Single)
+            i5 = value
+        End Set
+    End Property
+
+    Property randoben() As Single
+        Get
+            Return i6
+        End Get
+        Set(ByVal value As Single)
+            i6 = value
+        End Set
+    End Property
+
+    Property randrechts() As Single
+        Get
+            Return i7
+        End Get
+        Set(ByVal value As Single)
+            i7 = value
+        End Set
+    End Property
+
+    Property randunten() As Single
+        Get
+            Return i8
+        End Get
+        Set(ByVal value As Single)
+            i8 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Resource key of the page name ("cover", "Vorderseite" ...). It starts as "" because
+    ''' sprache.GetString(Nothing) throws.
+    ''' </summary>
+    Property bezeichnung() As String
+        Get
+            Return s1
+        End Get
+        Set(ByVal value As String)
+            s1 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' nr is a 1-based position in the drawing order; slot 0 is never used.
+    ''' </summary>
+    Default Property rahmenId(ByVal nr As Integer) As Integer
+        Get
+            Return feld1(nr)
+        End Get
+        Set(ByVal value As Integer)
+            feld1(nr) = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The current page, used both as a slot in seite and as a page id. ClassDokument.seiteIndex
+    ''' keeps it in step.
+    ''' </summary>
+    Shared Property index() As Integer
+        Get
+            Return i21
+        End Get
+        Set(ByVal value As Integer)
+            i21 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Highest used slot in seite. 0 means that no document is open.
+    ''' </summary>
+    Shared Property count() As Integer
+        Get
+            Return i22
+        End Get
+        Set(ByVal value As Integer)
+            i22 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Creates a frame and its content on this page and returns the frame id (not its slot). The
+    ''' caller sets position and size through rahmen(rahmen(0).getIndex(id)).
+    ''' </summary>
+    Function addRahmen(ByVal p_typ As ClassRahmen.MyRahmentyp) As Integer
+        Dim id1 As Integer
+
+        id1 = rahmen(0).add(p_typ, id, 0)
+
+        i2 += 1
+        ReDim Preserve feld1(rahmenAnzahl)
+        feld1(rahmenAnzahl) = id1
+        Return id1
+    End Function
+
+    ''' <summary>
+    ''' Stores for this page whether data column p_spalte is shown.
+    ''' </summary>
+    Sub addData(ByVal p_spalte As Integer, ByVal p_wert As CheckState)
+        feld2(p_spalte) = (p_wert = CheckState.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Paints the frames in list order, slot 1 first (back), in page millimetres from the current
+    ''' origin. The caller sets the unit, any transform and prg.drucken and clears the background;
+    ''' nothing screen-only is drawn here, because print and export use it too.
+    ''' </summary>
+    Sub paint(ByVal p_gr As Graphics)
+        Dim intA As Integer
+        Dim nr As Integer
+        Dim st As GraphicsState
+
+        If rahmenAnzahl > 0 Then
+            ' Faces printed side by side must not bleed into each other. rahmen().paint restores
+            ' the state each frame leaves behind.
+            st = p_gr.Save()
+            p_gr.IntersectClip(New RectangleF(0, 0, breite, höhe))
+            For intA = 1 To rahmenAnzahl
+                nr = rahmen(0).getIndex(rahmenId(intA))
+                ' -1 means the id is gone. Slot 0 is the blank manager frame. An error from one
+                ' frame is swallowed so the remaining frames still paint.
+                If nr > 0 Then
+                    Try
+                        rahmen(nr).paint(p_gr)
+                    Catch errx As Exception
+                    End Try
+                End If
+            Next intA
+            p_gr.Restore(st)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the page record to file number 1, which ClassDokument.save has open. load reads the
+    ''' same sequence.
+    ''' </summary>
+    Sub save()
+        Dim intA As Integer
+
+        WriteLine(1, id)
+        WriteLine(1, bezeichnung)
+        WriteLine(1, breite)
+        WriteLine(1, höhe)
+        WriteLine(1, querformat)
+        WriteLine(1, randlinks)
+        WriteLine(1, randoben)
+        WriteLine(1, randrechts)
+        WriteLine(1, randunten)
+        WriteLine(1, rahmenAnzahl)
+        For intA = 1 To rahmenAnzahl
+            WriteLine(1, feld1(intA))
+        Next intA
+        WriteLine(1, feld2.Length)
+        For intA = 0 To feld2.Length - 1
+            WriteLine(1, feld2(intA))
+        Next intA
+        ClassDokument.reserveSchreiben()
+    End Sub
+
+    ''' <summary>
+    ''' Reads one page record in the order save writes it. The shared count is left to the caller.
+    ''' </summary>
+    Sub load()
+        Dim intA As Integer
+        Dim anzahl As Integer
+
+        Input(1, i1)
+        Input(1, s1)
+        Input(1, i3)
+        Input(1, i4)
+        Input(1, bool1)
+        Input(1, i5)
+        Input(1, i6)
+        Input(1, i7)
+        Input(1, i8)
+        Input(1, i2)
+        ReDim feld1(rahmenAnzahl)
+        For intA = 1 To rahmenAnzahl
+            Input(1, feld1(intA))
+        Next intA
+        Input(1, anzahl)
+        ReDim feld2(anzahl - 1)
+        For intA = 0 To anzahl - 1
+            Input(1, feld2(intA))
+        Next intA
+        ClassDokument.reserveLesen()
+    End Sub
+
+End Class

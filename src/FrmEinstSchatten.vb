@@ -1,0 +1,10 @@
+''' <summary>
+''' Settings panel of the "Schatten" tab: the shadow of the selected text and shape frames.
+''' </summary>
+Public Class FrmEinstSchatten
+
+    Private Sub FrmEinstSchatten_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' As in FrmEinstKalender, the panel takes its background from the shared design settings.
+        Me.BackColor = ModInit.design.OptionenColor1
+    End Sub
+End Class
