@@ -74,6 +74,92 @@ Public Class ProgrammFixture
                    End Function)
     End Function
 
+    ''' <summary>
+    ''' Starts öffnen on the main window's thread without waiting for it (it shows a modal window),
+    ''' waits for the open window that passes passt, answers it with bedienen on its thread, as a
+    ''' user does, then waits until öffnen has returned. Exceptions from öffnen are rethrown.
+    ''' </summary>
+    Public Sub Dialog(ByVal öffnen As Action, ByVal passt As Func(Of Form, Boolean), ByVal bedienen As Action(Of Form))
+        Dim fertig As New ManualResetEvent(False)
+        Dim fehler As Exception = Nothing
+        formmain.BeginInvoke(Sub()
+                                 Try
+                                     öffnen()
+                                 Catch ex As Exception
+                                     fehler = ex
+                                 Finally
+                                     fertig.Set()
+                                 End Try
+                             End Sub)
+        Dim fenster As Form = Nothing
+        Dim bis As Date = Now.AddSeconds(30)
+        Do Until fenster IsNot Nothing
+            If fertig.WaitOne(100) Then Exit Do
+            If Now > bis Then Throw New TimeoutException("Kein passendes Fenster erschienen.")
+            fenster = Auf(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso passt(f)))
+        Loop
+        If fenster IsNot Nothing Then Auf(Sub() bedienen(fenster))
+        If Not fertig.WaitOne(30000) Then Throw New TimeoutException("Das Fenster wurde nicht geschlossen.")
+        If fehler IsNot Nothing Then Throw New InvalidOperationException(fehler.Message, fehler)
+        If fenster Is Nothing Then Throw New InvalidOperationException("Es erschien kein passendes Fenster.")
+    End Sub
+
+    ''' <summary>Answers a modal window of type T with bedienen.</summary>
+    Public Sub Dialog(Of T As Form)(ByVal öffnen As Action, ByVal bedienen As Action(Of T))
+        Dialog(öffnen, Function(f) TypeOf f Is T, Sub(f) bedienen(CType(f, T)))
+    End Sub
+
+    ''' <summary>
+    ''' Answers the file dialog that öffnen shows (Mono's own dialog window) with pfad, as a user
+    ''' types the name and clicks Open or Save.
+    ''' </summary>
+    Public Sub DateiDialog(ByVal öffnen As Action, ByVal pfad As String)
+        Dialog(öffnen, Function(f) f.GetType().Name = "DialogForm",
+               Sub(f)
+                   Dim name = Alle(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   name.Text = pfad
+                   f.AcceptButton.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Every control inside c.</summary>
+    Public Shared Function Alle(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Alle(k)))
+    End Function
+
+    ''' <summary>
+    ''' A new empty document of one A4 page (or more) in the running program, made through its
+    ''' document classes as its wizards do, and shown.
+    ''' </summary>
+    Public Sub NeuesDokument(Optional ByVal seiten As Integer = 1)
+        Auf(Sub()
+                dokument(0).clear()
+                dokument(0).add()
+                dokument(1).breite = 210
+                dokument(1).höhe = 297
+                If sf.ProgrammName = "SF-Visitenkarte" Or sf.ProgrammName = "SF-Etikett" Then
+                    ' One page is one card of the sheet laid out by the product's settings.
+                    dokument(1).breite = prg.KarteBreite
+                    dokument(1).höhe = prg.KarteHöhe
+                    dokument(1).KarteAnzahlX = prg.karteAnzahlX
+                    dokument(1).KarteAnzahlY = prg.karteAnzahlY
+                    dokument(1).KarteAbstandX = prg.KarteAbstandX
+                    dokument(1).KarteAbstandY = prg.KarteAbstandY
+                    dokument(1).KarteRandlins = prg.KarteRandLinks
+                    dokument(1).KarteRandoben = prg.KarteRandOben
+                End If
+                For i As Integer = 1 To seiten
+                    dokument(1).addSeite("Vorderseite")
+                Next
+                dokument(1).seiteIndex = 1
+                anzeige.Breite = dokument(1).breite
+                anzeige.Höhe = dokument(1).höhe
+                anzeige.init()
+                tab.optionenLinks()
+                formmain.Check_Menue()
+            End Sub)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         formmain.BeginInvoke(Sub() formmain.Close())
         Dim bis As Date = Now.AddSeconds(30)
@@ -87,7 +173,85 @@ Public Class ProgrammFixture
     End Sub
 End Class
 
-<CollectionDefinition("Programm")>
+<CollectionDefinition("SF-Kalender")>
 Public Class ProgrammCollection
     Implements ICollectionFixture(Of ProgrammFixture)
+End Class
+
+' One fixture and collection a product; a test class names the collection of its product.
+Public Class KarteFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-Karte", "kar")
+    End Sub
+End Class
+<CollectionDefinition("SF-Karte")>
+Public Class KarteCollection
+    Implements ICollectionFixture(Of KarteFixture)
+End Class
+
+Public Class VisitenkarteFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-Visitenkarte", "vis")
+    End Sub
+End Class
+<CollectionDefinition("SF-Visitenkarte")>
+Public Class VisitenkarteCollection
+    Implements ICollectionFixture(Of VisitenkarteFixture)
+End Class
+
+Public Class EtikettFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-Etikett", "eti")
+    End Sub
+End Class
+<CollectionDefinition("SF-Etikett")>
+Public Class EtikettCollection
+    Implements ICollectionFixture(Of EtikettFixture)
+End Class
+
+Public Class CDHülleFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-CDHülle", "cdh")
+    End Sub
+End Class
+<CollectionDefinition("SF-CDHülle")>
+Public Class CDHülleCollection
+    Implements ICollectionFixture(Of CDHülleFixture)
+End Class
+
+Public Class RechnungFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-Rechnung", "rec")
+    End Sub
+End Class
+<CollectionDefinition("SF-Rechnung")>
+Public Class RechnungCollection
+    Implements ICollectionFixture(Of RechnungFixture)
+End Class
+
+Public Class BriefkopfFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-Briefkopf", "bri")
+    End Sub
+End Class
+<CollectionDefinition("SF-Briefkopf")>
+Public Class BriefkopfCollection
+    Implements ICollectionFixture(Of BriefkopfFixture)
+End Class
+
+Public Class OrdnerFixture
+    Inherits ProgrammFixture
+    Public Sub New()
+        MyBase.New("SF-Ordnerbeschriftung", "ord")
+    End Sub
+End Class
+<CollectionDefinition("SF-Ordnerbeschriftung")>
+Public Class OrdnerCollection
+    Implements ICollectionFixture(Of OrdnerFixture)
 End Class

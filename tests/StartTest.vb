@@ -1,4 +1,4 @@
-<Collection("Programm")>
+<Collection("SF-Kalender")>
 Public Class StartTest
     Private ReadOnly p As ProgrammFixture
 
