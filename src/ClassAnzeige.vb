@@ -187,15 +187,16 @@ Public Class ClassAnzeige
         If Zoom <> zoomLayout Or Breite <> breiteLayout Or Höhe <> höheLayout Then ansichtAnpassen()
 
         bild = New Bitmap(formmain.PictureBoxAnzeige.Width, formmain.PictureBoxAnzeige.Height)
-        ' With this resolution a millimetre in g is x_mm pixels, and PageScale adds the zoom.
+        ' With this resolution a millimetre in g is x_mm pixels, and the scale adds the zoom.
+        ' libgdiplus (Mono) ignores PageScale, so the zoom is a world transform with PageScale 1.
         bild.SetResolution(x_mm * 25.4!, y_mm * 25.4!)
         g = Graphics.FromImage(bild)
         g.Clear(SystemColors.ControlDark)
         g.SmoothingMode = SmoothingMode.HighQuality
         g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
         g.PageUnit = GraphicsUnit.Millimeter
-        g.PageScale = Zoom
-        g.TranslateTransform(seitenVersatz / (x_mm * Zoom), seitenVersatz / (y_mm * Zoom))
+        g.TranslateTransform(seitenVersatz / x_mm, seitenVersatz / y_mm)
+        g.ScaleTransform(Zoom, Zoom)
 
         ' Width 0 draws one pixel at every zoom.
         dünn = New Pen(System.Drawing.Color.Black, 0)
@@ -354,10 +355,11 @@ Public Class ClassAnzeige
             If strich < dicke / 3 And pxSchritt < 3 Then Continue For
             If p_waagerecht Then
                 g.DrawLine(Pens.Black, pos, dicke - strich, pos, dicke)
-                If i Mod 10 = 0 Then g.DrawString(CStr(If(prg.inch, i \ 10, i)), schrift, Brushes.Black, pos + 1, 0)
+                ' Labels too close for their width are kept only every 50 ticks.
+                If i Mod 10 = 0 And (pxSchritt >= 2.5 Or i Mod 50 = 0) Then g.DrawString(CStr(If(prg.inch, i \ 10, i)), schrift, Brushes.Black, pos + 1, 0)
             Else
                 g.DrawLine(Pens.Black, dicke - strich, pos, dicke, pos)
-                If i Mod 10 = 0 Then g.DrawString(CStr(If(prg.inch, i \ 10, i)), schrift, Brushes.Black, 0, pos + 1)
+                If i Mod 10 = 0 And (pxSchritt >= 2.5 Or i Mod 50 = 0) Then g.DrawString(CStr(If(prg.inch, i \ 10, i)), schrift, Brushes.Black, 0, pos + 1)
             End If
         Next i
         schrift.Dispose()

@@ -2,8 +2,6 @@ Imports System.IO
 
 Public Class ClassDaten
   Public Sub speichern(ByVal filename As String)
-    Dim tag As Integer
-    Dim monat As Integer
     Dim i As Integer
     Dim j As Integer
     Try
@@ -51,20 +49,7 @@ Public Class ClassDaten
 
 
       ' Kalender
-      For monat = 1 To 12
-        For tag = 1 To 31
-          WriteLine(1, sf.stringSave(ClassKalender.termin(monat, tag)))
-          WriteLine(1, "-1")
-          WriteLine(1, "")
-          ' A fully transparent colour (alpha 0) is saved as "", so on loading that day keeps
-          ' whatever colour it already had.
-          If (ClassKalender.terminFarbeHintergrund(monat, tag).A) > 0 Then
-            WriteLine(1, ClassKalender.terminFarbeHintergrund(monat, tag).ToArgb.ToString)
-          Else
-            WriteLine(1, "")
-          End If
-        Next tag
-      Next monat
+      termineSpeichern()
 
       If sf.ProgrammName = "SF-Rechnung" Then
         ' Rechnung
@@ -144,6 +129,11 @@ Public Class ClassDaten
         WriteLine(1, "Reserve")
         WriteLine(1, "Reserve")
         WriteLine(1, "Reserve")
+        ' FrmRechnung: the delivery date, then item, quantity, price and VAT rate of its 20 lines.
+        WriteLine(1, prg.ReLieferdatum)
+        For i = 1 To 20
+          WriteLine(1, sf.stringSave(prg.ReZeile(i, 0)), sf.stringSave(prg.ReZeile(i, 1)), sf.stringSave(prg.ReZeile(i, 2)), sf.stringSave(prg.ReZeile(i, 3)))
+        Next i
       End If
 
       FileClose(1)
@@ -240,6 +230,7 @@ Public Class ClassDaten
         If Version <> sf.ProgrammName Then
           sf.MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Die Datei ist nicht kompatibel zu dem Programm!"), ClassSFTool.MyMessageBox.Ok)
           FileClose(1)
+          formmain.Cursor = Cursors.Default : prg.optionenSetzen = False
           Exit Sub
         End If
 
@@ -301,31 +292,7 @@ Public Class ClassDaten
         ' entries.
         If Not EOF(1) Then
 
-          For monat As Integer = 1 To 12
-            For tag As Integer = 1 To 31
-              Input(1, Version)
-              ClassKalender.termin(monat, tag) = sf.stringSave(Version)
-              Input(1, Version)
-              Version = sf.stringSave(Version)
-              ' A day's text may span several lines; every line up to the "-1" marker is appended
-              ' to the same appointment, matching the single terminator that speichern writes
-              ' after each day.
-              Do Until (Version = "-1")
-                ClassKalender.termin(monat, tag) = ClassKalender.termin(monat, tag) & vbNewLine & Version
-                Input(1, Version) 'Liest die EndeZeichen
-                Version = sf.stringSave(Version)
-              Loop
-              ' This stored marker is treated as an empty appointment.
-              If ClassKalender.termin(monat, tag) = "#ERROR 448#" Then ClassKalender.termin(monat, tag) = ""
-
-              ' The first read skips the empty line written after "-1"; the second holds the
-              ' background colour as an ARGB integer, or "" to leave the colour unchanged.
-              Input(1, Version)
-              Input(1, Version)
-
-              If Version <> "" Then ClassKalender.terminFarbeHintergrund(monat, tag) = Color.FromArgb(CInt(Version))
-            Next tag
-          Next monat
+          termineLaden()
         End If
 
         ' Invoice data is read only for files whose version value is above 1.03; older invoice
@@ -423,6 +390,13 @@ Public Class ClassDaten
           Input(1, "Reserve")
           Input(1, "Reserve")
 
+          Input(1, prg.ReLieferdatum)
+          For i = 1 To 20
+            For j = 0 To 3
+              Input(1, prg.ReZeile(i, j))
+            Next j
+          Next i
+
           formmain.TextBoxReNr.Text = prg.ReRechnungsnummer
           formmain.TextBoxReFirma.Text = prg.ReFirma
           formmain.TextBoxReName.Text = prg.ReName
@@ -466,6 +440,8 @@ Public Class ClassDaten
             ClassKalender.imageMonat(monat).Dispose() : ClassKalender.imageMonat(monat) = Nothing
           End If
         Next monat
+      Else
+        sf.MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Fehler beim Laden der Datei!") & vbNewLine & filename, ClassSFTool.MyMessageBox.Ok)
       End If
     Catch ex As Exception
       If newfile Then filename = sf.PfadProgramm & "\neu.dat"
@@ -531,5 +507,59 @@ Public Class ClassDaten
       Catch ex As Exception
       End Try
     End If
+  End Sub
+
+  ''' <summary>
+  ''' All appointments to file number 1, which the caller has open for output: per day the text,
+  ''' the end marker "-1", an empty line and the background colour. The document file and
+  ''' Datei › Termine speichern both use it; termineLaden reads it back.
+  ''' </summary>
+  Sub termineSpeichern()
+    For monat As Integer = 1 To 12
+      For tag As Integer = 1 To 31
+        WriteLine(1, sf.stringSave(ClassKalender.termin(monat, tag)))
+        WriteLine(1, "-1")
+        WriteLine(1, "")
+        ' A fully transparent colour (alpha 0) is saved as "", so on loading that day keeps
+        ' whatever colour it already had.
+        If (ClassKalender.terminFarbeHintergrund(monat, tag).A) > 0 Then
+          WriteLine(1, ClassKalender.terminFarbeHintergrund(monat, tag).ToArgb.ToString)
+        Else
+          WriteLine(1, "")
+        End If
+      Next tag
+    Next monat
+  End Sub
+
+  ''' <summary>
+  ''' Reads what termineSpeichern wrote from file number 1, which the caller has open for input.
+  ''' </summary>
+  Sub termineLaden()
+    Dim Version As String = ""
+    For monat As Integer = 1 To 12
+      For tag As Integer = 1 To 31
+        Input(1, Version)
+        ClassKalender.termin(monat, tag) = sf.stringSave(Version)
+        Input(1, Version)
+        Version = sf.stringSave(Version)
+        ' A day's text may span several lines; every line up to the "-1" marker is appended
+        ' to the same appointment, matching the single terminator that speichern writes
+        ' after each day.
+        Do Until (Version = "-1")
+          ClassKalender.termin(monat, tag) = ClassKalender.termin(monat, tag) & vbNewLine & Version
+          Input(1, Version) 'Liest die EndeZeichen
+          Version = sf.stringSave(Version)
+        Loop
+        ' This stored marker is treated as an empty appointment.
+        If ClassKalender.termin(monat, tag) = "#ERROR 448#" Then ClassKalender.termin(monat, tag) = ""
+
+        ' The first read skips the empty line written after "-1"; the second holds the
+        ' background colour as an ARGB integer, or "" to leave the colour unchanged.
+        Input(1, Version)
+        Input(1, Version)
+
+        If Version <> "" Then ClassKalender.terminFarbeHintergrund(monat, tag) = Color.FromArgb(CInt(Version))
+      Next tag
+    Next monat
   End Sub
 End Class

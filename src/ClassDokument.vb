@@ -360,6 +360,10 @@ Public Class ClassDokument
         For i = 1 To ClassKalender.count
             kalender(i).save()
         Next i
+        ' The month pictures are shared by all calendars.
+        For i = 1 To 12
+            WriteLine(1, sf.stringSave(ClassKalender.pictureMonat(i)))
+        Next i
         rtf(0).save()
     End Sub
 
@@ -441,6 +445,9 @@ Public Class ClassDokument
             kalender(i).load()
         Next i
         ClassKalender.count = n
+        For i = 1 To 12
+            Input(1, ClassKalender.pictureMonat(i))
+        Next i
 
         ' The RTF record holds only the count; its items carry no data.
         rtf(0).load()

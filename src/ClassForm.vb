@@ -784,8 +784,8 @@ Public Class ClassForm
                     ' pattern number or file name clears it through the property setters.
                     If füllungBildmuster = 0 And IO.File.Exists(füllungBildmusterFile) Then
                         If IsNothing(image) Then
-                            image = Image.FromFile(füllungBildmusterFile)
-                            image = sf.bildVerkleinernAufStandardgröße(Image.FromFile(füllungBildmusterFile), prg.recBildStandardgröße)
+                            image = Image.FromFile(sf.datei(füllungBildmusterFile))
+                            image = sf.bildVerkleinernAufStandardgröße(Image.FromFile(sf.datei(füllungBildmusterFile)), prg.recBildStandardgröße)
                         End If
                     Else
                         If IsNothing(image) Then
@@ -803,7 +803,7 @@ Public Class ClassForm
                             Loop
                             text = "\SF_Muster" & text & ".jpg"
                             If IO.File.Exists(prg.pfadMuster & text) Then
-                                image = Image.FromFile(prg.pfadMuster & text)
+                                image = Image.FromFile(sf.datei(prg.pfadMuster & text))
                             End If
                         End If
                     End If
@@ -965,10 +965,10 @@ Public Class ClassForm
                     Try
                         If schattenBildmuster = 0 And IO.File.Exists(schattenBildmusterFile) Then
                             If prg.drucken = True Then
-                                imageSchatten = Image.FromFile(schattenBildmusterFile)
+                                imageSchatten = Image.FromFile(sf.datei(schattenBildmusterFile))
                             Else
                                 If IsNothing(imageSchatten) Then
-                                    imageSchatten = sf.bildVerkleinernAufStandardgröße(Image.FromFile(schattenBildmusterFile), prg.recBildStandardgröße)
+                                    imageSchatten = sf.bildVerkleinernAufStandardgröße(Image.FromFile(sf.datei(schattenBildmusterFile)), prg.recBildStandardgröße)
                                 End If
                             End If
                         Else
@@ -982,7 +982,7 @@ Public Class ClassForm
                                 Loop
                                 text = "\SF_Muster" & text & ".jpg"
                                 If IO.File.Exists(prg.pfadMuster & text) Then
-                                    imageSchatten = Image.FromFile(prg.pfadMuster & text)
+                                    imageSchatten = Image.FromFile(sf.datei(prg.pfadMuster & text))
                                 End If
                             End If
                         End If
@@ -1191,10 +1191,10 @@ Public Class ClassForm
                                         image.Dispose()
                                         image = Nothing
                                     End If
-                                    image = Image.FromFile(füllungBildmusterFile)
+                                    image = Image.FromFile(sf.datei(füllungBildmusterFile))
                                 Else
                                     If IsNothing(image) Then
-                                        image = sf.bildVerkleinernAufStandardgröße(Image.FromFile(füllungBildmusterFile), prg.recBildStandardgröße)
+                                        image = sf.bildVerkleinernAufStandardgröße(Image.FromFile(sf.datei(füllungBildmusterFile)), prg.recBildStandardgröße)
                                     End If
                                 End If
                                 If IsNothing(image) And stretch = True And imageCenter = True Then
@@ -1211,7 +1211,7 @@ Public Class ClassForm
                                     Loop
                                     text = "\SF_Muster" & text & ".jpg"
                                     If IO.File.Exists(prg.pfadMuster & text) Then
-                                        image = Image.FromFile(prg.pfadMuster & text)
+                                        image = Image.FromFile(sf.datei(prg.pfadMuster & text))
                                     End If
                                     If Not IsNothing(image) And stretch = True And imageCenter = True Then
                                         image = sf.bildZentriertAnpassen(CType(image, Bitmap), rec_Container)
@@ -1325,10 +1325,10 @@ Public Class ClassForm
                     Try
                         If rahmenBildmuster = 0 And IO.File.Exists(rahmenBildmusterFile) Then
                             If prg.drucken = True Then
-                                imagerahmen = Image.FromFile(rahmenBildmusterFile)
+                                imagerahmen = Image.FromFile(sf.datei(rahmenBildmusterFile))
                             Else
                                 If IsNothing(imagerahmen) Then
-                                    imagerahmen = sf.bildVerkleinernAufStandardgröße(Image.FromFile(rahmenBildmusterFile), prg.recBildStandardgröße)
+                                    imagerahmen = sf.bildVerkleinernAufStandardgröße(Image.FromFile(sf.datei(rahmenBildmusterFile)), prg.recBildStandardgröße)
 
                                 End If
                             End If
@@ -1340,7 +1340,7 @@ Public Class ClassForm
                                     text = "0" & text
                                 Loop
                                 text = "\SF_Muster" & text & ".jpg"
-                                If IO.File.Exists(prg.pfadMuster & text) Then imagerahmen = Image.FromFile(prg.pfadMuster & text)
+                                If IO.File.Exists(prg.pfadMuster & text) Then imagerahmen = Image.FromFile(sf.datei(prg.pfadMuster & text))
                             End If
                         End If
                     Catch ex As Exception

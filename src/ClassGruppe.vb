@@ -136,6 +136,16 @@ Public Class ClassGruppe
         End Set
     End Property
 
+    ''' <summary>
+    ''' Lets ClassSeite.reihenfolge hand a page's frame list to the methods below. The array is
+    ''' shared, not copied, so their changes land in the page.
+    ''' </summary>
+    Friend WriteOnly Property liste() As Integer()
+        Set(ByVal value As Integer())
+            feld1 = value
+        End Set
+    End Property
+
     Shared Property index() As Integer
         Get
             Return i21

@@ -1507,7 +1507,7 @@ Public Class ClassKalender
         ' --- Element an der Position p_index löschen
         Dim index As Integer = getIndex(p_id)
         With kalender(index)
-            .image.Dispose()
+            If .image IsNot Nothing Then .image.Dispose()
             .image = Nothing
             rahmen(0).deleteUnterrahmen(.IdRahmenDatumMontag)
             rahmen(0).deleteUnterrahmen(.IdRahmenDatumSamstag)
@@ -2533,10 +2533,11 @@ Public Class ClassKalender
                     ' --- Verwendung des Memory Bitmap
                     Me.image = New Bitmap(rect1.Width * anzeige.x_mm * anzeige.Zoom, rect1.Height * anzeige.y_mm * anzeige.Zoom, Imaging.PixelFormat.Format32bppArgb)
                     gr = Graphics.FromImage(Me.image)
-                    ' With millimetre units and PageScale = zoom, all layout values below stay in
-                    ' frame millimetres no matter what the zoom is.
+                    ' With millimetre units and a scale of zoom, all layout values below stay in
+                    ' frame millimetres no matter what the zoom is. The scale is a world transform,
+                    ' because libgdiplus (Mono) ignores PageScale.
                     gr.PageUnit = GraphicsUnit.Millimeter
-                    gr.PageScale = anzeige.Zoom
+                    gr.ScaleTransform(anzeige.Zoom, anzeige.Zoom)
                 Else
                     gr = p_gr
                     If Me.winkel > 0 Then

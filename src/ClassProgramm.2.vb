@@ -9,9 +9,8 @@ Partial Public Class ClassProgramm
     Public Sub parameterSpeichern()
         Try
 
-            ' With Encoding.Default the file uses the system ANSI code page. The XML prolog names
-            ' that code page, so readers can decode the umlauts in element names such as
-            ' Fensterhöhe and Währung.
+            ' UTF-8 holds the umlauts in element names such as Fensterhöhe and Währung under any
+            ' system code page.
             Dim dateiPfadXml As String
             Dim xmlDirectoryInfo As DirectoryInfo
 
@@ -29,7 +28,7 @@ Partial Public Class ClassProgramm
             End If
 
             ' SpeichernXML-Objekt erstellen
-            xmlWriter = New System.Xml.XmlTextWriter(dateiPfadXml, System.Text.Encoding.Default)
+            xmlWriter = New System.Xml.XmlTextWriter(dateiPfadXml, System.Text.Encoding.UTF8)
 
             ' Den SpeichernXML-Prolog schreiben
             xmlWriter.WriteStartDocument()

@@ -114,6 +114,11 @@ Partial Public Class ClassProgramm
     ''' out False.
     ''' </summary>
     Private feld3(50) As Boolean
+    ''' <summary>
+    ''' ReZeile's fields of lines 1 to 20, and the delivery date, which starts as today.
+    ''' </summary>
+    Private feld4(20, 3) As String
+    Private datum1 As Date = Today
     Public Key As String
     Public KeyWert As Integer
     ''' <summary>
@@ -180,6 +185,36 @@ Partial Public Class ClassProgramm
     Public VersionUpgradeNews As String
 
 #Region "Optionen"
+    ''' <summary>The colour palette createImages draws, in the grid farbauswahlbox_click reads.</summary>
+    Public ReadOnly Property bildFarbwahl As Bitmap
+        Get
+            Return imageFarbwahl
+        End Get
+    End Property
+    ''' <summary>The pattern thumbnails createImages draws, 8 in a row of 14 × 15-px cells.</summary>
+    Public ReadOnly Property bildMusterwahl As Bitmap
+        Get
+            Return imageMusterwahl
+        End Get
+    End Property
+    ''' <summary>
+    ''' The gallery createImages draws for a FrmAuswahl choice ("Hintergrund", "Rahmen", "Design" or
+    ''' "Bild"), one column of 60 × 60-px cells, entry 1 on top.
+    ''' </summary>
+    Public ReadOnly Property bildVorlagen(ByVal auswahl As String) As Bitmap
+        Get
+            Select Case auswahl
+                Case "Hintergrund"
+                    Return imageBackground
+                Case "Rahmen"
+                    Return imageFrame
+                Case "Design"
+                    Return imageDesign
+                Case Else
+                    Return imageClipart
+            End Select
+        End Get
+    End Property
     ''' <summary>
     ''' musterAdd raises this before growing feld1. Setting it directly does not resize the array,
     ''' so the count and the array's upper bound can drift apart.
@@ -792,6 +827,35 @@ Partial Public Class ClassProgramm
             s42 = value
         End Set
     End Property
+    ''' <summary>
+    ''' FrmRechnung's 20 invoice lines (nr 1 to 20) as text: spalte 0 the item, 1 the quantity, 2 the
+    ''' price, 3 the VAT rate in %. Item and price of lines 1 to 8 are ReArtikel1..8 and RePreis1..8,
+    ''' which the side panel shows.
+    ''' </summary>
+    Public Property ReZeile(ByVal nr As Integer, ByVal spalte As Integer) As String
+        Get
+            If nr <= 8 And spalte Mod 2 = 0 Then Return CStr(CallByName(Me, If(spalte = 0, "ReArtikel", "RePreis") & nr, CallType.Get))
+            Return feld4(nr, spalte)
+        End Get
+        Set(ByVal value As String)
+            If nr <= 8 And spalte Mod 2 = 0 Then
+                CallByName(Me, If(spalte = 0, "ReArtikel", "RePreis") & nr, CallType.Let, value)
+            Else
+                feld4(nr, spalte) = value
+            End If
+        End Set
+    End Property
+    ''' <summary>
+    ''' The delivery date of FrmRechnung. The invoice date is the main window's DateTimePickerReDatum.
+    ''' </summary>
+    Public Property ReLieferdatum As Date
+        Get
+            Return datum1
+        End Get
+        Set(ByVal value As Date)
+            datum1 = value
+        End Set
+    End Property
 
     Public Property einfügen() As Boolean
         Get
@@ -1062,7 +1126,7 @@ Partial Public Class ClassProgramm
     Public Sub musterAdd(ByVal file As String)
         countMuster += 1
         ReDim Preserve feld1(countMuster)
-        feld1(countMuster) = Image.FromFile(file)
+        feld1(countMuster) = Image.FromFile(sf.datei(file))
     End Sub
     ''' <summary>
     ''' Same scheme as musterAdd, with countCliparts as the upper bound of feld2.
@@ -1070,7 +1134,7 @@ Partial Public Class ClassProgramm
     Public Sub addClipart(ByVal file As String)
         countCliparts += 1
         ReDim Preserve feld2(countCliparts)
-        feld2(countCliparts) = Image.FromFile(file)
+        feld2(countCliparts) = Image.FromFile(sf.datei(file))
     End Sub
     ''' <summary>
     ''' The array ends up holding the caller's pfad object, not a copy. Changing or disposing pfad
@@ -1285,13 +1349,17 @@ Partial Public Class ClassProgramm
 #Region "Undo"
     ''' <summary>
     ''' Kind of element an undo step holds a copy of. Every step also keeps the frame's position,
-    ''' size and visibility, so Rahmenänderung needs no copy of its own.
+    ''' size, visibility and place on the page, so Rahmenänderung needs no copy of its own.
+    ''' Rahmenlöschung is recorded before a frame is deleted and brings it back; Rahmenneu after a
+    ''' frame is made and takes it away again.
     ''' </summary>
     Public Enum MyUndotyp
         Rahmenänderung
         Schriftänderung
         Kalenderänderung
         Formänderung
+        Rahmenlöschung
+        Rahmenneu
     End Enum
 
     ''' <summary>
@@ -1305,6 +1373,11 @@ Partial Public Class ClassProgramm
         Public sichtbar As Boolean
         ' A copy of the ClassSchrift, ClassKalender or ClassForm content; Nothing for a frame step.
         Public inhalt As Object
+        Public seiteNr, platz As Integer
+        ' The frame did not exist: this step deletes it.
+        Public gelöscht As Boolean
+        ' For Rahmenlöschung: pairs {frame, content} of the frame and a calendar's child frames.
+        Public teile As ArrayList
     End Class
 
     ''' <summary>
@@ -1336,12 +1409,19 @@ Partial Public Class ClassProgramm
         Dim eintrag As New UndoEintrag
         eintrag.typ = typ
         eintrag.id = id
+        If typ = MyUndotyp.Rahmenneu OrElse rahmen(0).getIndex(id) < 0 Then
+            eintrag.typ = MyUndotyp.Rahmenlöschung
+            eintrag.gelöscht = True
+            Return eintrag
+        End If
         With rahmen(rahmen(0).getIndex(id))
             eintrag.x = .x
             eintrag.y = .y
             eintrag.breite = .breite
             eintrag.höhe = .höhe
             eintrag.sichtbar = .sichtbar
+            eintrag.seiteNr = .idSeite
+            If .idSeite > 0 Then eintrag.platz = seite(.idSeite).platz(id)
         End With
         Select Case typ
             Case MyUndotyp.Schriftänderung
@@ -1350,20 +1430,53 @@ Partial Public Class ClassProgramm
                 eintrag.inhalt = kalender(0).copy(kalender(kalender(0).getIndex(id)))
             Case MyUndotyp.Formänderung
                 eintrag.inhalt = formen(0).copy(formen(formen(0).getIndex(id)))
+            Case MyUndotyp.Rahmenlöschung
+                ' The objects themselves: the deletion only drops them from the arrays.
+                eintrag.teile = New ArrayList
+                For cx = 1 To ClassRahmen.count
+                    If rahmen(cx).id = id Or (rahmen(cx).idSeite = -1 And rahmen(cx).idGruppenRahmen = id) Then
+                        Select Case rahmen(cx).typ
+                            Case ClassRahmen.MyRahmentyp.Schrift
+                                eintrag.teile.Add(New Object() {rahmen(cx), schrift(schrift(0).getIndex(rahmen(cx).id))})
+                            Case ClassRahmen.MyRahmentyp.Form
+                                eintrag.teile.Add(New Object() {rahmen(cx), formen(formen(0).getIndex(rahmen(cx).id))})
+                            Case ClassRahmen.MyRahmentyp.Kalender
+                                eintrag.teile.Add(New Object() {rahmen(cx), kalender(kalender(0).getIndex(rahmen(cx).id))})
+                        End Select
+                    End If
+                Next
         End Select
         Return eintrag
     End Function
 
     ''' <summary>
     ''' Moves the last entry of von back into the document and puts the state it replaces onto nach.
-    ''' An entry whose frame no longer exists is dropped.
+    ''' An entry whose frame no longer exists is dropped, unless it holds the deleted frame.
     ''' </summary>
     Private Sub undoSchritt(ByVal von As ArrayList, ByVal nach As ArrayList)
         If von.Count = 0 Then Exit Sub
         Dim eintrag As UndoEintrag = CType(von(von.Count - 1), UndoEintrag)
         von.RemoveAt(von.Count - 1)
-        If rahmen(0).getIndex(eintrag.id) >= 0 Then
+        Dim da As Boolean = rahmen(0).getIndex(eintrag.id) >= 0
+        If da Or eintrag.teile IsNot Nothing Then
             nach.Add(undoSichern(eintrag.typ, eintrag.id))
+        End If
+        If eintrag.gelöscht Then
+            rahmen(0).delete(eintrag.id)
+        ElseIf da Or eintrag.teile IsNot Nothing Then
+            If Not da Then
+                For Each teil As Object() In eintrag.teile
+                    ClassRahmen.count = anhängen(rahmen, CType(teil(0), ClassRahmen))
+                    If TypeOf teil(1) Is ClassSchrift Then ClassSchrift.count = anhängen(schrift, CType(teil(1), ClassSchrift))
+                    If TypeOf teil(1) Is ClassForm Then ClassForm.count = anhängen(formen, CType(teil(1), ClassForm))
+                    If TypeOf teil(1) Is ClassKalender Then ClassKalender.count = anhängen(kalender, CType(teil(1), ClassKalender))
+                Next
+                seite(eintrag.seiteNr).rahmenEinfügen(eintrag.id, eintrag.platz)
+            ElseIf eintrag.platz > 0 AndAlso seite(eintrag.seiteNr).platz(eintrag.id) <> eintrag.platz Then
+                ' Back to its place in the drawing order.
+                seite(eintrag.seiteNr).rahmenEntfernen(eintrag.id)
+                seite(eintrag.seiteNr).rahmenEinfügen(eintrag.id, eintrag.platz)
+            End If
             With rahmen(rahmen(0).getIndex(eintrag.id))
                 .x = eintrag.x
                 .y = eintrag.y
@@ -1384,6 +1497,15 @@ Partial Public Class ClassProgramm
         undoButtons()
         anzeige.paint()
     End Sub
+
+    ''' <summary>
+    ''' Appends an element to one of the module arrays and returns its slot, the new count.
+    ''' </summary>
+    Private Function anhängen(Of T)(ByRef feld() As T, ByVal wert As T) As Integer
+        ReDim Preserve feld(feld.Length)
+        feld(feld.Length - 1) = wert
+        Return feld.Length - 1
+    End Function
 
     Private Sub undoButtons()
         formmain.ToolStripButtonUndo.Enabled = listUndo.Count > 0

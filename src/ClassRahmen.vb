@@ -39,6 +39,7 @@ Public Class ClassRahmen
     Private bool5 As Boolean = True 'proportional
     Private bool6 As Boolean 'selektiert
     Private bool7 As Boolean 'effekteSichtbar
+    Private bool8 As Boolean 'verankert
 
     ''' <summary>
     ''' Highest used index in rahmen, shared by all instances. The array always has count + 1
@@ -192,6 +193,20 @@ Public Class ClassRahmen
         End Get
         Set(ByVal value As Boolean)
             bool5 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' "Verankert" on the position page: the frame is not moved by the position commands, the
+    ''' position boxes or the mouse. Saved as the first placeholder flag, so the file format keeps its
+    ''' length.
+    ''' </summary>
+    Property verankert As Boolean
+        Get
+            Return bool8
+        End Get
+        Set(ByVal value As Boolean)
+            bool8 = value
         End Set
     End Property
 
@@ -374,6 +389,27 @@ Public Class ClassRahmen
     End Sub
 
     ''' <summary>
+    ''' Deletes a page frame with its content and takes it off its page. A frame that is not
+    ''' löschbar stays. A calendar's child frames go first (ClassKalender.delete), then the calendar
+    ''' frame itself, looked up again because the slots have shifted.
+    ''' </summary>
+    Sub delete(ByVal p_id As Integer)
+        Dim pos As Integer = getIndex(p_id)
+        If pos < 1 OrElse Not rahmen(pos).löschbar Then Exit Sub
+        If rahmen(pos).idSeite > 0 Then seite(rahmen(pos).idSeite).rahmenEntfernen(p_id)
+        If rahmen(pos).typ = MyRahmentyp.Kalender Then kalender(0).delete(p_id)
+        deleteUnterrahmen(p_id)
+    End Sub
+
+    ''' <summary>
+    ''' A new frame with the same settings, for the clipboard and Verdoppeln. All fields are values,
+    ''' so a member-wise copy is complete.
+    ''' </summary>
+    Function copy() As ClassRahmen
+        Return CType(MemberwiseClone(), ClassRahmen)
+    End Function
+
+    ''' <summary>
     ''' Resets to one blank frame at slot 0 with count and index 0.
     ''' </summary>
     Sub clear()
@@ -431,6 +467,10 @@ Public Class ClassRahmen
             wertAnzeigen(.NumericUpDownRahmenBreite, breite)
             wertAnzeigen(.NumericUpDownRahmenHöhe, höhe)
             .CheckBoxProportional.Checked = proportional
+            .CheckBoxVerschiebbar.Checked = verankert
+            ' The angle of the content, which the position page also shows.
+            If typ = MyRahmentyp.Schrift Then .NumericUpDownWinkelSchrift.Value = Math.Max(schrift(schrift(0).getIndex(id)).winkel, 0)
+            If typ = MyRahmentyp.Form Then .NumericUpDownWinkelSchrift.Value = Math.Max(formen(formen(0).getIndex(id)).winkel, 0)
             .CheckBoxLöschbar.Checked = löschbar
             .CheckBoxEffekte.Checked = effekteSichtbar
             .TrackBarTransparenz.Value = transparenz
@@ -440,10 +480,15 @@ Public Class ClassRahmen
 
         Select Case typ
             Case MyRahmentyp.Schrift
+                formmain.formatAnzeigen(schrift(schrift(0).getIndex(id)))
                 tab.TabPageStatusÄndern(ClassTabPage.MyTabpage.Schrift)
             Case MyRahmentyp.Form
+                formmain.formatAnzeigen(formen(formen(0).getIndex(id)))
                 tab.TabPageStatusÄndern(ClassTabPage.MyTabpage.Form)
             Case MyRahmentyp.Kalender
+                formKalender.anzeigen(kalender(kalender(0).getIndex(id)))
+                formKalenderSchrift.anzeigen(kalender(kalender(0).getIndex(id)))
+                formKalenderRahmen.anzeigen(kalender(kalender(0).getIndex(id)))
                 tab.TabPageStatusÄndern(ClassTabPage.MyTabpage.Kalender)
         End Select
         prg.optionenSetzen = False
@@ -489,14 +534,16 @@ Public Class ClassRahmen
         WriteLine(1, clipPath)
         WriteLine(1, verformungStärke)
         ' Placeholder fields: 10 strings, 10 numbers, 10 flags and 3 colours. load reads and
-        ' discards them, so both lists must keep the same number and type of entries.
+        ' discards them, so both lists must keep the same number and type of entries. The first
+        ' flag holds verankert.
         For cx = 1 To 10
             WriteLine(1, "")
         Next
         For cx = 1 To 10
             WriteLine(1, leer)
         Next
-        For cx = 1 To 10
+        WriteLine(1, verankert)
+        For cx = 2 To 10
             WriteLine(1, False)
         Next
         For cx = 1 To 3
@@ -537,14 +584,15 @@ Public Class ClassRahmen
         Input(1, clipProzente)
         Input(1, clipPath)
         Input(1, verformungStärke)
-        ' Placeholder values are read into scratch variables and dropped.
+        ' Placeholder values are read into scratch variables and dropped, except verankert.
         For cx = 1 To 10
             Input(1, a5)
         Next
         For cx = 1 To 10
             Input(1, a4)
         Next
-        For cx = 1 To 10
+        Input(1, verankert)
+        For cx = 2 To 10
             Input(1, a)
         Next
         For cx = 1 To 3

@@ -236,6 +236,14 @@ Public Class ClassSFTool
     End Sub
 
     ''' <summary>
+    ''' The file a path built with "\" names. GDI+ loads (Image.FromFile, New Bitmap) do not follow
+    ''' MONO_IOMAP, so the program's "\" paths go through here before such a load.
+    ''' </summary>
+    Function datei(ByVal pfad As String) As String
+        Return pfad.Replace("\", IO.Path.DirectorySeparatorChar)
+    End Function
+
+    ''' <summary>
     ''' Modal message box with title titel. Ok shows an OK box and returns "ok"; FrageAbbruch asks
     ''' Yes/No/Cancel and returns "ja", "nein" or "abbruch".
     ''' </summary>

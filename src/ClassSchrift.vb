@@ -1463,9 +1463,9 @@ Public Class ClassSchrift
                                 ' passed through sf.bildVerkleinern together with the frame
                                 ' rectangle.
                                 If prg.drucken Then
-                                    Me.imageSchatten = Image.FromFile(schattenBildmusterFile)
+                                    Me.imageSchatten = Image.FromFile(sf.datei(schattenBildmusterFile))
                                 Else
-                                    Me.imageSchatten = sf.bildVerkleinern(Drawing.Bitmap.FromFile(schattenBildmusterFile), r)
+                                    Me.imageSchatten = sf.bildVerkleinern(Drawing.Bitmap.FromFile(sf.datei(schattenBildmusterFile)), r)
                                 End If
                             Else
                                 If IsNothing(Me.imageSchatten) Then
@@ -1485,9 +1485,9 @@ Public Class ClassSchrift
                                     av_str = "\SF_Muster" + av_str + ".jpg"
                                     If IO.File.Exists(prg.pfadMuster + av_str) Then
                                         If prg.drucken Then
-                                            Me.imageSchatten = Image.FromFile(prg.pfadMuster + av_str)
+                                            Me.imageSchatten = Image.FromFile(sf.datei(prg.pfadMuster + av_str))
                                         Else
-                                            Me.imageSchatten = sf.bildVerkleinern(Drawing.Bitmap.FromFile(prg.pfadMuster + av_str), r)
+                                            Me.imageSchatten = sf.bildVerkleinern(Drawing.Bitmap.FromFile(sf.datei(prg.pfadMuster + av_str)), r)
                                         End If
                                     End If
                                 End If
@@ -1695,9 +1695,9 @@ Public Class ClassSchrift
                             ' imageDisponse clear it.
                             If füllungBildmuster = 0 And IO.File.Exists(füllungBildmusterFile) And IsNothing(Me.image) Then
                                 If prg.drucken Then
-                                    Me.image = Image.FromFile(füllungBildmusterFile)
+                                    Me.image = Image.FromFile(sf.datei(füllungBildmusterFile))
                                 Else
-                                    Me.image = sf.bildVerkleinern(Drawing.Bitmap.FromFile(füllungBildmusterFile), r)
+                                    Me.image = sf.bildVerkleinern(Drawing.Bitmap.FromFile(sf.datei(füllungBildmusterFile)), r)
                                 End If
                             Else
                                 If IsNothing(Me.image) Then
@@ -1715,9 +1715,9 @@ Public Class ClassSchrift
                                     av_str1 = "\SF_Muster" + av_str1 + ".jpg"
                                     If IO.File.Exists(prg.pfadMuster + av_str1) Then
                                         If prg.drucken Then
-                                            Me.image = Image.FromFile(prg.pfadMuster + av_str1)
+                                            Me.image = Image.FromFile(sf.datei(prg.pfadMuster + av_str1))
                                         Else
-                                            Me.image = sf.bildVerkleinern(Drawing.Bitmap.FromFile(prg.pfadMuster + av_str1), r)
+                                            Me.image = sf.bildVerkleinern(Drawing.Bitmap.FromFile(sf.datei(prg.pfadMuster + av_str1)), r)
                                         End If
                                     End If
                                 End If
@@ -1809,9 +1809,9 @@ Public Class ClassSchrift
                     Try
                         If rahmenBildmuster = 0 And IO.File.Exists(rahmenBildmusterFile) And IsNothing(Me.imagerahmen) Then
                             If prg.drucken Then
-                                Me.imagerahmen = Image.FromFile(rahmenBildmusterFile)
+                                Me.imagerahmen = Image.FromFile(sf.datei(rahmenBildmusterFile))
                             Else
-                                Me.imagerahmen = sf.bildVerkleinern(Drawing.Bitmap.FromFile(rahmenBildmusterFile), r)
+                                Me.imagerahmen = sf.bildVerkleinern(Drawing.Bitmap.FromFile(sf.datei(rahmenBildmusterFile)), r)
                             End If
                         Else
 
@@ -1828,9 +1828,9 @@ Public Class ClassSchrift
                                 av_str2 = "\SF_Muster" + av_str2 + ".jpg"
                                 If IO.File.Exists(prg.pfadMuster + av_str2) Then
                                     If prg.drucken Then
-                                        Me.imagerahmen = Image.FromFile(prg.pfadMuster + av_str2)
+                                        Me.imagerahmen = Image.FromFile(sf.datei(prg.pfadMuster + av_str2))
                                     Else
-                                        Me.imagerahmen = sf.bildVerkleinern(Drawing.Bitmap.FromFile(prg.pfadMuster + av_str2), r)
+                                        Me.imagerahmen = sf.bildVerkleinern(Drawing.Bitmap.FromFile(sf.datei(prg.pfadMuster + av_str2)), r)
                                     End If
                                 End If
                             End If

@@ -172,10 +172,49 @@ Public Class ClassSeite
 
         id1 = rahmen(0).add(p_typ, id, 0)
 
+        rahmenEinfügen(id1, rahmenAnzahl + 1)
+        Return id1
+    End Function
+
+    ''' <summary>
+    ''' Puts an existing frame id into the list at position p_platz (1 to rahmenAnzahl + 1); the
+    ''' frames from there on move one place to the front.
+    ''' </summary>
+    Sub rahmenEinfügen(ByVal p_id As Integer, ByVal p_platz As Integer)
         i2 += 1
         ReDim Preserve feld1(rahmenAnzahl)
-        feld1(rahmenAnzahl) = id1
-        Return id1
+        For cx = rahmenAnzahl To p_platz + 1 Step -1
+            feld1(cx) = feld1(cx - 1)
+        Next
+        feld1(p_platz) = p_id
+    End Sub
+
+    ''' <summary>
+    ''' Takes the id off the list; the frames in front of it move one place back. An id the page
+    ''' does not hold is left alone.
+    ''' </summary>
+    Sub rahmenEntfernen(ByVal p_id As Integer)
+        If platz(p_id) = 0 Then Exit Sub
+        reihenfolge().rahmenDeleteListe(p_id)
+        i2 -= 1
+        ReDim Preserve feld1(rahmenAnzahl)
+    End Sub
+
+    ''' <summary>
+    ''' Position of the id in the drawing order, 0 when the page does not hold it.
+    ''' </summary>
+    Function platz(ByVal p_id As Integer) As Integer
+        Return Math.Max(Array.IndexOf(feld1, p_id, 1), 0)
+    End Function
+
+    ''' <summary>
+    ''' The frame list as a ClassGruppe that shares feld1, so its rahmenBringToFront, ToBack,
+    ''' Forward, Backward and rahmenDeleteListe work on this page.
+    ''' </summary>
+    Function reihenfolge() As ClassGruppe
+        reihenfolge = New ClassGruppe
+        reihenfolge.liste = feld1
+        reihenfolge.rahmenAnzahl = rahmenAnzahl
     End Function
 
     ''' <summary>

@@ -645,6 +645,24 @@ Public Class ClassTabPage
     End Sub
 
 
+    ''' <summary>
+    ''' Shows the margins of the current page in the margin boxes. They are divided by 2.54 when
+    ''' inches are chosen, so a margin of 2.54 appears as 1. NumericUpDown.Value throws if a result
+    ''' lies outside the box's Minimum and Maximum.
+    ''' </summary>
+    Sub randAnzeigen()
+        Dim teiler As Single = If(prg.inch, 2.54!, 1)
+        Dim setzen As Boolean = prg.optionenSetzen
+        prg.optionenSetzen = True
+        With formmain
+            .NumericUpDownRandLinks.Value = seite(ClassSeite.index).randlinks / teiler
+            .NumericUpDownRandOben.Value = seite(ClassSeite.index).randoben / teiler
+            .NumericUpDownRandRechts.Value = seite(ClassSeite.index).randrechts / teiler
+            .NumericUpDownRandUnten.Value = seite(ClassSeite.index).randunten / teiler
+        End With
+        prg.optionenSetzen = setzen
+    End Sub
+
     'Methode zum öffnen eines neuen (leeren) Dokuments
     Sub optionenLinks()
 
@@ -654,24 +672,10 @@ Public Class ClassTabPage
             ' again right after.
             prg.optionenSetzen = True
 
-            If (prg.inch = True) Then
-                ' Margins are divided by 2.54 when inches are chosen, so a margin of 2.54 appears
-                ' as 1. Grid values are shown unconverted in both branches. NumericUpDown.Value
-                ' throws if a result lies outside the box's Minimum and Maximum.
-                .NumericUpDownRandLinks.Value = seite(ClassSeite.index).randlinks / 2.54
-                .NumericUpDownRandOben.Value = seite(ClassSeite.index).randoben / 2.54
-                .NumericUpDownRandRechts.Value = seite(ClassSeite.index).randrechts / 2.54
-                .NumericUpDownRandUnten.Value = seite(ClassSeite.index).randunten / 2.54
-                .NumericUpDownGridWidht.Value = prg.rasterLinieX
-                .NumericUpDownGridHeight.Value = prg.rasterLinieY
-            Else
-                .NumericUpDownRandLinks.Value = seite(ClassSeite.index).randlinks
-                .NumericUpDownRandOben.Value = seite(ClassSeite.index).randoben
-                .NumericUpDownRandRechts.Value = seite(ClassSeite.index).randrechts
-                .NumericUpDownRandUnten.Value = seite(ClassSeite.index).randunten
-                .NumericUpDownGridWidht.Value = prg.rasterLinieX
-                .NumericUpDownGridHeight.Value = prg.rasterLinieY
-            End If
+            randAnzeigen()
+            ' Grid values are shown unconverted also in inch mode.
+            .NumericUpDownGridWidht.Value = prg.rasterLinieX
+            .NumericUpDownGridHeight.Value = prg.rasterLinieY
 
 
             ' A new document starts with an empty undo and redo history, and the buttons are

@@ -24,6 +24,7 @@ Partial Class FormUpdate
     Private Sub InitializeComponent()
         Me.LabelVersion = New System.Windows.Forms.Label()
         Me.LabelNews = New System.Windows.Forms.Label()
+        Me.ButtonHerunterladen = New System.Windows.Forms.Button()
         Me.ButtonSchließen = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -42,6 +43,15 @@ Partial Class FormUpdate
         Me.LabelNews.Size = New System.Drawing.Size(330, 100)
         Me.LabelNews.TabIndex = 1
         '
+        'ButtonHerunterladen
+        '
+        Me.ButtonHerunterladen.Location = New System.Drawing.Point(15, 175)
+        Me.ButtonHerunterladen.Name = "ButtonHerunterladen"
+        Me.ButtonHerunterladen.Size = New System.Drawing.Size(120, 27)
+        Me.ButtonHerunterladen.TabIndex = 3
+        Me.ButtonHerunterladen.Text = "Herunterladen"
+        Me.ButtonHerunterladen.UseVisualStyleBackColor = True
+        '
         'ButtonSchließen
         '
         Me.ButtonSchließen.DialogResult = System.Windows.Forms.DialogResult.Cancel
@@ -59,6 +69,7 @@ Partial Class FormUpdate
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.ButtonSchließen
         Me.ClientSize = New System.Drawing.Size(360, 217)
+        Me.Controls.Add(Me.ButtonHerunterladen)
         Me.Controls.Add(Me.ButtonSchließen)
         Me.Controls.Add(Me.LabelNews)
         Me.Controls.Add(Me.LabelVersion)
@@ -74,5 +85,6 @@ Partial Class FormUpdate
     End Sub
     Friend WithEvents LabelVersion As System.Windows.Forms.Label
     Friend WithEvents LabelNews As System.Windows.Forms.Label
+    Friend WithEvents ButtonHerunterladen As System.Windows.Forms.Button
     Friend WithEvents ButtonSchließen As System.Windows.Forms.Button
 End Class

@@ -53,6 +53,92 @@ Partial Public Class FrmDruck
     End Sub
 
     ''' <summary>
+    ''' Prepares the sheet's Graphics for every print handler: prg.drucken is set before any face is
+    ''' painted and cleared again by blattAbschluss; then millimetre units from the paper corner and,
+    ''' except in the preview, the printer's physical offset and the calibration of GroupBox3.
+    ''' </summary>
+    Private Function blattEinrichten(ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Graphics
+        Dim g As Graphics = e.Graphics
+
+        prg.drucken = True
+        'Qualität auf hoch einstellen
+        g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
+
+        ' From here on, every number passed to the transforms and to DrawLine is in millimetres.
+        ' 210 and 297 are the sheet width and height, and the L variants use 216 in place of 210
+        ' and 279 in place of 297.
+        g.PageUnit = GraphicsUnit.Millimeter
+
+        ' Starting from the identity makes every offset below count from the sheet's top left
+        ' corner.
+        g.ResetTransform()
+
+
+        'Koordinatenursprung 
+        Dim DC As IntPtr
+        Dim leftMargin As Integer
+        Dim topMargin As Integer
+
+        'ändert den ursprung in die ECHTEN Druckkoordinaten
+        'CAPTY_PHYSICALOFFSETX  112
+        'CAPTY_PHYSICALOFFSETY  113
+        If Not prg.vorschau Then
+            Try
+                ' The printer's origin lies at the corner of its printable area. Shifting back by
+                ' the physical offset puts (0, 0) at the paper corner. GetDeviceCaps returns
+                ' device pixels, and dividing by dpi / 25.4 converts them to mm: 100 px at 600 dpi
+                ' is 4.23 mm.
+                DC = e.Graphics.GetHdc()
+                leftMargin = GetDeviceCaps(DC, 112)
+                topMargin = GetDeviceCaps(DC, 113)
+                ' The Graphics object cannot draw while its device handle is held, so the handle
+                ' is released before the translation.
+                e.Graphics.ReleaseHdc(DC)
+                'Move Coordinate origin to align grid to (0,0) of printable area
+                e.Graphics.TranslateTransform( _
+                     -leftMargin / (e.Graphics.DpiX / 25.4), _
+                     -topMargin / (e.Graphics.DpiY / 25.4))
+
+            Catch ex As Exception
+                ' If this fails, the sheet is still printed, just without the offset correction.
+                ' A handle still held (no gdi32, as under Mono) is given back, else the Graphics
+                ' stays busy.
+                If DC <> IntPtr.Zero Then e.Graphics.ReleaseHdc(DC)
+                sf.fehlerLog("getdc - " & ex.Message)
+            End Try
+
+
+            ' A factor of 1 means unchanged. Transforms added later are applied to points first,
+            ' so the calibration shift below is itself scaled: a 2 mm X shift at factor 1.02 moves
+            ' the content 2.04 mm. The physical-offset shift above is not scaled.
+            If prg.DruckProzentX <> 1 Or prg.DruckProzentY <> 1 Then
+                g.ScaleTransform(prg.DruckProzentX, prg.DruckProzentY)
+            End If
+            If prg.DruckKalibrierungX <> 0 Or prg.DruckKalibrierungY <> 0 Then
+                g.TranslateTransform(prg.DruckKalibrierungX, prg.DruckKalibrierungY)
+            End If
+
+
+        End If
+        Return g
+    End Function
+
+    ''' <summary>
+    ''' Ends a sheet: back to the paper corner, the shareware notice on every printed sheet while the
+    ''' program is not a full version, and prg.drucken cleared.
+    ''' </summary>
+    Private Sub blattAbschluss(ByVal g As Graphics)
+        g.ResetTransform()
+        ' The notice line sits 10 mm from the left and 6 mm above the bottom edge, given in points
+        ' (72 to the inch), the unit in which libgdiplus also places printed text right.
+        g.PageUnit = GraphicsUnit.Point
+        If Not sf.vollversion Then
+            g.DrawString("Sharewareversion - " & sf.ProgrammName, New Font("Arial", 6), Brushes.Gray, 10 / 25.4! * 72, 291 / 25.4! * 72)
+        End If
+        prg.drucken = False
+    End Sub
+
+    ''' <summary>
     ''' Draws one sheet per call. The pass (durchlauf), the copies left (nochzudrucken) and the
     ''' poster piece (posterStück2) are kept outside this method, so each call carries on from where
     ''' the previous sheet stopped. Every coordinate below is in millimetres.
@@ -69,8 +155,6 @@ Partial Public Class FrmDruck
         Dim zeichenflaecheX As Double
         Dim zeichenflaecheY As Double
 
-        ' prg.drucken is set before any face is painted and cleared at the end of this handler.
-        prg.drucken = True
 
         ' jetzt umrechnen in mm
         seitenHeigth = (Me.PrintDocumentKarte.DefaultPageSettings.Bounds.Height) * 0.254 ' in mm
@@ -114,62 +198,7 @@ Partial Public Class FrmDruck
         ' Graphics, not by changing the page orientation.
         Me.PrintDocumentKarte.DefaultPageSettings.Landscape = False
 
-        'Qualität auf hoch einstellen
-        g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
-
-        ' From here on, every number passed to the transforms and to DrawLine is in millimetres.
-        ' 210 and 297 are the sheet width and height, and the L variants use 216 in place of 210
-        ' and 279 in place of 297.
-        g.PageUnit = GraphicsUnit.Millimeter
-
-        ' Starting from the identity makes every offset below count from the sheet's top left
-        ' corner.
-        g.ResetTransform()
-
-
-        'Koordinatenursprung 
-        Dim DC As IntPtr
-        Dim leftMargin As Integer
-        Dim topMargin As Integer
-
-        'ändert den ursprung in die ECHTEN Druckkoordinaten
-        'CAPTY_PHYSICALOFFSETX  112
-        'CAPTY_PHYSICALOFFSETY  113
-        If Not prg.vorschau Then
-            Try
-                ' The printer's origin lies at the corner of its printable area. Shifting back by
-                ' the physical offset puts (0, 0) at the paper corner. GetDeviceCaps returns
-                ' device pixels, and dividing by dpi / 25.4 converts them to mm: 100 px at 600 dpi
-                ' is 4.23 mm.
-                DC = e.Graphics.GetHdc()
-                leftMargin = GetDeviceCaps(DC, 112)
-                topMargin = GetDeviceCaps(DC, 113)
-                ' The Graphics object cannot draw while its device handle is held, so the handle
-                ' is released before the translation.
-                e.Graphics.ReleaseHdc(DC)
-                'Move Coordinate origin to align grid to (0,0) of printable area
-                e.Graphics.TranslateTransform( _
-                     -leftMargin / (e.Graphics.DpiX / 25.4), _
-                     -topMargin / (e.Graphics.DpiY / 25.4))
-
-            Catch ex As Exception
-                ' If this fails, the sheet is still printed, just without the offset correction.
-                sf.fehlerLog("getdc - " & ex.Message)
-            End Try
-
-
-            ' A factor of 1 means unchanged. Transforms added later are applied to points first,
-            ' so the calibration shift below is itself scaled: a 2 mm X shift at factor 1.02 moves
-            ' the content 2.04 mm. The physical-offset shift above is not scaled.
-            If prg.DruckProzentX <> 1 Or prg.DruckProzentY <> 1 Then
-                g.ScaleTransform(prg.DruckProzentX, prg.DruckProzentY)
-            End If
-            If prg.DruckKalibrierungX <> 0 Or prg.DruckKalibrierungY <> 0 Then
-                g.TranslateTransform(prg.DruckKalibrierungX, prg.DruckKalibrierungY)
-            End If
-
-
-        End If
+        blattEinrichten(e)
 
 
         ' hier die Dokumentengröße einarbeiten
@@ -1242,8 +1271,343 @@ Partial Public Class FrmDruck
             Next
         End If
 
-        g.ResetTransform()
-        prg.drucken = False
+        blattAbschluss(g)
+    End Sub
+
+    ''' <summary>
+    ''' Page of dokument(1) that the page-wise documents (Kalender, Hülle, Rechnung, Ordner) print
+    ''' next.
+    ''' </summary>
+    Private druckSeite As Integer
+    ''' <summary>
+    ''' Card slot, counted from 0 row by row, where the next card sheet starts: the Startfeld on the
+    ''' first sheet, 0 on every later one.
+    ''' </summary>
+    Private startFeld As Integer
+
+    ''' <summary>
+    ''' Fills the printer list (the stored printer, else the default one), the fields from prg and
+    ''' the page range from dokument(1), and shows the groups that belong to the product. The
+    ''' address data range is offered when the address table holds records.
+    ''' </summary>
+    Private Sub FrmDruck_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim drucker As String
+        Dim spalte As DataColumn
+        Dim karten As Boolean = sf.ProgrammName = "SF-Visitenkarte" Or sf.ProgrammName = "SF-Etikett"
+        Dim kalenderDruck As Boolean = sf.ProgrammName = "SF-Kalender"
+
+        For Each drucker In Printing.PrinterSettings.InstalledPrinters
+            ComboBoxDruckerwahl.Items.Add(drucker)
+        Next
+        If ComboBoxDruckerwahl.Items.Contains(prg.DruckerName) Then
+            ComboBoxDruckerwahl.SelectedItem = prg.DruckerName
+        ElseIf ComboBoxDruckerwahl.Items.Contains(PrintDocumentKarte.PrinterSettings.PrinterName) Then
+            ComboBoxDruckerwahl.SelectedItem = PrintDocumentKarte.PrinterSettings.PrinterName
+        End If
+
+        NumericUpDownX.Value = prg.DruckProzentX * 100
+        NumericUpDownY.Value = prg.DruckProzentY * 100
+        NumericUpDownPosx.Value = prg.DruckKalibrierungX
+        NumericUpDownPosy.Value = prg.DruckKalibrierungY
+        CheckBoxKnickmarken.Checked = prg.knickmarken
+        CheckBoxSchnittmarkten.Checked = prg.schnittmarken
+        CheckBoxTab.Checked = prg.tabDrucken
+        TextBoxTab.Text = prg.tabText
+        NumericUpDownTab.Value = prg.tabPosition
+        PictureBoxTab.BackColor = prg.tabColor
+        RadioButtonSide.Checked = prg.druckSeitenweise
+        RadioButtonCard.Checked = Not prg.druckSeitenweise
+
+        NumericUpDownKalenderVon.Maximum = dokument(1).seiteAnzahl
+        NumericUpDownKalenderBis.Maximum = dokument(1).seiteAnzahl
+        NumericUpDownKalenderBis.Value = dokument(1).seiteAnzahl
+
+        GroupBoxSide.Visible = sf.ProgrammName = "SF-Karte"
+        GroupBoxLines.Visible = sf.ProgrammName = "SF-Karte" Or karten
+        GroupBoxSideCard.Visible = karten
+        LabelFirstCard.Visible = karten
+        NumericUpDownFirstCard.Visible = karten
+        LabelKalenderSeite.Visible = kalenderDruck
+        LabelKalenderSeiteBis.Visible = kalenderDruck
+        NumericUpDownKalenderVon.Visible = kalenderDruck
+        NumericUpDownKalenderBis.Visible = kalenderDruck
+        GroupBoxTab.Visible = sf.ProgrammName = "SF-Ordnerbeschriftung"
+
+        If prg.dataset.Tables(0).Rows.Count > 0 Then
+            GroupBoxDatabase.Enabled = True
+            DataViewDatabase.Table = prg.dataset.Tables(0)
+            For Each spalte In prg.dataset.Tables(0).Columns
+                ComboBoxSort.Items.Add(spalte.ColumnName)
+                ComboBoxFilter.Items.Add(spalte.ColumnName)
+            Next
+            ComboBoxFilter.SelectedIndex = 0
+            NumericUpDownDataFrom.Maximum = prg.dataset.Tables(0).Rows.Count
+            NumericUpDownDataTo.Maximum = prg.dataset.Tables(0).Rows.Count
+            NumericUpDownDataTo.Value = prg.dataset.Tables(0).Rows.Count
+        End If
+        Me.CancelButton = FrmDrucken
+    End Sub
+
+    ''' <summary>
+    ''' Opened through Datei › Vorschau (prg.vorschau set), the window shows the preview at once.
+    ''' </summary>
+    Private Sub FrmDruck_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        If prg.vorschau Then drucken(True)
+    End Sub
+
+    Private Sub ButtonDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDrucken.Click
+        drucken(False)
+        Close()
+    End Sub
+
+    Private Sub ButtonDruckvorschau_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDruckvorschau.Click
+        drucken(True)
+    End Sub
+
+    Private Sub FrmDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrmDrucken.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the test sheet on the chosen printer with the calibration as it stands in GroupBox3.
+    ''' </summary>
+    Private Sub ButtonJustierdruck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonJustierdruck.Click
+        einstellungenÜbernehmen(PrintDocumentJustification)
+        prg.vorschau = False
+        PrintDocumentJustification.Print()
+    End Sub
+
+    ''' <summary>
+    ''' Stores the window's choices in prg (printer, calibration, marks) and gives doc the printer.
+    ''' </summary>
+    Private Sub einstellungenÜbernehmen(ByVal doc As Printing.PrintDocument)
+        prg.DruckerName = ComboBoxDruckerwahl.Text
+        prg.DruckProzentX = NumericUpDownX.Value / 100
+        prg.DruckProzentY = NumericUpDownY.Value / 100
+        prg.DruckKalibrierungX = NumericUpDownPosx.Value
+        prg.DruckKalibrierungY = NumericUpDownPosy.Value
+        prg.knickmarken = CheckBoxKnickmarken.Checked
+        prg.schnittmarken = CheckBoxSchnittmarkten.Checked
+        If prg.DruckerName <> "" Then doc.PrinterSettings.PrinterName = prg.DruckerName
+    End Sub
+
+    ''' <summary>
+    ''' Prints, or with vorschau shows in PrintPreviewDialog1, the document of the product. The
+    ''' counters start over: the front pass, the copies of NumericUpDownAnzahl, the first page and
+    ''' card, the first serial number and the first record of the range. When the front pass of a
+    ''' card leaves a back pass (nochzudrucken refilled), the sheets go back into the printer and
+    ''' the backs follow as a second job.
+    ''' </summary>
+    Private Sub drucken(ByVal vorschau As Boolean)
+        Dim doc As Printing.PrintDocument = PrintDocumentKarte
+        Dim rows As DataRowCollection = prg.dataset.Tables(0).Rows
+
+        Select Case sf.ProgrammName
+            Case "SF-Visitenkarte", "SF-Etikett"
+                doc = PrintDocumentVisitenkarte
+            Case "SF-Kalender"
+                doc = PrintDocumentKalender
+            Case "SF-CDHülle"
+                doc = PrintDocumentHülle
+            Case "SF-Rechnung", "SF-Briefkopf"
+                doc = PrintDocumentRechnung
+            Case "SF-Ordnerbeschriftung"
+                doc = PrintDocumentOrdner
+        End Select
+        einstellungenÜbernehmen(doc)
+
+        durchlauf = 1
+        gesamtDruckAnzahl = NumericUpDownAnzahl.Value
+        nochzudrucken = gesamtDruckAnzahl
+        posterStück2 = False
+        druckSeite = NumericUpDownKalenderVon.Value
+        startFeld = NumericUpDownFirstCard.Value - 1
+        prg.seriennummer = NumericUpDownSerielnumber.Value
+        If RadioButtonDataAll.Checked Then prg.dataIndex = 0
+        If RadioButtonDataFromTo.Checked Then prg.dataIndex = NumericUpDownDataFrom.Value - 1
+        If RadioButtonDataFilter.Checked And ComboBoxFilter.Text <> "" Then
+            DataViewDatabase.RowFilter = "Convert([" & ComboBoxFilter.Text & "], 'System.String') LIKE '*" & TextBoxFilterString.Text.Replace("'", "''") & "*'"
+            If DataViewDatabase.Count > 0 Then prg.dataIndex = rows.IndexOf(DataViewDatabase(0).Row)
+        End If
+
+        prg.vorschau = vorschau
+        If vorschau Then
+            PrintPreviewDialog1.Document = doc
+            PrintPreviewDialog1.ShowDialog(Me)
+        Else
+            doc.Print()
+            If durchlauf = 1 And nochzudrucken > 0 Then
+                sf.MSG("Drucken", "Bitte legen Sie die bedruckten Blätter für die Rückseiten wieder in den Drucker.", ClassSFTool.MyMessageBox.Ok)
+                durchlauf = 2
+                doc.Print()
+            End If
+        End If
+        prg.vorschau = False
+    End Sub
+
+    ''' <summary>
+    ''' A sheet of cards or labels: seite(1) in every slot of the grid of dokument(1) (KarteRandlins
+    ''' and KarteRandoben to the first card, card size plus KarteAbstandX/Y to the next), row by
+    ''' row, one record and serial number per card. Einzeldruck (RadioButtonCard) counts the copies
+    ''' in cards and starts the first sheet at the Startfeld, Seitendruck counts them in sheets.
+    ''' </summary>
+    Private Sub PrintDocumentVisitenkarte_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentVisitenkarte.PrintPage
+        Dim g As Graphics = blattEinrichten(e)
+        Dim ps As New Pen(Color.Black, 0.1)
+        Dim zustand As Drawing2D.GraphicsState
+        Dim feld As Integer
+
+        ps.DashStyle = Drawing2D.DashStyle.DashDot
+        With dokument(1)
+            For feld = startFeld To .KarteAnzahlX * .KarteAnzahlY - 1
+                zustand = g.Save()
+                g.TranslateTransform(.KarteRandlins + (feld Mod .KarteAnzahlX) * (.breite + .KarteAbstandX), _
+                                     .KarteRandoben + (feld \ .KarteAnzahlX) * (.höhe + .KarteAbstandY))
+                seite(1).paint(g)
+                If prg.schnittmarken Then g.DrawRectangle(ps, 0, 0, .breite, .höhe)
+                g.Restore(zustand)
+                If RadioButtonCard.Checked Then nochzudrucken = nochzudrucken - 1
+                If nochzudrucken = 0 Then Exit For
+                setDataIndex()
+            Next
+        End With
+        If RadioButtonSide.Checked Then nochzudrucken = nochzudrucken - 1
+        startFeld = 0
+        e.HasMorePages = nochzudrucken > 0
+        blattAbschluss(g)
+    End Sub
+
+    ''' <summary>
+    ''' The page-wise products: pages NumericUpDownKalenderVon to Bis of dokument(1), each at its
+    ''' own size from the sheet's top left corner, one per sheet; a page wider than the sheet is
+    ''' turned 90° as the quer layouts are. The CD cover puts the next page below the previous one
+    ''' while it fits on the sheet. Folder labels get the register tab when it is switched on.
+    ''' Every copy prints the whole range with the next record.
+    ''' </summary>
+    Private Sub PrintDocumentSeiten_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentKalender.PrintPage, PrintDocumentHülle.PrintPage, PrintDocumentRechnung.PrintPage, PrintDocumentOrdner.PrintPage
+        Dim g As Graphics = blattEinrichten(e)
+        Dim zustand As Drawing2D.GraphicsState
+        Dim y As Single
+
+        Do
+            zustand = g.Save()
+            If seite(druckSeite).breite > 210 Then
+                g.TranslateTransform(210, 0)
+                g.RotateTransform(90)
+                y = 297
+            Else
+                g.TranslateTransform(0, y)
+                y = y + seite(druckSeite).höhe
+            End If
+            seite(druckSeite).paint(g)
+            If sender Is PrintDocumentOrdner And prg.tabDrucken Then tabZeichnen(g, seite(druckSeite))
+            g.Restore(zustand)
+            druckSeite = druckSeite + 1
+            If druckSeite > NumericUpDownKalenderBis.Value Then
+                druckSeite = NumericUpDownKalenderVon.Value
+                nochzudrucken = nochzudrucken - 1
+                If nochzudrucken = 0 Then Exit Do
+                setDataIndex()
+            End If
+        Loop While sender Is PrintDocumentHülle AndAlso y + seite(druckSeite).höhe <= 297
+        e.HasMorePages = nochzudrucken > 0
+        blattAbschluss(g)
+    End Sub
+
+    ''' <summary>
+    ''' The register tab of a folder label: a box in prg.tabColor at the page's right edge, in the
+    ''' tenth of the page height that prg.tabPosition (1 to 10) names, with prg.tabText in it.
+    ''' </summary>
+    Private Sub tabZeichnen(ByVal g As Graphics, ByVal s As ClassSeite)
+        Dim feld As New RectangleF(s.breite - 10, (prg.tabPosition - 1) * s.höhe / 10, 10, s.höhe / 10)
+
+        g.FillRectangle(New SolidBrush(prg.tabColor), feld)
+        g.DrawString(prg.tabText, New Font("Arial", 8), Brushes.Black, feld)
+    End Sub
+
+    ''' <summary>
+    ''' The calibration sheet: a ruler along the top and the left edge (a tick every 10 mm, a long
+    ''' one every 50 mm) and crosses 10 mm from the left and top edges and at 200 and 280 mm,
+    ''' printed with the calibration of GroupBox3. The user measures them and corrects the shift
+    ''' (Pos X/Y, mm) and the scale (Breite/Höhe, %).
+    ''' </summary>
+    Private Sub PrintDocumentJustification_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentJustification.PrintPage
+        Dim g As Graphics = blattEinrichten(e)
+        Dim p As New Pen(Color.Black, 0.2)
+        Dim i As Integer
+
+        For i = 10 To 200 Step 10
+            g.DrawLine(p, i, 0, i, If(i Mod 50 = 0, 6, 3))
+        Next
+        For i = 10 To 280 Step 10
+            g.DrawLine(p, 0, i, If(i Mod 50 = 0, 6, 3), i)
+        Next
+        For Each punkt As Point In New Point() {New Point(10, 10), New Point(200, 10), New Point(10, 280), New Point(200, 280)}
+            g.DrawLine(p, punkt.X - 5, punkt.Y, punkt.X + 5, punkt.Y)
+            g.DrawLine(p, punkt.X, punkt.Y - 5, punkt.X, punkt.Y + 5)
+        Next
+        g.DrawString("Die Kreuze liegen 10 mm vom linken und oberen Blattrand und 190 mm bzw. 270 mm auseinander." & vbCrLf & _
+                     "Abweichungen der Lage unter ""Ausdruck nach links / rechts"" und ""nach oben / unten"" eintragen," & vbCrLf & _
+                     "Abweichungen der Abstände unter Breite und Höhe in Prozent.", New Font("Arial", 8), Brushes.Black, 20, 140)
+        e.HasMorePages = False
+        blattAbschluss(g)
+    End Sub
+
+    Private Sub CheckBoxTab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxTab.CheckedChanged
+        prg.tabDrucken = CheckBoxTab.Checked
+    End Sub
+
+    Private Sub TextBoxTab_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxTab.TextChanged
+        prg.tabText = TextBoxTab.Text
+    End Sub
+
+    Private Sub NumericUpDownTab_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownTab.ValueChanged, NumericUpDownTab.LostFocus
+        prg.tabPosition = NumericUpDownTab.Value
+    End Sub
+
+    ''' <summary>
+    ''' Chooses the tab colour.
+    ''' </summary>
+    Private Sub PictureBoxTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxTab.Click
+        Dim farbe As New ColorDialog
+
+        farbe.Color = prg.tabColor
+        If farbe.ShowDialog(Me) = DialogResult.OK Then
+            prg.tabColor = farbe.Color
+            PictureBoxTab.BackColor = farbe.Color
+        End If
+    End Sub
+
+    Private Sub RadioButtonSide_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonSide.CheckedChanged
+        prg.druckSeitenweise = RadioButtonSide.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The from and to fields of the record range keep from ≤ to.
+    ''' </summary>
+    Private Sub NumericUpDownDataFrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownDataFrom.ValueChanged, NumericUpDownDataFrom.LostFocus
+        If NumericUpDownDataTo.Value < NumericUpDownDataFrom.Value Then NumericUpDownDataTo.Value = NumericUpDownDataFrom.Value
+    End Sub
+
+    Private Sub NumericUpDownDataTo_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownDataTo.ValueChanged, NumericUpDownDataTo.LostFocus
+        If NumericUpDownDataFrom.Value > NumericUpDownDataTo.Value Then NumericUpDownDataFrom.Value = NumericUpDownDataTo.Value
+    End Sub
+
+    Private Sub RadioButtonDataFromTo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonDataFromTo.CheckedChanged
+        NumericUpDownDataFrom.Enabled = RadioButtonDataFromTo.Checked
+        NumericUpDownDataTo.Enabled = RadioButtonDataFromTo.Checked
+    End Sub
+
+    Private Sub RadioButtonDataFilter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonDataFilter.CheckedChanged
+        ComboBoxFilter.Enabled = RadioButtonDataFilter.Checked
+        TextBoxFilterString.Enabled = RadioButtonDataFilter.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The filtered records print in the order of this column.
+    ''' </summary>
+    Private Sub ComboBoxSort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxSort.SelectedIndexChanged
+        DataViewDatabase.Sort = "[" & ComboBoxSort.Text & "]"
     End Sub
 
 End Class

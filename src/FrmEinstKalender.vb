@@ -274,6 +274,50 @@ Public Class FrmEinstKalender
         End If
     End Sub
 
+    ''' <summary>
+    ''' Fills the panel from a calendar, called by ClassRahmen.optionen while prg.optionenSetzen is
+    ''' True, so the handlers above write nothing back.
+    ''' </summary>
+    Public Sub anzeigen(ByVal kal As ClassKalender)
+        RadioButton1.Checked = (kal.typ = ClassKalender.MyKalendertyp.Monat)
+        RadioButton2.Checked = Not RadioButton1.Checked
+        ' The limit RadioButton1's handler sets is skipped while optionenSetzen is True.
+        NumericUpDownKalMonatStart.Maximum = If(RadioButton1.Checked, 12, 54)
+        NumericUpDownKalMonatStart.Value = kal.monat
+        NumericUpDownKalMonatX.Value = kal.AnzahlMonatX
+        NumericUpDownKalMonatY.Value = kal.AnzahlMonatY
+        NumericUpDownKalDateSpalten.Value = kal.spalten
+        CheckBoxDatumObenNachUnten.Checked = kal.obenNachUnten
+        CheckBoxBlankFrames.Checked = kal.alleKalenderRahmen
+        CheckBoxWochentagUnterDatum.Checked = kal.wochentagUnterZahl
+        CheckBoxTerminUnterDatum.Checked = kal.terminUnterWochentag
+        NumericUpDownTermRows.Value = kal.terminZeilen
+        NumericUpDownTextSpace.Value = CDec(kal.Textabstand)
+        CheckBoxPoint.Checked = kal.punktNachZahl
+        CheckBoxMontagStart.Checked = kal.montagStart
+        CheckBoxMonthafterDate.Checked = kal.monatNachDatum
+        NumericUpDownLenWeekday.Value = kal.wochentagTextlänge
+        CheckBoxYearAfterMonth.Checked = kal.jahrNachMonat
+        CheckBoxTermOrHoliday.Checked = kal.terminOderFeiertag
+    End Sub
+
+    ''' <summary>
+    ''' The write-back of the two calendar font and frame panels, as in the handlers above: every
+    ''' selected calendar, or every calendar with prg.alleKalender, gets an undo step and then the
+    ''' change. The child frames' visibility does not mark a calendar, so all are marked.
+    ''' </summary>
+    Friend Shared Sub kalenderÄndern(ByVal ändern As Action(Of ClassKalender))
+        If prg.optionenSetzen Then Exit Sub
+        For i As Int32 = 1 To ClassRahmen.count
+            If (rahmen(i).selektiert = True Or prg.alleKalender = True) And rahmen(i).typ = ClassRahmen.MyRahmentyp.Kalender Then
+                prg.undoAdd(ClassProgramm.MyUndotyp.Kalenderänderung, rahmen(i).id, 0, 0)
+                ändern(kalender(kalender(0).getIndex(rahmen(i).id)))
+            End If
+        Next
+        kalender(0).imageNeuzeichnen()
+        anzeige.paint()
+    End Sub
+
     Private Sub FrmEinstKalender_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The panel takes its background from the shared design settings when it loads, replacing
         ' the designer's Control colour.

@@ -20,8 +20,10 @@ Public Class FrmMailversand
                     Dim Bilder(Anzahl) As String
                     For i As Integer = CInt(NumericUpDownSideFrom.Value) To CInt(NumericUpDownSideTo.Value)
                         ' Files are named by page number, so a later send reuses the same names;
-                        ' the old file is removed before Save writes a new one.
-                        Dim DatBild As String = sf.PfadTemp + "\" + "TmpSF" + CStr(i) + ".jpg"
+                        ' the old file is removed before Save writes a new one. Path.Combine, as
+                        ' Bitmap.Save hands the name to GDI+ unmapped, where "\" is no separator
+                        ' under Mono.
+                        Dim DatBild As String = IO.Path.Combine(sf.PfadTemp, "TmpSF" + CStr(i) + ".jpg")
                         If IO.File.Exists(DatBild) Then
                             IO.File.Delete(DatBild)
                         End If

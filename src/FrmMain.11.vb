@@ -259,9 +259,9 @@ Partial Public Class FrmMain
 
     Private Sub ButtonFeiertage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFeiertage.Click
         ToolStripMenuItemSettings.PerformClick()
-        ' Runs only after the settings item's Click handler has returned. Tab index 1 is selected
-        ' on the default instance of FrmOptionen.
-        FrmOptionen.TabControl1.SelectTab(1)
+        ' Runs only after the settings item's Click handler has returned. Tab index 0, Feiertage, is
+        ' selected on the default instance of FrmOptionen.
+        FrmOptionen.TabControl1.SelectTab(0)
     End Sub
 
     Private Sub ButtonBilder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBilder.Click
@@ -411,7 +411,7 @@ Partial Public Class FrmMain
         prg.redo()
     End Sub
 
-    Private Sub CheckBoxQuerformat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If prg.optionenSetzen = False Then dokument(1).querformat = CheckBoxUseBackside.Checked
+    Private Sub CheckBoxQuerformat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxUseBackside.CheckedChanged
+        If prg.optionenSetzen = False Then dokument(1).benutzeRückseite = CheckBoxUseBackside.Checked
     End Sub
 End Class

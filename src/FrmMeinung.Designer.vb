@@ -60,7 +60,6 @@ Partial Class FrmMeinung
         '
         'ButtonSenden
         '
-        Me.ButtonSenden.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.ButtonSenden.Location = New System.Drawing.Point(308, 223)
         Me.ButtonSenden.Name = "ButtonSenden"
         Me.ButtonSenden.Size = New System.Drawing.Size(69, 27)

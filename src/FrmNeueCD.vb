@@ -168,31 +168,31 @@ Public Class FrmNeueCD
     ''' </summary>
     Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         If RadioButton3.Checked = True Then
-            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.PfadProgramm & "\Daten\VorschauDVD.jpg")
+            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.datei(sf.PfadProgramm & "\Daten\VorschauDVD.jpg"))
         End If
     End Sub
 
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = True Then
-            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.PfadProgramm & "\Daten\VorschauPapier.jpg")
+            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.datei(sf.PfadProgramm & "\Daten\VorschauPapier.jpg"))
         End If
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked = True Then
-            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.PfadProgramm & "\Daten\VorschauCD.jpg")
+            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.datei(sf.PfadProgramm & "\Daten\VorschauCD.jpg"))
         End If
     End Sub
 
     Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
         If RadioButton4.Checked = True Then
-            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.PfadProgramm & "\Daten\VorschauDVD.jpg")
+            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.datei(sf.PfadProgramm & "\Daten\VorschauDVD.jpg"))
         End If
     End Sub
 
     Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
         If RadioButton5.Checked = True Then
-            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.PfadProgramm & "\Daten\VorschauCDSlim.jpg")
+            PictureBoxPreview.Image = System.Drawing.Image.FromFile(sf.datei(sf.PfadProgramm & "\Daten\VorschauCDSlim.jpg"))
         End If
     End Sub
 End Class

@@ -616,6 +616,18 @@ Public Class FrmNeueVisitenkarte
         ElseIf Änderung Then
             ' The change path keeps the pages and frames that exist. It updates only the card size
             ' and sheet layout, then mirrors them into the main window.
+            dokument(1).karteRund = Me.CheckBoxRound.Checked
+            blattÄndern()
+            Me.Close()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Gives the open document the card size and sheet layout held in prg (mm) and shows them in
+    ''' the main window's Karte fields, which apply their values through it as well.
+    ''' </summary>
+    Public Shared Sub blattÄndern()
             With dokument(1)
                 .breite = prg.KarteBreite
                 anzeige.Breite = .breite
@@ -627,7 +639,6 @@ Public Class FrmNeueVisitenkarte
                 .KarteAnzahlY = prg.karteAnzahlY
                 .KarteRandlins = prg.KarteRandLinks
                 .KarteRandoben = prg.KarteRandOben
-                .karteRund = Me.CheckBoxRound.Checked
 
                 ' Each value must fit the Minimum and Maximum of the main window's control, or the
                 ' assignment throws.
@@ -658,9 +669,6 @@ Public Class FrmNeueVisitenkarte
             Next
             anzeige.init()
             anzeige.paint()
-            Me.Close()
-        End If
-
     End Sub
 
     ''' <summary>
@@ -800,7 +808,7 @@ Public Class FrmNeueVisitenkarte
                 Me.PictureBoxPreview.Height = 157
                 Me.PictureBoxPreview.Width = 112
             End If
-            Dim Vorschaubild As New Bitmap(sf.PfadProgramm & "\Daten\VorschauVisitenkarte.jpg")
+            Dim Vorschaubild As New Bitmap(sf.datei(sf.PfadProgramm & "\Daten\VorschauVisitenkarte.jpg"))
             Dim g As Graphics = e.Graphics
             g.Clear(Color.WhiteSmoke)
 

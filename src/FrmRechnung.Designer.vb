@@ -121,6 +121,7 @@ Partial Class FrmRechnung
     Friend WithEvents DateTimePickerDatum As System.Windows.Forms.DateTimePicker
     Friend WithEvents DateTimePickerLieferdatum As System.Windows.Forms.DateTimePicker
     Friend WithEvents TextBoxReNr As System.Windows.Forms.TextBox
+    Friend WithEvents LabelSumme As System.Windows.Forms.Label
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
@@ -137,6 +138,7 @@ Partial Class FrmRechnung
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
+        Me.LabelSumme = New System.Windows.Forms.Label
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.NumericUpDownP20 = New System.Windows.Forms.NumericUpDown
         Me.NumericUpDownS20 = New System.Windows.Forms.NumericUpDown
@@ -1334,11 +1336,19 @@ Partial Class FrmRechnung
         Me.TextBoxReNr.Size = New System.Drawing.Size(144, 20)
         Me.TextBoxReNr.TabIndex = 5
         '
+        'LabelSumme
+        '
+        Me.LabelSumme.Location = New System.Drawing.Point(24, 472)
+        Me.LabelSumme.Name = "LabelSumme"
+        Me.LabelSumme.Size = New System.Drawing.Size(576, 48)
+        Me.LabelSumme.TabIndex = 88
+        '
         'FrmRechnung
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(714, 536)
+        Me.Controls.Add(Me.LabelSumme)
         Me.Controls.Add(Me.TextBoxReNr)
         Me.Controls.Add(Me.DateTimePickerLieferdatum)
         Me.Controls.Add(Me.DateTimePickerDatum)

@@ -313,6 +313,17 @@ Partial Public Class FrmMain
 
         HelpProvider1.HelpNamespace = sf.PfadProgramm + "\hilfe.chm"
 
+        ' The settings forms live borderless inside their tab panels.
+        Dim einstellungen() As Form = {formSchrift, formFormen, formRahmen, formColor, formSchatten, formKalender, formKalenderSchrift, formKalenderRahmen}
+        Dim seiten() As Panel = {PanelTabPage2, PanelTabPage3, PanelTabPage4, PanelTabPage5, PanelTabPage6, PanelTabPage8, PanelTabPage9, PanelTabPage10}
+        For i = 0 To einstellungen.Length - 1
+            einstellungen(i).TopLevel = False
+            einstellungen(i).FormBorderStyle = FormBorderStyle.None
+            seiten(i).Controls.Add(einstellungen(i))
+            einstellungen(i).Show()
+        Next
+        PictureBoxClipping.Height = 43 * prg.countClipPath
+
         'formRahmen
         formRahmen.PictureBoxBildmuster.Width = formRahmen.PanelBildmuster.Width - 4
         Me.Text = sprache.GetString(sf.ProgrammName) & " " & sf.ProgrammVersion
@@ -513,19 +524,7 @@ Partial Public Class FrmMain
                     If sf.FileSelect() <> "" Then
                         daten.speichern(sf.FileSelect)
                     Else
-
-                        formmain.SaveFileDialog1.InitialDirectory = sf.PfadEigeneDateien
-                        formmain.SaveFileDialog1.Filter = sprache.GetString(sf.ProgrammName) + " (*." + sf.ProgrammExtension + " )|*." + sf.ProgrammExtension
-                        formmain.SaveFileDialog1.FilterIndex = 1
-                        formmain.SaveFileDialog1.RestoreDirectory = True
-                        ' FileSelect is empty on this branch, so the dialog opens with no file
-                        ' name.
-                        formmain.SaveFileDialog1.FileName = sf.FileSelect
-                        formmain.SaveFileDialog1.DefaultExt = "*." + sf.ProgrammExtension
-
-                        If formmain.SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                            daten.speichern(formmain.SaveFileDialog1.FileName)
-                        End If
+                        speichernAls()
                     End If
 
                 ElseIf frage = "abbruch" Then

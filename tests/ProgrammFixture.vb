@@ -33,6 +33,9 @@ Public Class ProgrammFixture
         GC.Collect()
         GC.WaitForPendingFinalizers()
         formmain = Nothing
+        ' The shared counters of the last program's document stay in this process; a program
+        ' started on its own begins with none.
+        If dokument(0) IsNot Nothing Then dokument(0).clear()
         programm = New Thread(AddressOf ModInit.main)
         programm.SetApartmentState(ApartmentState.STA)
         programm.IsBackground = True
@@ -56,9 +59,10 @@ Public Class ProgrammFixture
 
     ''' <summary>
     ''' Answers every other open window as a user does: its cancel button (no, close), or where it
-    ''' has none its accept button. Returns how many were open.
+    ''' has none its accept button; with nein a question's "No" first, as a user quits without
+    ''' saving. Returns how many were open.
     ''' </summary>
-    Public Function DialogeSchließen() As Integer
+    Public Function DialogeSchließen(Optional ByVal nein As Boolean = False) As Integer
         Return Auf(Function()
                        Dim offen As New List(Of Form)
                        For Each f As Form In Application.OpenForms
@@ -66,6 +70,7 @@ Public Class ProgrammFixture
                        Next
                        For Each f As Form In offen
                            Dim knopf As IButtonControl = If(f.CancelButton, f.AcceptButton)
+                           If nein Then knopf = If(Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.No OrElse b.Text.Replace("&", "") = "No"), knopf)
                            f.BeginInvoke(Sub()
                                              If knopf IsNot Nothing Then knopf.PerformClick() Else f.Close()
                                          End Sub)
@@ -166,7 +171,7 @@ Public Class ProgrammFixture
         Do While programm.IsAlive AndAlso Now < bis
             Thread.Sleep(200)
             Try
-                DialogeSchließen()
+                DialogeSchließen(nein:=True)
             Catch ex As Exception
             End Try
         Loop

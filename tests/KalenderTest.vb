@@ -1,0 +1,269 @@
+Imports System.IO
+
+''' <summary>
+''' The calendar: year, title, display switches, appointments with their export and import, month
+''' pictures, the three calendar panels, Auf alle Kalender anwenden, the back side and holidays.
+''' </summary>
+<Collection("SF-Kalender")>
+Public Class KalenderTest
+    Private ReadOnly p As ProgrammFixture
+
+    Public Sub New(ByVal fixture As ProgrammFixture)
+        p = fixture
+    End Sub
+
+    ''' <summary>A new document with a calendar filling the page, selected; returns its calendar.</summary>
+    Private Function NeuerKalender() As ClassKalender
+        p.NeuesDokument()
+        Return p.Auf(Function()
+                         formmain.ToolStripMenuItemInsertKalender.PerformClick()
+                         Return kalender(kalender(0).getIndex(rahmen(ClassRahmen.index).id))
+                     End Function)
+    End Function
+
+    ''' <summary>Sets the year box as a user does; a new calendar has set the year to this year.</summary>
+    Private Sub Jahr(ByVal wert As Integer)
+        p.Auf(Sub()
+                  formmain.NumericUpDownJahr.Value = Today.Year
+                  formmain.NumericUpDownJahr.Value = wert
+              End Sub)
+    End Sub
+
+    ''' <summary>The current page as printed, at 5 pixels a millimetre on white.</summary>
+    Private Function Seitenbild() As Bitmap
+        Return p.Auf(Function()
+                         Dim bild As New Bitmap(CInt(seite(ClassSeite.index).breite * 5), CInt(seite(ClassSeite.index).höhe * 5))
+                         bild.SetResolution(127, 127)
+                         Using g = Graphics.FromImage(bild)
+                             g.Clear(Color.White)
+                             g.PageUnit = GraphicsUnit.Millimeter
+                             seite(ClassSeite.index).paint(g)
+                         End Using
+                         Return bild
+                     End Function)
+    End Function
+
+    Private Shared Function Gleich(ByVal a As Bitmap, ByVal b As Bitmap) As Boolean
+        For y As Integer = 0 To a.Height - 1 Step 3
+            For x As Integer = 0 To a.Width - 1 Step 3
+                If a.GetPixel(x, y) <> b.GetPixel(x, y) Then Return False
+            Next
+        Next
+        Return True
+    End Function
+
+    <Fact>
+    Public Sub Jahr2027BeginntAmFreitagMitNeujahr()
+        NeuerKalender()
+        p.Auf(Sub() formmain.CheckBoxHolidays.Checked = True)
+        Jahr(2027)
+        Assert.Equal(2027, ClassKalender.jahr)
+        ' Weekday 6 counts from Sunday; the calendar keeps its first two letters.
+        Assert.StartsWith(ClassKalender.wochentag(1, 1), p.Auf(Function() sprache.GetString("Wochentag6")))
+        Assert.Equal(p.Auf(Function() sprache.GetString("FeiertagNeujahr")), ClassKalender.feiertag(1, 1))
+        Jahr(Today.Year)
+    End Sub
+
+    <Fact>
+    Public Sub TitelErscheintImKalender()
+        Dim kal = NeuerKalender()
+        p.Auf(Sub()
+                  formmain.TextBoxTitle.Text = "Familienkalender"
+              End Sub)
+        Seitenbild()
+        Assert.Equal("Familienkalender", p.Auf(Function() schrift(schrift(0).getIndex(kal.IdSchriftTitel)).text))
+    End Sub
+
+    <Fact>
+    Public Sub FeiertageAusschaltenLeertDieFeiertage()
+        NeuerKalender()
+        p.Auf(Sub()
+                  formmain.CheckBoxHolidays.Checked = True
+                  formmain.CheckBoxHolidays.Checked = False
+                  formmain.CheckBoxKalenderMond.Checked = True
+              End Sub)
+        Assert.False(ClassKalender.feiertageAn)
+        Assert.True(ClassKalender.mondanzeige)
+        Seitenbild()
+        Assert.Equal("", ClassKalender.feiertag(1, 1))
+        p.Auf(Sub()
+                  formmain.CheckBoxHolidays.Checked = True
+                  formmain.CheckBoxKalenderMond.Checked = False
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TerminAm3MärzErscheintUndÜberstehtExportUndImport()
+        Dim kal = NeuerKalender()
+        p.Auf(Sub()
+                  formmain.CheckBoxKalenderTermine.Checked = True
+                  formKalender.NumericUpDownKalMonatStart.Value = 3
+              End Sub)
+        Dim ohne = Seitenbild()
+        p.Dialog(Of FrmTermine)(Sub() formmain.ButtonTermine.PerformClick(),
+                                Sub(f)
+                                    f.NumericUpDownMonat.Value = 3
+                                    f.NumericUpDownTag.Value = 3
+                                    f.TextBoxTermin.Text = "Zahnarzt"
+                                    f.ButtonKeineFarbe.PerformClick()
+                                    f.ButtonOk.PerformClick()
+                                End Sub)
+        Assert.Equal("Zahnarzt", ClassKalender.termin(3, 3))
+        Assert.Equal(Color.Transparent, ClassKalender.terminFarbeHintergrund(3, 3))
+        Dim mit = Seitenbild()
+        Assert.Equal("Zahnarzt", p.Auf(Function() schrift(schrift(0).getIndex(kal.IdSchriftTermin)).text))
+        Assert.False(Gleich(ohne, mit))
+
+        ' A new file, so the save dialog asks nothing more.
+        Dim datei = Path.Combine(Path.GetTempPath(), "KalenderTest-Termine.txt")
+        File.Delete(datei)
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemExportTerms.PerformClick(), datei)
+        p.Auf(Sub() ClassKalender.termin(3, 3) = "")
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemImportTerms.PerformClick(), datei)
+        Assert.Equal("Zahnarzt", ClassKalender.termin(3, 3))
+        p.Auf(Sub() ClassKalender.termin(3, 3) = "")
+    End Sub
+
+    <Fact>
+    Public Sub MonatsbildErscheintInSeinemMonat()
+        Dim kal = NeuerKalender()
+        Dim datei = Path.Combine(Path.GetTempPath(), "KalenderTest-März.png")
+        Using bild As New Bitmap(40, 20)
+            Using g = Graphics.FromImage(bild)
+                g.Clear(Color.Red)
+            End Using
+            bild.Save(datei, Imaging.ImageFormat.Png)
+        End Using
+        ' The picture area is switched on in the Kalenderrahmen panel.
+        p.Auf(Sub()
+                  formKalenderRahmen.CheckBoxBild.Checked = True
+                  formKalender.NumericUpDownKalMonatStart.Value = 3
+              End Sub)
+        Assert.True(p.Auf(Function() formmain.ButtonBilder.Visible))
+        ' The picture dialog opens a file dialog, so it is answered step by step.
+        p.Auf(Sub() formmain.BeginInvoke(Sub() formmain.ButtonBilder.PerformClick()))
+        Dim f As FrmBilder = Nothing
+        For i As Integer = 1 To 100
+            Threading.Thread.Sleep(100)
+            f = p.Auf(Function() Application.OpenForms.OfType(Of FrmBilder)().FirstOrDefault(Function(x) x.Visible))
+            If f IsNot Nothing Then Exit For
+        Next
+        p.Auf(Sub() f.ListBoxMonate.SelectedIndex = 2)
+        p.DateiDialog(Sub() f.ButtonBild.PerformClick(), datei)
+        Assert.NotNull(p.Auf(Function() f.PictureBoxVorschau.Image))
+        p.Auf(Sub() f.ButtonOk.PerformClick())
+        Assert.Equal(datei, ClassKalender.pictureMonat(3))
+        ' Painting the page puts March's picture into the calendar's picture part.
+        Seitenbild()
+        Dim teil = p.Auf(Function() formen(formen(0).getIndex(kal.IdRahmenBild)))
+        Assert.Equal(datei, teil.füllungBildmusterFile)
+        Assert.Equal(Color.Red.ToArgb(), p.Auf(Function() CType(teil.image, Bitmap).GetPixel(1, 1).ToArgb()))
+        ' In April the area stays empty.
+        p.Auf(Sub() formKalender.NumericUpDownKalMonatStart.Value = 4)
+        Seitenbild()
+        Assert.True(String.IsNullOrEmpty(teil.füllungBildmusterFile))
+        p.Auf(Sub() ClassKalender.pictureMonat(3) = Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub MonatsbildWirdMitDemDokumentGespeichert()
+        NeuerKalender()
+        Dim datei = Path.Combine(Path.GetTempPath(), "KalenderTest." & sf.ProgrammExtension)
+        p.Auf(Sub()
+                  ClassKalender.pictureMonat(5) = "mai.jpg"
+                  daten.speichern(datei)
+                  ClassKalender.pictureMonat(5) = ""
+                  daten.laden(datei)
+              End Sub)
+        Assert.Equal("mai.jpg", ClassKalender.pictureMonat(5))
+        p.Auf(Sub() ClassKalender.pictureMonat(5) = Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub SpaltenImKalenderpanelÄndernDasLayout()
+        Dim kal = NeuerKalender()
+        Assert.Equal(1, p.Auf(Function() formKalender.NumericUpDownKalDateSpalten.Value))
+        Dim vorher = Seitenbild()
+        p.Auf(Sub() formKalender.NumericUpDownKalDateSpalten.Value = 7)
+        Assert.Equal(7, kal.spalten)
+        Assert.False(Gleich(vorher, Seitenbild()))
+    End Sub
+
+    <Fact>
+    Public Sub SchriftUndRahmenpanelZeigenUndSetzenDenKalender()
+        Dim kal = NeuerKalender()
+        p.Auf(Sub()
+                  formKalenderSchrift.ComboBoxTeil.SelectedIndex = 1
+                  formKalenderRahmen.ComboBoxWert.SelectedIndex = 3
+              End Sub)
+        Assert.Equal(100, p.Auf(Function() formKalenderSchrift.NumericUpDownGröße.Value))
+        Assert.Equal(9, p.Auf(Function() formKalenderRahmen.NumericUpDownProzent.Value))
+        p.Auf(Sub()
+                  formKalenderSchrift.NumericUpDownGröße.Value = 80
+                  formKalenderSchrift.CheckBoxSichtbar.Checked = False
+                  formKalenderRahmen.NumericUpDownProzent.Value = 15
+              End Sub)
+        Assert.Equal(80, kal.prozentSchriftMonat)
+        Assert.False(p.Auf(Function() rahmen(rahmen(0).getIndex(kal.IdSchriftMonat)).sichtbar))
+        Assert.Equal(15, kal.prozentRahmenMonat)
+    End Sub
+
+    <Fact>
+    Public Sub AufAlleKalenderAnwendenErreichtZweiKalender()
+        Dim erster = NeuerKalender()
+        Dim zweiter = p.Auf(Function()
+                                formmain.ToolStripMenuItemInsertKalender.PerformClick()
+                                Return kalender(kalender(0).getIndex(rahmen(ClassRahmen.index).id))
+                            End Function)
+        p.Auf(Sub()
+                  If prg.alleKalender Then formmain.ToolStripMenuItemChangeAllCalendar.PerformClick()
+              End Sub)
+        Assert.False(p.Auf(Function() formmain.ToolStripMenuItemChangeAllCalendar.Checked))
+        p.Auf(Sub() formKalender.NumericUpDownKalMonatX.Value = 2)
+        Assert.Equal(1, erster.AnzahlMonatX)
+        Assert.Equal(2, zweiter.AnzahlMonatX)
+        p.Auf(Sub()
+                  formmain.ToolStripMenuItemChangeAllCalendar.PerformClick()
+                  formKalender.NumericUpDownKalMonatX.Value = 3
+              End Sub)
+        Assert.True(prg.alleKalender)
+        Assert.Equal(3, erster.AnzahlMonatX)
+        Assert.Equal(3, zweiter.AnzahlMonatX)
+    End Sub
+
+    <Fact>
+    Public Sub RückseiteVerwendenSetztDasDokument()
+        p.NeuesDokument()
+        p.Auf(Sub() formmain.CheckBoxUseBackside.Checked = True)
+        Assert.True(p.Auf(Function() dokument(1).benutzeRückseite))
+        Assert.False(p.Auf(Function() dokument(1).querformat))
+    End Sub
+
+    <Fact>
+    Public Sub FeiertageÖffnetDieFeiertageUndSetztBayern()
+        NeuerKalender()
+        p.Dialog(Of FrmOptionen)(Sub() formmain.ButtonFeiertage.PerformClick(),
+                                 Sub(f)
+                                     Assert.Same(f.TabPageHolidays, f.TabControl1.SelectedTab)
+                                     f.ComboBoxLand.SelectedIndex = 2
+                                     Assert.True(f.CheckBoxFronleichnam.Checked)
+                                     f.ButtonOk.PerformClick()
+                                 End Sub)
+        Assert.True(ClassKalender.feiertagFronleichnam)
+        p.Auf(Sub() formmain.CheckBoxHolidays.Checked = True)
+        Jahr(2027)
+        ' Easter 2027 is 28 March: Good Friday 26 March, Ascension 6 May, Corpus Christi 27 May.
+        Assert.Equal(New Date(2027, 3, 28), ClassKalender.GetEasterDate(2027))
+        Assert.Equal(p.Auf(Function() sprache.GetString("FeiertagKarfreitag")), ClassKalender.feiertag(3, 26))
+        Assert.Equal(p.Auf(Function() sprache.GetString("FeiertagChristiHimmelfahrt")), ClassKalender.feiertag(5, 6))
+        Assert.Equal(p.Auf(Function() sprache.GetString("FeiertagFronleichnam")), ClassKalender.feiertag(5, 27))
+        ' Berlin has no Corpus Christi.
+        p.Dialog(Of FrmOptionen)(Sub() formmain.ButtonFeiertage.PerformClick(),
+                                 Sub(f)
+                                     f.ComboBoxLand.SelectedIndex = 3
+                                     f.ButtonOk.PerformClick()
+                                 End Sub)
+        Assert.False(ClassKalender.feiertagFronleichnam)
+        Jahr(Today.Year)
+    End Sub
+End Class

@@ -1,0 +1,154 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' The sheet layout of business cards, entered in the main window's Karte fields.
+''' </summary>
+<Collection("SF-Visitenkarte")>
+Public Class KarteTest
+    Private ReadOnly p As ProgrammFixture
+
+    Public Sub New(ByVal fixture As VisitenkarteFixture)
+        p = fixture
+    End Sub
+
+    <Fact>
+    Public Sub KartenbreiteGiltFürJedeKarteDesBogens()
+        p.NeuesDokument(2)
+        Dim hintergrund, text As Integer
+        p.Auf(Sub()
+                  hintergrund = seite(1).addRahmen(ClassRahmen.MyRahmentyp.Form)
+                  rahmen(rahmen(0).getIndex(hintergrund)).key = "Hintergrund"
+                  text = seite(1).addRahmen(ClassRahmen.MyRahmentyp.Schrift)
+                  rahmen(rahmen(0).getIndex(text)).breite = 30
+                  tab.selectButtonLinks(3)
+                  ' Typed in, then the field is left.
+                  formmain.NumericUpDownKarteBreite.Value = 90
+                  GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(formmain.NumericUpDownKarteBreite, {EventArgs.Empty})
+              End Sub)
+        p.Auf(Sub()
+                  Assert.Equal(90.0!, dokument(1).breite)
+                  Assert.Equal(New Single() {90, 90}, {seite(1).breite, seite(2).breite})
+                  Assert.Equal(90.0!, anzeige.Breite)
+                  ' The sheet lays its cards out at this width; the background follows the card,
+                  ' other frames keep their size.
+                  Assert.Equal(90.0!, rahmen(rahmen(0).getIndex(hintergrund)).breite)
+                  Assert.Equal(30.0!, rahmen(rahmen(0).getIndex(text)).breite)
+              End Sub)
+    End Sub
+End Class
+
+''' <summary>
+''' The invoice: the side panel and the invoice details of FrmRechnung, saved with the document.
+''' </summary>
+<Collection("SF-Rechnung")>
+Public Class RechnungTest
+    Private ReadOnly p As ProgrammFixture
+
+    Public Sub New(ByVal fixture As RechnungFixture)
+        p = fixture
+    End Sub
+
+    ''' <summary>An invoice without lines, as in a new document of the side panel.</summary>
+    Private Sub ZeilenLeeren()
+        p.Auf(Sub()
+                  For i As Integer = 1 To 20
+                      For j As Integer = 0 To 3
+                          prg.ReZeile(i, j) = ""
+                      Next
+                  Next
+                  formmain.rechnungZeigen()
+                  tab.selectButtonLinks(5)
+              End Sub)
+    End Sub
+
+    Private Function Summen() As Decimal()
+        Dim ergebnis As Decimal() = Nothing
+        p.Dialog(Of FrmRechnung)(Sub() formmain.ButtonRechnung.PerformClick(),
+                                 Sub(f)
+                                     ergebnis = f.summen()
+                                     f.Close()
+                                 End Sub)
+        Return ergebnis
+    End Function
+
+    <Fact>
+    Public Sub RechnungBleibtMitDemDokumentGespeichert()
+        Dim datei As String = Path.Combine(Path.GetTempPath(), "rechnung" & Guid.NewGuid().ToString("N") & ".rec")
+        p.NeuesDokument()
+        ZeilenLeeren()
+        p.Auf(Sub()
+                  formmain.NumericUpDownReMwst.Value = 19
+                  formmain.CheckBoxNettopreise.Checked = True
+              End Sub)
+        p.Dialog(Of FrmRechnung)(Sub() formmain.ButtonRechnung.PerformClick(),
+                                 Sub(f)
+                                     f.TextBoxReNr.Text = "7"
+                                     f.TextBoxFirma.Text = "Muster GmbH"
+                                     f.DateTimePickerLieferdatum.Value = #3/2/2026#
+                                     f.TextBoxA1.Text = "Beratung"
+                                     f.NumericUpDownM1.Value = 2
+                                     f.NumericUpDownP1.Value = 10
+                                     f.TextBoxA12.Text = "Material"
+                                     f.NumericUpDownP12.Value = 30
+                                     f.ButtonOk.PerformClick()
+                                 End Sub)
+        Try
+            p.Auf(Sub() daten.speichern(datei))
+            ' Another invoice, then the saved one again.
+            p.Auf(Sub()
+                      formmain.TextBoxReNr.Text = "8"
+                      prg.ReZeile(12, 0) = ""
+                      prg.ReZeile(1, 1) = "5"
+                      prg.ReLieferdatum = Today
+                      daten.laden(datei)
+                  End Sub)
+        Finally
+            File.Delete(datei)
+        End Try
+        p.Dialog(Of FrmRechnung)(Sub() formmain.ButtonRechnung.PerformClick(),
+                                 Sub(f)
+                                     Assert.Equal("7", f.TextBoxReNr.Text)
+                                     Assert.Equal("Muster GmbH", f.TextBoxFirma.Text)
+                                     Assert.Equal(#3/2/2026#, f.DateTimePickerLieferdatum.Value.Date)
+                                     Assert.Equal({"Beratung", "Material"}, {f.TextBoxA1.Text, f.TextBoxA12.Text})
+                                     Assert.Equal({2D, 10D, 19D, 1D, 30D, 19D}, {f.NumericUpDownM1.Value, f.NumericUpDownP1.Value, f.NumericUpDownS1.Value,
+                                                                                   f.NumericUpDownM12.Value, f.NumericUpDownP12.Value, f.NumericUpDownS12.Value})
+                                     ' Net prices: 2 × 10 + 30 = 50, 19 % of it 9.50.
+                                     Assert.Equal({50D, 9.5D, 59.5D}, f.summen())
+                                     Assert.Contains(Format(59.5D, "0.00"), f.LabelSumme.Text)
+                                     f.Close()
+                                 End Sub)
+        ' Lines 1 to 8 are those of the side panel.
+        Assert.Equal({"7", "Beratung", "10"}, p.Auf(Function() {formmain.TextBoxReNr.Text, formmain.TextBoxReArtikel1.Text, formmain.TextBoxRePreis1.Text}))
+    End Sub
+
+    <Fact>
+    Public Sub SeitenleisteSchreibtDieRechnungsdaten()
+        p.NeuesDokument()
+        ZeilenLeeren()
+        p.Auf(Sub()
+                  formmain.TextBoxReExtra.Text = "Postfach 12"
+                  formmain.TextBoxRePries5.Text = "4"
+                  formmain.NumericUpDownReMwst.Value = 7
+                  formmain.CheckBoxNettopreise.Checked = False
+              End Sub)
+        Assert.Equal({"Postfach 12", "4"}, p.Auf(Function() {prg.RePostfach, prg.RePreis5}))
+        Assert.Equal(7, p.Auf(Function() prg.MwSt))
+        Assert.False(p.Auf(Function() prg.nettopreise))
+        ' Gross prices at the side panel's 7 %: 4 includes 4 / 1.07 net.
+        Assert.Equal({3.74D, 0.26D, 4D}, Summen())
+    End Sub
+
+    <Fact>
+    Public Sub NeuGibtDieNächsteRechnungsnummer()
+        p.NeuesDokument()
+        p.Auf(Sub()
+                  tab.selectButtonLinks(5)
+                  formmain.TextBoxReNr.Text = "41"
+                  Dim link As LinkLabel = formmain.LinkLabelReNeu
+                  GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+              End Sub)
+        Assert.Equal({"42", "42"}, p.Auf(Function() {formmain.TextBoxReNr.Text, prg.ReRechnungsnummer}))
+    End Sub
+End Class
