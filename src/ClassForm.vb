@@ -1017,7 +1017,7 @@ Public Class ClassForm
                     Else
                         mat_schatten.Scale(CSng(z), CSng(z))
                     End If
-                    tb3.Transform = mat_schatten
+                    tb3.Transform = sf.pinselMatrix(mat_schatten, p_gr)
                     brushSchatten = tb3
                 Case 8
                     ' The path gradient runs from Color1 at the centre to Color2 along the outline
@@ -1271,7 +1271,7 @@ Public Class ClassForm
                             End If
                             mat_image.Scale(fy2, fy2)
                         End If
-                        tb.Transform = mat_image
+                        tb.Transform = sf.pinselMatrix(mat_image, p_gr)
                         fueBrush = tb
                     End If
                 Case 8
@@ -1371,7 +1371,7 @@ Public Class ClassForm
                     Else
                         mat_rahmen.Scale(CSng(z), CSng(z))
                     End If
-                    tb2.Transform = mat_rahmen
+                    tb2.Transform = sf.pinselMatrix(mat_rahmen, p_gr)
                     stiftRahmen.Brush = tb2
                 Case 8
                     Dim pgb As Drawing2D.PathGradientBrush = New Drawing2D.PathGradientBrush(pfad)

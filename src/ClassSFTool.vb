@@ -193,7 +193,8 @@ Public Class ClassSFTool
     ''' </summary>
     Sub Init()
         Try
-            s4 = Application.StartupPath
+            ' The folder of the program file, which holds the shipped data beside it.
+            s4 = IO.Path.GetDirectoryName(New Uri(GetType(ClassSFTool).Assembly.CodeBase).LocalPath)
             s6 = IO.Path.GetTempPath.TrimEnd(IO.Path.DirectorySeparatorChar)
             Dim sprachCode As String = CultureInfo.CurrentUICulture.TwoLetterISOLanguageName
             deutsch = (sprachCode = "de")
@@ -298,6 +299,18 @@ Public Class ClassSFTool
     Function bildVerkleinernAufStandardgröße(ByVal bild As Image, ByVal std As RectangleF) As Image
         Dim faktor As Double = Math.Min(std.Width / bild.Width, std.Height / bild.Height)
         Return kopieren(bild, New Rectangle(0, 0, bild.Width, bild.Height), Math.Min(1, faktor))
+    End Function
+
+    ''' <summary>
+    ''' The transform for a texture brush drawn in p_gr. Mono's libgdiplus applies a brush
+    ''' transform without the page unit, so on millimetre pages it is scaled to device pixels
+    ''' there; elsewhere the matrix stays as it is.
+    ''' </summary>
+    Function pinselMatrix(ByVal m As Matrix, ByVal p_gr As Graphics) As Matrix
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso p_gr.PageUnit = GraphicsUnit.Millimeter Then
+            m.Scale(p_gr.DpiX / 25.4!, p_gr.DpiY / 25.4!, MatrixOrder.Append)
+        End If
+        Return m
     End Function
 
     ''' <summary>

@@ -228,3 +228,23 @@ Public Class KarteDateiTest
     End Sub
 End Class
 
+
+<Collection("SF-CDHülle")>
+Public Class NeueCDTest
+    Private ReadOnly p As CDHülleFixture
+
+    Public Sub New(ByVal fixture As CDHülleFixture)
+        p = fixture
+    End Sub
+
+    <Fact>
+    Public Sub NeuÖffnetDenCDAssistentenUndLegtCoverUndInlayAn()
+        p.Dialog(Of FrmNeueCD)(Sub() formmain.ToolStripMenuItemNew.PerformClick(),
+                               Sub(f)
+                                   f.RadioButton1.Checked = True
+                                   f.ButtonOk.PerformClick()
+                               End Sub)
+        Assert.Equal("CD-Standard", p.Auf(Function() dokument(1).Key))
+        Assert.Equal(2, p.Auf(Function() dokument(1).seiteAnzahl))
+    End Sub
+End Class

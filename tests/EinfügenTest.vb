@@ -84,10 +84,9 @@ Public Class EinfügenTest
         Assert.Equal(datei, p.Auf(Function() formen(formen(0).getIndex(id)).füllungBildmusterFile))
         Dim r = p.Auf(Function() rahmen(rahmen(0).getIndex(id)).rect)
         Assert.Equal(r.Width / 2, r.Height, 2)
-        ' Painting the page loads the picture into the frame's fill.
-        Seitenbild()
-        Dim mitte = p.Auf(Function() CType(formen(formen(0).getIndex(id)).image, Bitmap).GetPixel(20, 10))
-        Assert.Equal(Color.Red.ToArgb(), mitte.ToArgb())
+        ' The page shows the picture in the frame.
+        Dim rot = Pixel(Seitenbild(), id).Where(Function(c) c.ToArgb() = Color.Red.ToArgb()).Count()
+        Assert.True(rot > Pixel(Seitenbild(), id).Count * 0.9)
     End Sub
 
     <Fact>

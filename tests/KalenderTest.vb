@@ -124,6 +124,16 @@ Public Class KalenderTest
         p.Auf(Sub() ClassKalender.termin(3, 3) = "")
     End Sub
 
+    Private Shared Function Rot(ByVal bild As Bitmap) As Integer
+        Dim n As Integer
+        For y As Integer = 0 To bild.Height - 1 Step 2
+            For x As Integer = 0 To bild.Width - 1 Step 2
+                If bild.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
     <Fact>
     Public Sub MonatsbildErscheintInSeinemMonat()
         Dim kal = NeuerKalender()
@@ -154,13 +164,12 @@ Public Class KalenderTest
         p.Auf(Sub() f.ButtonOk.PerformClick())
         Assert.Equal(datei, ClassKalender.pictureMonat(3))
         ' Painting the page puts March's picture into the calendar's picture part.
-        Seitenbild()
+        Assert.True(Rot(Seitenbild()) > 1000)
         Dim teil = p.Auf(Function() formen(formen(0).getIndex(kal.IdRahmenBild)))
         Assert.Equal(datei, teil.füllungBildmusterFile)
-        Assert.Equal(Color.Red.ToArgb(), p.Auf(Function() CType(teil.image, Bitmap).GetPixel(1, 1).ToArgb()))
         ' In April the area stays empty.
         p.Auf(Sub() formKalender.NumericUpDownKalMonatStart.Value = 4)
-        Seitenbild()
+        Assert.Equal(0, Rot(Seitenbild()))
         Assert.True(String.IsNullOrEmpty(teil.füllungBildmusterFile))
         p.Auf(Sub() ClassKalender.pictureMonat(3) = Nothing)
     End Sub
