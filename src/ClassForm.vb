@@ -1284,6 +1284,7 @@ Public Class ClassForm
                     Dim hb As HatchBrush = New HatchBrush(CType(füllungHatchmuster, Drawing2D.HatchStyle), füllungColor1, füllungColor2)
                     fueBrush = hb
             End Select
+            If TypeOf fueBrush Is LinearGradientBrush Then CType(fueBrush, LinearGradientBrush).Transform = sf.pinselMatrix(CType(fueBrush, LinearGradientBrush).Transform, p_gr)
 
             'imageCenter soll das Bild Center zeichnen, image stretch fehler, da + isNothing(image)
             If füllungSichtbar = True And IsNothing(fueBrush) = False Then

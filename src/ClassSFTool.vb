@@ -302,7 +302,7 @@ Public Class ClassSFTool
     End Function
 
     ''' <summary>
-    ''' The transform for a texture brush drawn in p_gr. Mono's libgdiplus applies a brush
+    ''' The transform for a texture or gradient brush drawn in p_gr. Mono's libgdiplus applies a brush
     ''' transform without the page unit, so on millimetre pages it is scaled to device pixels
     ''' there; elsewhere the matrix stays as it is.
     ''' </summary>
