@@ -2287,7 +2287,7 @@ Public Class ClassSchrift
         gr.PageUnit = GraphicsUnit.Millimeter
         av_font = New Font(fontName, 10 * anzeige.zoom)
         av_SizeF1 = gr.MeasureString("f", av_font)
-        av_SizeF = gr.MeasureString("Tg", av_font)
+        av_SizeF = sf.textGröße(gr, "Tg", av_font)
         ' Conversion to Integer rounds to the nearest whole size, with banker's rounding at .5. A
         ' very small höhe can give 0, which the Font constructor in paint rejects.
         Size = CType(((höhe) / av_SizeF.Height) * 10, Integer)
