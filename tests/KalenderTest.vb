@@ -164,12 +164,13 @@ Public Class KalenderTest
         p.Auf(Sub() f.ButtonOk.PerformClick())
         Assert.Equal(datei, ClassKalender.pictureMonat(3))
         ' Painting the page puts March's picture into the calendar's picture part.
-        Assert.True(Rot(Seitenbild()) > 1000)
+        Dim rotImMärz As Integer = Rot(Seitenbild())
+        Assert.True(rotImMärz > 1000)
         Dim teil = p.Auf(Function() formen(formen(0).getIndex(kal.IdRahmenBild)))
         Assert.Equal(datei, teil.füllungBildmusterFile)
-        ' In April the area stays empty.
+        ' In April the area stays empty; only the red holiday and Sunday texts are left.
         p.Auf(Sub() formKalender.NumericUpDownKalMonatStart.Value = 4)
-        Assert.Equal(0, Rot(Seitenbild()))
+        Assert.True(Rot(Seitenbild()) < rotImMärz / 10)
         Assert.True(String.IsNullOrEmpty(teil.füllungBildmusterFile))
         p.Auf(Sub() ClassKalender.pictureMonat(3) = Nothing)
     End Sub
