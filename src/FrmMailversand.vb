@@ -27,21 +27,8 @@ Public Class FrmMailversand
                         If IO.File.Exists(DatBild) Then
                             IO.File.Delete(DatBild)
                         End If
-                        ' Pixel size is the value from sf.MMinZoll times DpiMail; the 96 cancels
-                        ' out. For example, 8.27 at 100 dpi gives 8.27 * 96 * 100 / 96 ≈ 827
-                        ' pixels. VB "/" divides as floating point, so a DpiMail under 96 is not
-                        ' cut to zero.
-                        Dim BMPtemp As New Bitmap(CInt(sf.MMinZoll(seite(i).breite) * 96.0! * (prg.DpiMail / 96)), CInt(sf.MMinZoll(seite(i).höhe) * 96.0! * (prg.DpiMail / 96)), Imaging.PixelFormat.Format24bppRgb)
-                        Dim g As Graphics = Graphics.FromImage(BMPtemp)
-                        g.Clear(Color.White)
-                        g.PageUnit = GraphicsUnit.Millimeter
-                        g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
-                        g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
-                        ' ScaleTransform, damit der mit 96dpi als Vorgabe berechnete Monitorausdruck auf die gewünschte Auflösung vergrößert wird.
-                        g.ScaleTransform(prg.DpiMail / 96, prg.DpiMail / 96)
-                        prg.drucken = True
-                        seite(i).paint(g)
-                        prg.drucken = False
+                        ' The page rendered at DpiMail, as Als Bild speichern renders it.
+                        Dim BMPtemp As Bitmap = formmain.seiteAlsBild(i, prg.DpiMail)
                         BMPtemp.Save(DatBild, Imaging.ImageFormat.Jpeg)
                         ' Page From goes into slot 0, so the slots follow page order.
                         Bilder(i - CInt(NumericUpDownSideFrom.Value)) = DatBild
