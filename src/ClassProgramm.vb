@@ -856,6 +856,33 @@ Partial Public Class ClassProgramm
             datum1 = value
         End Set
     End Property
+    ''' <summary>
+    ''' The number in spalte 1 (quantity), 2 (price) or 3 (VAT rate in %) of invoice line nr. Text
+    ''' that is no number counts as empty: a quantity of 1, a price of 0 and the side panel's rate.
+    ''' </summary>
+    Public Function ReZahl(ByVal nr As Integer, ByVal spalte As Integer) As Decimal
+        If IsNumeric(ReZeile(nr, spalte)) Then Return CDec(ReZeile(nr, spalte))
+        Return If(spalte = 1, 1, If(spalte = 3, MwSt, 0))
+    End Function
+    ''' <summary>
+    ''' Net, VAT and gross total of the 20 invoice lines in cents: quantity × price at the line's
+    ''' VAT rate. The prices are net with nettopreise (side panel "Nettopreise") and include VAT
+    ''' otherwise. zahl(nr, spalte) gives the numbers of a line; without it, ReZahl does.
+    ''' </summary>
+    Public Function ReSummen(Optional ByVal zahl As Func(Of Integer, Integer, Decimal) = Nothing) As Decimal()
+        Dim netto, steuer As Decimal
+        If zahl Is Nothing Then zahl = AddressOf ReZahl
+        For i As Integer = 1 To 20
+            Dim betrag As Decimal = zahl(i, 1) * zahl(i, 2)
+            Dim satz As Decimal = zahl(i, 3) / 100
+            If Not nettopreise Then betrag = betrag / (1 + satz)
+            netto += betrag
+            steuer += betrag * satz
+        Next
+        netto = Math.Round(netto, 2, MidpointRounding.AwayFromZero)
+        steuer = Math.Round(steuer, 2, MidpointRounding.AwayFromZero)
+        Return New Decimal() {netto, steuer, netto + steuer}
+    End Function
 
     Public Property einfügen() As Boolean
         Get

@@ -11,6 +11,7 @@ Public Class ClassSeite
 
     Private Shared i21 As Integer
     Private Shared i22 As Integer
+    Private Shared schrift1 As New Font("Arial", 10)
 
     Private i1 As Integer
     Private i2 As Integer
@@ -252,6 +253,76 @@ Public Class ClassSeite
             Next intA
             p_gr.Restore(st)
         End If
+        ' The invoice, or the letter's recipient, is part of the document's first page.
+        If id = 1 And (sf.ProgrammName = "SF-Rechnung" Or sf.ProgrammName = "SF-Briefkopf") Then rechnungZeichnen(p_gr)
+    End Sub
+
+    ''' <summary>
+    ''' The invoice data of the side panel and FrmRechnung in the places of a DIN letter: the
+    ''' recipient in the address window, number and dates beside it, the lines with an item or a
+    ''' price and their amounts, the net, VAT and gross totals (prg.ReSummen) and the remark. A
+    ''' letterhead shows only the recipient.
+    ''' </summary>
+    Private Sub rechnungZeichnen(ByVal g As Graphics)
+        Dim währung As String = " " & prg.ReWährung
+        Dim summe() As Decimal
+        Dim y As Single = 50
+        Dim nr As Integer
+
+        For Each zeile As String In New String() {prg.ReFirma, prg.ReName, prg.RePostfach, prg.ReStraße, prg.ReOrt}
+            If zeile <> "" Then
+                schreiben(g, zeile, 25, y)
+                y = y + 5
+            End If
+        Next
+        If sf.ProgrammName <> "SF-Rechnung" Then Exit Sub
+
+        schreiben(g, "Rechnung Nr. " & prg.ReRechnungsnummer, 125, 50)
+        schreiben(g, "Datum: " & formmain.DateTimePickerReDatum.Value.ToShortDateString, 125, 55)
+        schreiben(g, "Lieferdatum: " & prg.ReLieferdatum.ToShortDateString, 125, 60)
+        y = 105
+        schreiben(g, "Pos.", 25, y)
+        schreiben(g, "Artikel", 37, y)
+        schreiben(g, "Menge", 130, y, True)
+        schreiben(g, "Preis", 155, y, True)
+        schreiben(g, "MwSt", 170, y, True)
+        schreiben(g, "Betrag", breite - 20, y, True)
+        g.DrawLine(New Pen(Color.Black, 0.2), 25, y + 5, breite - 20, y + 5)
+        For nr = 1 To 20
+            If prg.ReZeile(nr, 0) <> "" Or prg.ReZeile(nr, 2) <> "" Then
+                y = y + 6
+                schreiben(g, CStr(nr), 25, y)
+                schreiben(g, prg.ReZeile(nr, 0), 37, y)
+                schreiben(g, Format(prg.ReZahl(nr, 1), "0.##"), 130, y, True)
+                schreiben(g, Format(prg.ReZahl(nr, 2), "0.00"), 155, y, True)
+                schreiben(g, Format(prg.ReZahl(nr, 3), "0.#") & " %", 170, y, True)
+                schreiben(g, Format(prg.ReZahl(nr, 1) * prg.ReZahl(nr, 2), "0.00") & währung, breite - 20, y, True)
+            End If
+        Next nr
+
+        summe = prg.ReSummen()
+        y = y + 8
+        For nr = 0 To 2
+            y = y + 5
+            schreiben(g, New String() {"Netto", "MwSt", "Brutto"}(nr), 130, y)
+            schreiben(g, Format(summe(nr), "0.00") & währung, breite - 20, y, True)
+        Next nr
+        schreiben(g, prg.ReBemerkung, 25, y + 15)
+    End Sub
+
+    ''' <summary>
+    ''' Writes text in Arial 10 pt at x, y mm of the page, or ending at x if rechtsbündig. The
+    ''' position goes into the transform, because libgdiplus (Mono) takes DrawString's own
+    ''' coordinates as device pixels on millimetre pages.
+    ''' </summary>
+    Private Sub schreiben(ByVal g As Graphics, ByVal text As String, ByVal x As Single, ByVal y As Single, Optional ByVal rechtsbündig As Boolean = False)
+        Dim st As GraphicsState = g.Save()
+        Dim ausrichtung As New StringFormat
+
+        If rechtsbündig Then ausrichtung.Alignment = StringAlignment.Far
+        g.TranslateTransform(x, y)
+        g.DrawString(text, schrift1, Brushes.Black, 0, 0, ausrichtung)
+        g.Restore(st)
     End Sub
 
     ''' <summary>

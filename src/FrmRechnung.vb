@@ -20,10 +20,9 @@ Public Class FrmRechnung
         DateTimePickerLieferdatum.Value = prg.ReLieferdatum
         For i As Integer = 1 To 20
             Panel1.Controls("TextBoxA" & i).Text = prg.ReZeile(i, 0)
-            ' An empty quantity is 1 and an empty rate the side panel's VAT.
-            zahlSetzen(zahlFeld("M", i), prg.ReZeile(i, 1), 1)
-            zahlSetzen(zahlFeld("P", i), prg.ReZeile(i, 2), 0)
-            zahlSetzen(zahlFeld("S", i), prg.ReZeile(i, 3), prg.MwSt)
+            zahlSetzen(zahlFeld("M", i), prg.ReZahl(i, 1))
+            zahlSetzen(zahlFeld("P", i), prg.ReZahl(i, 2))
+            zahlSetzen(zahlFeld("S", i), prg.ReZahl(i, 3))
             AddHandler zahlFeld("M", i).ValueChanged, AddressOf summenZeigen
             AddHandler zahlFeld("P", i).ValueChanged, AddressOf summenZeigen
             AddHandler zahlFeld("S", i).ValueChanged, AddressOf summenZeigen
@@ -39,31 +38,18 @@ Public Class FrmRechnung
     End Function
 
     ''' <summary>
-    ''' Puts a stored number into its box. Text that is no number counts as empty (leer); a value
-    ''' outside the box's range becomes its nearest limit, since NumericUpDown throws otherwise.
+    ''' Puts a stored number into its box; a value outside the box's range becomes its nearest
+    ''' limit, since NumericUpDown throws otherwise.
     ''' </summary>
-    Private Sub zahlSetzen(ByVal feld As NumericUpDown, ByVal text As String, ByVal leer As Decimal)
-        Dim wert As Decimal = leer
-        If IsNumeric(text) Then wert = CDec(text)
+    Private Sub zahlSetzen(ByVal feld As NumericUpDown, ByVal wert As Decimal)
         feld.Value = Math.Min(feld.Maximum, Math.Max(feld.Minimum, wert))
     End Sub
 
     ''' <summary>
-    ''' Net, VAT and gross total of the 20 lines in cents: quantity × price at the line's VAT rate.
-    ''' The prices are net with prg.nettopreise (side panel "Nettopreise") and include VAT otherwise.
+    ''' Net, VAT and gross total of the 20 lines as the form holds them (prg.ReSummen).
     ''' </summary>
     Public Function summen() As Decimal()
-        Dim netto, steuer As Decimal
-        For i As Integer = 1 To 20
-            Dim betrag As Decimal = zahlFeld("M", i).Value * zahlFeld("P", i).Value
-            Dim satz As Decimal = zahlFeld("S", i).Value / 100
-            If Not prg.nettopreise Then betrag = betrag / (1 + satz)
-            netto += betrag
-            steuer += betrag * satz
-        Next
-        netto = Math.Round(netto, 2, MidpointRounding.AwayFromZero)
-        steuer = Math.Round(steuer, 2, MidpointRounding.AwayFromZero)
-        Return New Decimal() {netto, steuer, netto + steuer}
+        Return prg.ReSummen(Function(nr, spalte) zahlFeld(Mid("MPS", spalte, 1), nr).Value)
     End Function
 
     Private Sub summenZeigen(ByVal sender As Object, ByVal e As System.EventArgs)

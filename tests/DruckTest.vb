@@ -307,8 +307,17 @@ Public Class DruckRechnungTest
     End Sub
 
     <Fact>
-    Public Sub RechnungDrucktSeiteEinsMitSharewarehinweis()
+    Public Sub RechnungDrucktSeiteEinsMitRechnungUndSharewarehinweis()
         p.NeuesDokument()
+        RechnungTest.ZeilenLeeren(p)
+        p.Auf(Sub()
+                  formmain.TextBoxReArtikel1.Text = "Beratung"
+                  formmain.TextBoxRePreis1.Text = "20"
+                  formmain.TextBoxReArtikel2.Text = "Material"
+                  formmain.TextBoxRePreis2.Text = "30"
+                  formmain.NumericUpDownReMwst.Value = 19
+                  formmain.CheckBoxNettopreise.Checked = True
+              End Sub)
         RahmenSetzen(1, 20, 30)
         RahmenSetzen(1, 170, 260)
         Dim pdf = Drucken()
@@ -318,7 +327,13 @@ Public Class DruckRechnungTest
             Assert.True(Bemalt(bild, 175, 265))
             Assert.False(Bemalt(bild, 100, 150))
         End Using
-        Assert.Contains("Sharewareversion", PdfText(pdf))
+        Dim text As String = PdfText(pdf)
+        Assert.Contains("Sharewareversion", text)
+        ' The invoice lines and, for net prices at 19 %, the net, VAT and gross totals.
+        Dim währung As String = " " & p.Auf(Function() prg.ReWährung)
+        For Each betrag As String In {"Beratung", "Material", Format(20D, "0.00") & währung, Format(50D, "0.00") & währung, Format(9.5D, "0.00") & währung, Format(59.5D, "0.00") & währung}
+            Assert.Contains(betrag, text)
+        Next
     End Sub
 End Class
 

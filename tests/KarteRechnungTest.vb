@@ -50,7 +50,7 @@ Public Class RechnungTest
     End Sub
 
     ''' <summary>An invoice without lines, as in a new document of the side panel.</summary>
-    Private Sub ZeilenLeeren()
+    Friend Shared Sub ZeilenLeeren(ByVal p As ProgrammFixture)
         p.Auf(Sub()
                   For i As Integer = 1 To 20
                       For j As Integer = 0 To 3
@@ -76,7 +76,7 @@ Public Class RechnungTest
     Public Sub RechnungBleibtMitDemDokumentGespeichert()
         Dim datei As String = Path.Combine(Path.GetTempPath(), "rechnung" & Guid.NewGuid().ToString("N") & ".rec")
         p.NeuesDokument()
-        ZeilenLeeren()
+        ZeilenLeeren(p)
         p.Auf(Sub()
                   formmain.NumericUpDownReMwst.Value = 19
                   formmain.CheckBoxNettopreise.Checked = True
@@ -119,6 +119,8 @@ Public Class RechnungTest
                                      Assert.Contains(Format(59.5D, "0.00"), f.LabelSumme.Text)
                                      f.Close()
                                  End Sub)
+        ' The totals the page shows.
+        Assert.Equal({50D, 9.5D, 59.5D}, p.Auf(Function() prg.ReSummen()))
         ' Lines 1 to 8 are those of the side panel.
         Assert.Equal({"7", "Beratung", "10"}, p.Auf(Function() {formmain.TextBoxReNr.Text, formmain.TextBoxReArtikel1.Text, formmain.TextBoxRePreis1.Text}))
     End Sub
@@ -126,7 +128,7 @@ Public Class RechnungTest
     <Fact>
     Public Sub SeitenleisteSchreibtDieRechnungsdaten()
         p.NeuesDokument()
-        ZeilenLeeren()
+        ZeilenLeeren(p)
         p.Auf(Sub()
                   formmain.TextBoxReExtra.Text = "Postfach 12"
                   formmain.TextBoxRePries5.Text = "4"
