@@ -1542,7 +1542,7 @@ Public Class ClassSchrift
                             Else
                                 m_transformSchatten.Scale(CType(av_faktorSchatten, Single), CType(av_faktorSchatten, Single))
                             End If
-                            av_brushImageSchatten.Transform = m_transformSchatten
+                            av_brushImageSchatten.Transform = sf.pinselMatrix(m_transformSchatten, p_gr)
 
                             av_brushSchatten = av_brushImageSchatten
                         End If
@@ -1561,6 +1561,7 @@ Public Class ClassSchrift
                         av_hatchBrushSchatten = New HatchBrush(CType(schattenHatchmuster, System.Drawing.Drawing2D.HatchStyle), schattenColor1, schattenColor2)
                         av_brushSchatten = CType(av_hatchBrushSchatten, Brush)
                 End Select
+                If TypeOf av_brushSchatten Is LinearGradientBrush Then CType(av_brushSchatten, LinearGradientBrush).Transform = sf.pinselMatrix(CType(av_brushSchatten, LinearGradientBrush).Transform, p_gr)
                 av_rahmen = rahmen(rahmen(0).getIndex(id))
                 If Not IsNothing(av_brushSchatten) Then
                     ' The clip moves by the same offset as the shadow path. The shadow is then cut
@@ -1756,7 +1757,7 @@ Public Class ClassSchrift
                             Else
                                 m_transformMuster.Scale(CType(av_faktorFüllung, Single), CType(av_faktorFüllung, Single))
                             End If
-                            av_brushImageFüllung.Transform = m_transformMuster
+                            av_brushImageFüllung.Transform = sf.pinselMatrix(m_transformMuster, p_gr)
 
                             av_brushFüllung = av_brushImageFüllung
                         End If
@@ -1773,6 +1774,7 @@ Public Class ClassSchrift
                         av_brushFüllung = CType(av_hatchBrushFüllung, Brush)
                 End Select
 
+                If TypeOf av_brushFüllung Is LinearGradientBrush Then CType(av_brushFüllung, LinearGradientBrush).Transform = sf.pinselMatrix(CType(av_brushFüllung, LinearGradientBrush).Transform, p_gr)
                 If füllungSichtbar And Not IsNothing(av_brushFüllung) Then
                     ' On screen, a bound field still showing its "#Data…#" placeholder is filled
                     ' light grey instead of with its real fill.
@@ -1874,7 +1876,7 @@ Public Class ClassSchrift
                         Else
                             m_verformung.Scale(CType(av_faktorRahmen, Single), CType(av_faktorRahmen, Single))
                         End If
-                        av_brushImageRahmen.Transform = m_verformung
+                        av_brushImageRahmen.Transform = sf.pinselMatrix(m_verformung, p_gr)
 
 
                         av_penRahmen.Brush() = av_brushImageRahmen

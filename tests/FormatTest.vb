@@ -156,6 +156,28 @@ Public Class FormatTest
     End Sub
 
     <Fact>
+    Public Sub TextverlaufLäuftEinmalÜberDenText()
+        p.NeuesDokument()
+        Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertText)
+        Dim r = p.Auf(Function() rahmen(rahmen(0).getIndex(id)).rect)
+        p.Auf(Sub()
+                  With schrift(schrift(0).getIndex(id))
+                      .text = "WWWWWW"
+                      .füllungColor1 = Color.Red
+                      .füllungColor2 = Color.Blue
+                      .füllungFarbart = 2
+                  End With
+              End Sub)
+        ' Red at the left end of the text, blue at the right end, not repeated in every letter.
+        Dim bild = Seitenbild()
+        Dim spalten = Enumerable.Range(CInt(r.Left * 10), CInt(r.Width * 10)).Where(Function(x) Enumerable.Range(CInt(r.Top * 10), CInt(r.Height * 10)).Any(Function(y) bild.GetPixel(x, y).G < 128)).ToList()
+        Dim links As New RectangleF(spalten.First / 10.0!, r.Y, 3, r.Height)
+        Dim rechts As New RectangleF(spalten.Last / 10.0! - 3, r.Y, 3, r.Height)
+        Assert.Equal({True, 0}, {Anzahl(bild, links, Color.Red) > 10, Anzahl(bild, links, Color.Blue)})
+        Assert.Equal({True, 0}, {Anzahl(bild, rechts, Color.Blue) > 10, Anzahl(bild, rechts, Color.Red)})
+    End Sub
+
+    <Fact>
     Public Sub RandlinieZweiMillimeterBlau()
         p.NeuesDokument()
         Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertShape)
