@@ -456,6 +456,11 @@ Public Class ClassTabPage
                 ' The second tool strip belongs to the Schrift status alone and is hidden for
                 ' every other status.
                 If Not status = ClassTabPage.MyTabpage.Schrift Then .ToolStrip2.Visible = False
+                ' Its items work only while it shows; the percent box keeps the state Load and the
+                ' calendar font choice give it.
+                For Each item As ToolStripItem In .ToolStrip2.Items
+                    If item IsNot .ToolStripComboBoxFontGrößeProzent Then item.Enabled = (status = ClassTabPage.MyTabpage.Schrift)
+                Next
 
                 If Not status = ClassTabPage.MyTabpage.Startinfo Then
                     'Menü und Werkzeugleiste freischalten

@@ -121,6 +121,18 @@ Public Class FormatTest
     End Sub
 
     <Fact>
+    Public Sub SchriftleisteIstNurFürTextBedienbar()
+        p.NeuesDokument()
+        Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertText)
+        Dim leiste = p.Auf(Function() formmain.ToolStrip2.Items.Cast(Of ToolStripItem)().Where(Function(i) i IsNot formmain.ToolStripComboBoxFontGrößeProzent).ToArray())
+        Assert.True(p.Auf(Function() formmain.ToolStrip2.Visible AndAlso leiste.All(Function(i) i.Enabled)))
+        p.Auf(Sub() formmain.ToolStripComboboxFontFamily.Text = "DejaVu Sans")
+        Assert.Equal("DejaVu Sans", p.Auf(Function() schrift(schrift(0).getIndex(id)).fontName))
+        Einfügen(Function() formmain.ToolStripMenuItemInsertShape)
+        Assert.False(p.Auf(Function() formmain.ToolStrip2.Visible OrElse leiste.Any(Function(i) i.Enabled)))
+    End Sub
+
+    <Fact>
     Public Sub EinKlickInDerFormtafelWähltDieForm()
         p.NeuesDokument()
         Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertShape)
