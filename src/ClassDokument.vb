@@ -64,7 +64,8 @@ Public Class ClassDokument
 
     ''' <summary>
     ''' Current page, 1 to seiteAnzahl, equal to the page id. ClassSeite.index and
-    ''' anzeige.Seiten_id follow it, because most code reads those.
+    ''' anzeige.Seiten_id follow it, because most code reads those. No frame is current after a
+    ''' page change, so the position page edits no frame of another page.
     ''' </summary>
     Property seiteIndex() As Integer
         Get
@@ -74,6 +75,7 @@ Public Class ClassDokument
             i1 = value
             ClassSeite.index = value
             anzeige.Seiten_id = value
+            ClassRahmen.index = 0
         End Set
     End Property
 

@@ -1522,6 +1522,8 @@ Partial Public Class ClassProgramm
             End Select
         End If
         undoButtons()
+        ' The right-hand page shows the current frame's values as they are now.
+        If ClassRahmen.index > 0 Then rahmen(ClassRahmen.index).optionen()
         anzeige.paint()
     End Sub
 

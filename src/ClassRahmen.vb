@@ -495,12 +495,13 @@ Public Class ClassRahmen
     End Sub
 
     ''' <summary>
-    ''' Shows a length in mm in a box, in inches when prg.inch is on. The box range is widened when
-    ''' the value lies outside it, because Value throws there (the designer leaves Maximum at 100).
+    ''' Shows a length in mm in a box, in inches when prg.inch is on. The box takes any value up to
+    ''' the longer side of the page shown (the designer leaves Maximum at 100), and its range is
+    ''' widened when the value lies outside it, because Value throws there.
     ''' </summary>
     Private Shared Sub wertAnzeigen(ByVal feld As NumericUpDown, ByVal wert As Single)
         Dim d As Decimal = CDec(wert / prg.InchWert)
-        If d > feld.Maximum Then feld.Maximum = d
+        feld.Maximum = Math.Max(d, CDec(Math.Max(anzeige.Breite, anzeige.Höhe) / prg.InchWert))
         If d < feld.Minimum Then feld.Minimum = d
         feld.Value = d
     End Sub

@@ -232,7 +232,8 @@ Partial Public Class FrmMain
 
 #Region "Drehen"
     ''' <summary>
-    ''' Turns the content of the selected frames by 90 degrees: drehung90 runs 0, 90, 180, 270.
+    ''' Turns the content of the selected frames by 90 degrees: a text's drehung90 runs 0, 90, 180,
+    ''' 270. Shapes and calendars draw winkel, counter-clockwise, so they turn by it the other way.
     ''' </summary>
     Private Sub drehen(ByVal grad As Integer)
         For Each r In rahmenAuswahl()
@@ -245,16 +246,16 @@ Partial Public Class FrmMain
                 Case ClassRahmen.MyRahmentyp.Form
                     prg.undoAdd(ClassProgramm.MyUndotyp.Formänderung, r.id, 0, 0)
                     With formen(formen(0).getIndex(r.id))
-                        .drehung90 = (.drehung90 + grad) Mod 360
+                        .winkel = (.winkel + 360 - grad) Mod 360
                     End With
                 Case ClassRahmen.MyRahmentyp.Kalender
                     prg.undoAdd(ClassProgramm.MyUndotyp.Kalenderänderung, r.id, 0, 0)
                     With kalender(kalender(0).getIndex(r.id))
-                        .drehung90 = (.drehung90 + grad) Mod 360
+                        .winkel = (.winkel + 360 - grad) Mod 360
                     End With
             End Select
         Next
-        anzeige.paint()
+        anordnenFertig()
     End Sub
 
     Private Sub ToolStripMenuItemRotateLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemRotateLeft.Click
@@ -268,16 +269,24 @@ Partial Public Class FrmMain
 
 #Region "Zwischenablage"
     ''' <summary>
-    ''' Puts copies {frame, content} of the selected text and shape frames into ziel. Calendars are
-    ''' left out: their content is bound to their own child frames.
+    ''' Puts copies {frame, content} of the selected frames into ziel. A calendar's content is bound
+    ''' to its own child frames, so copies of those come along as a third part, in slot order.
     ''' </summary>
     Private Sub kopieren(ByVal ziel As ArrayList)
         ziel.Clear()
         For Each r In rahmenAuswahl()
-            If r.typ = ClassRahmen.MyRahmentyp.Schrift Then ziel.Add(New Object() {r.copy(), schrift(0).copy(schrift(schrift(0).getIndex(r.id)))})
-            If r.typ = ClassRahmen.MyRahmentyp.Form Then ziel.Add(New Object() {r.copy(), formen(0).copy(formen(formen(0).getIndex(r.id)))})
+            ziel.Add(teilKopieren(r))
         Next
     End Sub
+
+    Private Function teilKopieren(ByVal r As ClassRahmen) As Object()
+        Select Case r.typ
+            Case ClassRahmen.MyRahmentyp.Schrift : Return New Object() {r.copy(), schrift(0).copy(schrift(schrift(0).getIndex(r.id)))}
+            Case ClassRahmen.MyRahmentyp.Form : Return New Object() {r.copy(), formen(0).copy(formen(formen(0).getIndex(r.id)))}
+            Case Else : Return New Object() {r.copy(), kalender(0).copy(kalender(kalender(0).getIndex(r.id))),
+                                             rahmen.Where(Function(k) k.idSeite = -1 And k.idGruppenRahmen = r.id).Select(AddressOf teilKopieren).ToArray()}
+        End Select
+    End Function
 
     ''' <summary>
     ''' Makes a new frame on the current page from each copy in quelle, 5 mm further right and down,
@@ -291,28 +300,50 @@ Partial Public Class FrmMain
             vorlage.x += 5
             vorlage.y += 5
             Dim id As Integer = seite(ClassSeite.index).addRahmen(vorlage.typ)
-            Dim pos As Integer = rahmen(0).getIndex(id)
-            rahmen(pos) = vorlage.copy()
-            With rahmen(pos)
-                .id = id
+            teilEinsetzen(teil, id)
+            With rahmen(rahmen(0).getIndex(id))
                 .idSeite = ClassSeite.index
                 .löschbar = True
                 .selektiert = True
             End With
-            ' The content copies carry the old id, so the slot is found before they replace it.
-            If vorlage.typ = ClassRahmen.MyRahmentyp.Schrift Then
-                pos = schrift(0).getIndex(id)
-                schrift(pos) = schrift(0).copy(CType(teil(1), ClassSchrift))
-                schrift(pos).id = id
-            Else
-                pos = formen(0).getIndex(id)
-                formen(pos) = formen(0).copy(CType(teil(1), ClassForm))
-                formen(pos).id = id
-            End If
             prg.undoAdd(ClassProgramm.MyUndotyp.Rahmenneu, id, 0, 0)
             rahmen(rahmen(0).getIndex(id)).optionen()
         Next
         anzeige.paint()
+    End Sub
+
+    ''' <summary>
+    ''' Puts copies of a part from teilKopieren into the new frame with this id and its content. A
+    ''' new calendar keeps the child frames addRahmen made for it (its Id properties); they take
+    ''' over the copied child parts in slot order.
+    ''' </summary>
+    Private Sub teilEinsetzen(ByVal teil As Object(), ByVal id As Integer)
+        Dim pos As Integer = rahmen(0).getIndex(id)
+        Dim gruppe As Integer = rahmen(pos).idGruppenRahmen
+        rahmen(pos) = CType(teil(0), ClassRahmen).copy()
+        rahmen(pos).id = id
+        rahmen(pos).idGruppenRahmen = gruppe
+        ' The content copies carry the old id, so the slot is found before they replace it.
+        If TypeOf teil(1) Is ClassSchrift Then
+            pos = schrift(0).getIndex(id)
+            schrift(pos) = schrift(0).copy(CType(teil(1), ClassSchrift))
+            schrift(pos).id = id
+        ElseIf TypeOf teil(1) Is ClassForm Then
+            pos = formen(0).getIndex(id)
+            formen(pos) = formen(0).copy(CType(teil(1), ClassForm))
+            formen(pos).id = id
+        Else
+            pos = kalender(0).getIndex(id)
+            Dim neu As ClassKalender = kalender(0).copy(CType(teil(1), ClassKalender))
+            For Each eigenschaft In GetType(ClassKalender).GetProperties().Where(Function(e) e.Name.StartsWith("id", StringComparison.OrdinalIgnoreCase))
+                eigenschaft.SetValue(neu, eigenschaft.GetValue(kalender(pos), Nothing), Nothing)
+            Next
+            kalender(pos) = neu
+            Dim kinder() As ClassRahmen = rahmen.Where(Function(k) k.idSeite = -1 And k.idGruppenRahmen = id).ToArray()
+            For k = 0 To kinder.Length - 1
+                teilEinsetzen(CType(teil(2), Object())(k), kinder(k).id)
+            Next
+        End If
     End Sub
 
     ''' <summary>

@@ -84,6 +84,24 @@ Public Class AnordnenTest
     End Sub
 
     <Fact>
+    Public Sub PositionsfelderNehmenJedenWertAufDerSeite()
+        Wählen(a)
+        p.Auf(Sub()
+                  formmain.NumericUpDownRahmenLinks.Value = 200
+                  formmain.NumericUpDownRahmenOben.Value = 280
+              End Sub)
+        Assert.Equal(New PointF(200, 280), Rect(a).Location)
+    End Sub
+
+    <Fact>
+    Public Sub NachSeitenwechselÄndertPositionsseiteKeinenRahmen()
+        Wählen(a)
+        Klick(formmain.ToolStripMenuItemInsertNewPage)
+        p.Auf(Sub() formmain.NumericUpDownRahmenLinks.Value = 12)
+        Assert.Equal(New RectangleF(30, 40, 50, 20), Rect(a))
+    End Sub
+
+    <Fact>
     Public Sub PositionRichtetAnDenSeitenrändernAus()
         Wählen(a)
         Klick(formmain.ToolStripMenuItemLeft)
@@ -166,6 +184,21 @@ Public Class AnordnenTest
     End Sub
 
     <Fact>
+    Public Sub KalenderGehtÜberDieZwischenablage()
+        Dim k As Integer = p.Auf(Function() seite(ClassSeite.index).addRahmen(ClassRahmen.MyRahmentyp.Kalender))
+        Wählen(k)
+        Klick(formmain.ToolStripMenuItemCopy)
+        Klick(formmain.ToolStripMenuItemPaste)
+        Dim neu As Integer = Ebenen().Last()
+        Assert.Equal({a, b, k, neu}, Ebenen())
+        Assert.Equal(neu, p.Auf(Function() R(kalender(kalender(0).getIndex(neu)).IdSchriftTitel).idGruppenRahmen))
+        Klick(formmain.ToolStripMenuItemCut)
+        Assert.Equal({a, b, k}, Ebenen())
+        Klick(formmain.ToolStripMenuItemPaste)
+        Assert.Equal(ClassRahmen.MyRahmentyp.Kalender, p.Auf(Function() R(Ebenen().Last()).typ))
+    End Sub
+
+    <Fact>
     Public Sub LöschenEntferntRahmenUndInhalt()
         Wählen(b)
         Klick(formmain.ToolStripButtonDelete)
@@ -210,6 +243,18 @@ Public Class AnordnenTest
         Assert.Equal(60, Rect(b).X)
         Klick(formmain.ToolStripMenuItemRedo)
         Assert.Equal(10, Rect(b).X)
+    End Sub
+
+    <Fact>
+    Public Sub UndoUndRedoZeigenDieWiederhergestelltePosition()
+        Wählen(a)
+        p.Auf(Sub() formmain.NumericUpDownRahmenOben.Value = 100)
+        p.Auf(Sub() formmain.NumericUpDownRahmenOben.Value = 50)
+        Klick(formmain.ToolStripMenuItemUndo)
+        Assert.Equal(100, Rect(a).Y)
+        PositionZeigt(a)
+        Klick(formmain.ToolStripMenuItemRedo)
+        PositionZeigt(a)
     End Sub
 
     <Fact>
