@@ -1052,7 +1052,7 @@ Public Class ClassForm
                             Dim stiftRahmen As New Pen(Color.Black)
                             stiftRahmen.Brush = brushSchatten
                             stiftRahmen.Alignment = Drawing2D.PenAlignment.Inset
-                            stiftRahmen.Width = rahmenStärke
+                            stiftRahmen.Width = sf.stiftBreite(rahmenStärke, p_gr)
                             stiftRahmen.DashStyle = CType(rahmenLinienart, Drawing2D.DashStyle)
                             'Schatten Transparenz zuschneiden
                             If .clipProzente > 0 Then p_gr.TranslateClip((rec_Schatten.X - rec_Container.X), (rec_Schatten.Y - rec_Container.Y))
@@ -1119,7 +1119,7 @@ Public Class ClassForm
                                     'Brush
                                     stiftRahmen3D.Brush = brushSchatten
                                     stiftRahmen3D.Alignment = Drawing2D.PenAlignment.Inset
-                                    stiftRahmen3D.Width = rahmenStärke
+                                    stiftRahmen3D.Width = sf.stiftBreite(rahmenStärke, p_gr)
                                     stiftRahmen3D.DashStyle = CType(rahmenLinienart, Drawing2D.DashStyle)
                                     If .clipProzente > 0 Then p_gr.TranslateClip((rec_Schatten.X - rec_Container.X), (rec_Schatten.Y - rec_Container.Y))
                                     p_gr.DrawPath(stiftRahmen3D, pfad_Schatten3D)
@@ -1250,7 +1250,15 @@ Public Class ClassForm
                             cm.Matrix33 = CSng(1 - (255 - rahmen(rahmen(0).getIndex(id)).transparenz) / 256)
                             ia.SetColorMatrix(cm)
                         End If
-                        Dim tb As New TextureBrush(image, New Rectangle(0, 0, image.Width, image.Height), ia)
+                        ' Mono's texture brush ignores ImageAttributes, so the picture is drawn through
+                        ' ia first, from a 32-bit copy (libgdiplus drops the alpha of a 24-bit JPEG
+                        ' there); the brush keeps ia's default wrap mode, Clamp.
+                        Dim bildMitIA As New Bitmap(image.Width, image.Height)
+                        Using g As Graphics = Graphics.FromImage(bildMitIA), quelle As New Bitmap(image)
+                            g.DrawImage(quelle, New Rectangle(0, 0, image.Width, image.Height), 0, 0, image.Width, image.Height, GraphicsUnit.Pixel, ia)
+                        End Using
+                        Dim tb As New TextureBrush(bildMitIA, WrapMode.Clamp)
+                        bildMitIA.Dispose()
                         ' The translate is followed by a prepended scale, so the image is scaled
                         ' first and then placed at the box corner, which anchors the tiles there.
                         mat_image.Translate(rec_Container.X, rec_Container.Y)
@@ -1386,7 +1394,7 @@ Public Class ClassForm
             End Select
             'line
             stiftRahmen.Alignment = Drawing2D.PenAlignment.Inset
-            stiftRahmen.Width = rahmenStärke
+            stiftRahmen.Width = sf.stiftBreite(rahmenStärke, p_gr)
             ' The stored number is cast straight to DashStyle: 0 solid, 1 dash, 2 dot, 3 dash-dot,
             ' 4 dash-dot-dot.
             stiftRahmen.DashStyle = CType(rahmenLinienart, Drawing2D.DashStyle)

@@ -328,6 +328,17 @@ Public Class ClassSFTool
     End Function
 
     ''' <summary>
+    ''' The width for a pen of breite page units drawn in p_gr. Mono's libgdiplus draws a pen width
+    ''' without the page unit, so on millimetre pages it is scaled to device units there: pixels, or
+    ''' on the printer's Graphics (the one without visible bounds) points, whatever its DpiX.
+    ''' Elsewhere the width stays as it is.
+    ''' </summary>
+    Function stiftBreite(ByVal breite As Single, ByVal p_gr As Graphics) As Single
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse p_gr.PageUnit <> GraphicsUnit.Millimeter Then Return breite
+        Return breite * If(p_gr.VisibleClipBounds.IsEmpty, 72, p_gr.DpiX) / 25.4!
+    End Function
+
+    ''' <summary>
     ''' Cuts the centre of bild to the aspect ratio of r, so stretching it to r does not distort
     ''' it. Nothing gives Nothing. The input is disposed.
     ''' </summary>

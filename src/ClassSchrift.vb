@@ -1897,7 +1897,7 @@ Public Class ClassSchrift
             ' The pen width is rahmenStärke in page units. rahmenLinienart is cast straight to
             ' DashStyle, where 0, the default from neu, is Solid.
             av_penRahmen.Alignment = System.Drawing.Drawing2D.PenAlignment.Inset
-            av_penRahmen.Width = rahmenStärke
+            av_penRahmen.Width = sf.stiftBreite(rahmenStärke, p_gr)
             av_penRahmen.DashStyle = CType(rahmenLinienart, System.Drawing.Drawing2D.DashStyle)
             If rahmenSichtbar Then
                 p_gr.DrawPath(av_penRahmen, gp)

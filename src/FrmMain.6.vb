@@ -469,7 +469,7 @@ Partial Public Class FrmMain
         Me.Label37.Text = "ID"
         Me.Label37.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         'ToolStripTabLinks
-        Me.ToolStripTabLinks.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStripTabLinks.BackColor = System.Drawing.SystemColors.Control
         Me.ToolStripTabLinks.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStripTabLinks.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonHintergrund, Me.ToolStripButtonDesign, Me.ToolStripButtonBild, Me.ToolStripButtonRahmen, Me.ToolStripButtonAusrichten, Me.ToolStripButtonDatenwahl})
         Me.ToolStripTabLinks.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.VerticalStackWithOverflow
@@ -494,7 +494,7 @@ Partial Public Class FrmMain
         Me.ToolStripButtonDesign.Name = "ToolStripButtonDesign"
         Me.ToolStripButtonDesign.Size = New System.Drawing.Size(145, 20)
         Me.ToolStripButtonDesign.Text = "  Design"
-        Me.ToolStripButtonDesign.ToolTipText = "Das  Lernvideo wird geladen und gestartet"
+        Me.ToolStripButtonDesign.ToolTipText = "Fügt ein Design aus der Auswahl ein"
         'ToolStripButtonBild
         Me.ToolStripButtonBild.Image = CType(resources.GetObject("ToolStripButtonBild.Image"), System.Drawing.Image)
         Me.ToolStripButtonBild.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -502,7 +502,7 @@ Partial Public Class FrmMain
         Me.ToolStripButtonBild.Name = "ToolStripButtonBild"
         Me.ToolStripButtonBild.Size = New System.Drawing.Size(145, 20)
         Me.ToolStripButtonBild.Text = "  Bild"
-        Me.ToolStripButtonBild.ToolTipText = "Sucht nach aktuellen Versionen"
+        Me.ToolStripButtonBild.ToolTipText = "Fügt ein Bild aus der Auswahl ein"
         'ToolStripButtonRahmen
         Me.ToolStripButtonRahmen.Image = CType(resources.GetObject("ToolStripButtonRahmen.Image"), System.Drawing.Image)
         Me.ToolStripButtonRahmen.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -510,7 +510,7 @@ Partial Public Class FrmMain
         Me.ToolStripButtonRahmen.Name = "ToolStripButtonRahmen"
         Me.ToolStripButtonRahmen.Size = New System.Drawing.Size(145, 20)
         Me.ToolStripButtonRahmen.Text = "  Rahmen"
-        Me.ToolStripButtonRahmen.ToolTipText = " Zeigt die Webseite vom Hersteller"
+        Me.ToolStripButtonRahmen.ToolTipText = "Fügt einen Rahmen aus der Auswahl ein"
         'ToolStripButtonAusrichten
         Me.ToolStripButtonAusrichten.Image = CType(resources.GetObject("ToolStripButtonAusrichten.Image"), System.Drawing.Image)
         Me.ToolStripButtonAusrichten.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft

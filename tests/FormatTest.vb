@@ -195,7 +195,26 @@ Public Class FormatTest
             Assert.Equal(Color.Blue.ToArgb(), .rahmenColor1.ToArgb())
         End With
         ' The left edge of the frame is a blue band about 2 mm wide.
-        Assert.True(Anzahl(Seitenbild(), New RectangleF(r.X - 1.5!, r.Y + 10, 3, 20), Color.Blue) > 300)
+        Assert.True(Anzahl(Seitenbild(), New RectangleF(r.X - 1.5!, r.Y + 10, 3, 20), Color.Blue) > 2000)
+    End Sub
+
+    <Fact>
+    Public Sub TextRandlinieZweiMillimeterBreit()
+        p.NeuesDokument()
+        Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertText)
+        Dim r = p.Auf(Function() rahmen(rahmen(0).getIndex(id)).rect)
+        p.Auf(Sub()
+                  schrift(schrift(0).getIndex(id)).text = "I"
+                  formmain.ToolStripMenuItemEditOutline.PerformClick()
+                  formRahmen.CheckBoxSichtbar.Checked = True
+                  formRahmen.NumericUpDownStärke.Value = 2
+                  formRahmen.ComboBoxFarbart.SelectedIndex = 0
+                  Klick(formRahmen.PictureBoxFarbwahl, blau.X, blau.Y)
+              End Sub)
+        ' Across the middle of the letter its two outline edges are each about 2 mm (20 pixels) wide.
+        Dim bild = Seitenbild()
+        Dim zeilen = Enumerable.Range(CInt(r.Top * 10), CInt(r.Height * 10)).Where(Function(y) Anzahl(bild, New RectangleF(r.X, y / 10.0!, r.Width, 0.1!), Color.Blue) > 0).ToList()
+        Assert.True(Anzahl(bild, New RectangleF(r.X, zeilen(zeilen.Count \ 2) / 10.0!, r.Width, 0.1!), Color.Blue) > 20)
     End Sub
 
     <Fact>
