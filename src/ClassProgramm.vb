@@ -933,8 +933,8 @@ Partial Public Class ClassProgramm
         End Set
     End Property
     ''' <summary>
-    ''' Also sets InchWert: 2.54 when True, 1 when False. Example: a stored 4 times InchWert gives
-    ''' 10.16 with inch on and stays 4 with it off.
+    ''' Also sets InchWert: 25.4 (millimetres per inch) when True, 1 when False. Example: 4 shown
+    ''' times InchWert gives 101.6 mm with inch on and stays 4 with it off.
     ''' </summary>
     Public Property inch() As Boolean
         Get
@@ -943,7 +943,7 @@ Partial Public Class ClassProgramm
         Set(ByVal Value As Boolean)
             bool7 = Value
             If bool7 Then
-                InchWert = 2.54
+                InchWert = 25.4
             Else : InchWert = 1
             End If
         End Set
@@ -1412,6 +1412,8 @@ Partial Public Class ClassProgramm
     ''' they change anything. A new change makes the redo history invalid. n1 and n2 are not used.
     ''' </summary>
     Public Sub undoAdd(ByVal typ As MyUndotyp, ByVal id As Integer, ByVal n1 As Single, ByVal n2 As Single)
+        ' A frame without text, such as a picture frame, has no text to keep.
+        If typ = MyUndotyp.Schriftänderung AndAlso schrift(0).getIndex(id) < 0 Then Exit Sub
         listUndo.Add(undoSichern(typ, id))
         listRedo.Clear()
         undoButtons()

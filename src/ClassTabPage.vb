@@ -646,12 +646,12 @@ Public Class ClassTabPage
 
 
     ''' <summary>
-    ''' Shows the margins of the current page in the margin boxes. They are divided by 2.54 when
-    ''' inches are chosen, so a margin of 2.54 appears as 1. NumericUpDown.Value throws if a result
+    ''' Shows the margins of the current page in the margin boxes. They are divided by 25.4 when
+    ''' inches are chosen, so a margin of 25.4 appears as 1. NumericUpDown.Value throws if a result
     ''' lies outside the box's Minimum and Maximum.
     ''' </summary>
     Sub randAnzeigen()
-        Dim teiler As Single = If(prg.inch, 2.54!, 1)
+        Dim teiler As Single = If(prg.inch, 25.4!, 1)
         Dim setzen As Boolean = prg.optionenSetzen
         prg.optionenSetzen = True
         With formmain

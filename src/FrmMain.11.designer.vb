@@ -654,7 +654,6 @@ Partial Public Class FrmMain
         Me.LinkLabelBilddatei.TabIndex = 98
         Me.LinkLabelBilddatei.TabStop = True
         Me.LinkLabelBilddatei.Text = "Bilddatei ..."
-        Me.LinkLabelBilddatei.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'TextBoxData29
         '

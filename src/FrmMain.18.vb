@@ -108,6 +108,7 @@ Partial Public Class FrmMain
     Private Sub ToolStripButtonData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonData.Click, ToolStripMenuItemDatabase.Click, LinkLabelEditDatagrid.LinkClicked
         BindingContext(prg.dataset.Tables(0)).EndCurrentEdit()
         FrmDatenbank.ShowDialog()
+        CType(BindingContext(prg.dataset.Tables(0)), CurrencyManager).Refresh()
         datensatzZeigen(prg.dataIndex)
     End Sub
 

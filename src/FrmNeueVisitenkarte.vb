@@ -710,8 +710,8 @@ Public Class FrmNeueVisitenkarte
     End Sub
 
     ''' <summary>
-    ''' Width and height are multiplied back by prg.InchWert. Margins, spacing and counts are stored
-    ''' in prg as shown in their handlers.
+    ''' Lengths are multiplied back by prg.InchWert. Counts are stored in prg as shown in their
+    ''' handlers.
     ''' </summary>
     Private Sub NumericUpDownWidht_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownWidht.LostFocus
         prg.KarteBreite = CSng(Me.NumericUpDownWidht.Value) * prg.InchWert
@@ -753,7 +753,7 @@ Public Class FrmNeueVisitenkarte
     End Sub
 
     Private Sub NumericUpDownLeftBound_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownLeftBound.LostFocus
-        prg.KarteRandLinks = CSng(Me.NumericUpDownLeftBound.Value)
+        prg.KarteRandLinks = CSng(Me.NumericUpDownLeftBound.Value) * prg.InchWert
         Me.PictureBoxPreview.Refresh()
         If EigeneEinstellung > 0 Then
             prg.etiketten(Me.ComboBoxEtiketten.SelectedIndex, 7) = CSng(Me.NumericUpDownLeftBound.Value * 10)
@@ -763,7 +763,7 @@ Public Class FrmNeueVisitenkarte
     End Sub
 
     Private Sub NumericUpDownTopbound_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownTopbound.LostFocus
-        prg.KarteRandOben = CSng(Me.NumericUpDownTopbound.Value)
+        prg.KarteRandOben = CSng(Me.NumericUpDownTopbound.Value) * prg.InchWert
         Me.PictureBoxPreview.Refresh()
         If EigeneEinstellung > 0 Then
             prg.etiketten(Me.ComboBoxEtiketten.SelectedIndex, 8) = CSng(Me.NumericUpDownTopbound.Value * 10)
@@ -773,7 +773,7 @@ Public Class FrmNeueVisitenkarte
     End Sub
 
     Private Sub NumericUpDownSpaceX_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownSpaceX.LostFocus
-        prg.KarteAbstandX = CSng(Me.NumericUpDownSpaceX.Value)
+        prg.KarteAbstandX = CSng(Me.NumericUpDownSpaceX.Value) * prg.InchWert
         Me.PictureBoxPreview.Refresh()
         If EigeneEinstellung > 0 Then
             prg.etiketten(Me.ComboBoxEtiketten.SelectedIndex, 5) = CSng(Me.NumericUpDownSpaceX.Value * 10)
@@ -784,7 +784,7 @@ Public Class FrmNeueVisitenkarte
     End Sub
 
     Private Sub NumericUpDownSpaceY_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownSpaceY.LostFocus
-        prg.KarteAbstandY = CSng(Me.NumericUpDownSpaceY.Value)
+        prg.KarteAbstandY = CSng(Me.NumericUpDownSpaceY.Value) * prg.InchWert
         Me.PictureBoxPreview.Refresh()
         If EigeneEinstellung > 0 Then
             prg.etiketten(Me.ComboBoxEtiketten.SelectedIndex, 6) = CSng(Me.NumericUpDownSpaceY.Value * 10)
@@ -881,14 +881,14 @@ Public Class FrmNeueVisitenkarte
 
     Private Sub NumericUpDownLeftBound_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownLeftBound.ValueChanged
         If Me.NumericUpDownLeftBound.Focused = True Then
-            prg.KarteRandLinks = CSng(Me.NumericUpDownLeftBound.Value)
+            prg.KarteRandLinks = CSng(Me.NumericUpDownLeftBound.Value) * prg.InchWert
             Me.PictureBoxPreview.Refresh()
         End If
     End Sub
 
     Private Sub NumericUpDownTopbound_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownTopbound.ValueChanged
         If Me.NumericUpDownTopbound.Focused = True Then
-            prg.KarteRandOben = CSng(Me.NumericUpDownTopbound.Value)
+            prg.KarteRandOben = CSng(Me.NumericUpDownTopbound.Value) * prg.InchWert
             Me.PictureBoxPreview.Refresh()
 
         End If
@@ -896,14 +896,14 @@ Public Class FrmNeueVisitenkarte
 
     Private Sub NumericUpDownSpaceX_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownSpaceX.ValueChanged
         If Me.NumericUpDownSpaceX.Focused = True Then
-            prg.KarteAbstandX = CSng(Me.NumericUpDownSpaceX.Value)
+            prg.KarteAbstandX = CSng(Me.NumericUpDownSpaceX.Value) * prg.InchWert
             Me.PictureBoxPreview.Refresh()
         End If
     End Sub
 
     Private Sub NumericUpDownSpaceY_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownSpaceY.ValueChanged
         If Me.NumericUpDownSpaceY.Focused = True Then
-            prg.KarteAbstandY = CSng(Me.NumericUpDownSpaceY.Value)
+            prg.KarteAbstandY = CSng(Me.NumericUpDownSpaceY.Value) * prg.InchWert
             Me.PictureBoxPreview.Refresh()
         End If
     End Sub

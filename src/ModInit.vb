@@ -34,7 +34,7 @@ Module ModInit
 #End Region
 #Region "Objekte"
     ''' <summary>
-    ''' These are two-slot arrays. main fills only slot 0, and slot 1 stays Nothing here.
+    ''' These are two-slot arrays. main fills slot 0, and slot 1 stays Nothing here, but for dokument(1).
     ''' </summary>
     Public dokument() As ClassDokument = {Nothing, Nothing}
     Public seite() As ClassSeite = {Nothing, Nothing}
@@ -296,7 +296,9 @@ Module ModInit
 
             'Objekte inizialisieren
 
-            dokument(0) = New ClassDokument
+            ' Slot 1 is an empty document that counts for none: the new-card dialog writes into it
+            ' before a document is made.
+            dokument = {New ClassDokument, New ClassDokument}
             ' count is reset after dokument(0) is built. Whatever that constructor did to the
             ' shared count is discarded, and counting starts from zero.
             ClassDokument.count = 0

@@ -167,6 +167,26 @@ Public Class DatenTest
     End Sub
 
     <Fact>
+    Public Sub ListeÄndertDenNamenImFeld()
+        KarteMitNachname()
+        Eingeben("Maier")
+        p.Dialog(Of FrmDatenbank)(Sub() formmain.ToolStripButtonData.PerformClick(),
+                                  Sub(f)
+                                      f.DataGridViewDaten.CurrentCell = f.DataGridViewDaten.Rows(0).Cells(5)
+                                      f.DataGridViewDaten.BeginEdit(True)
+                                      f.DataGridViewDaten.EditingControl.Text = "Huber"
+                                      f.ButtonOk.PerformClick()
+                                  End Sub)
+        ' The field is entered and left again.
+        p.Auf(Sub()
+                  formmain.TextBoxData5.Focus()
+                  formmain.TextBoxDataPos.Focus()
+              End Sub)
+        Assert.Equal("Huber", p.Auf(Function() formmain.TextBoxData5.Text))
+        Assert.Equal({"Huber"}, Nachnamen())
+    End Sub
+
+    <Fact>
     Public Sub BilddateiKommtInDenAktuellenDatensatz()
         KarteMitNachname()
         ' The picture column is shown as the wizard shows it on a card with a picture.
@@ -206,6 +226,19 @@ Public Class DatenTest
         ' Layout 2 puts Nachname left-aligned at 20 mm under the company line.
         Assert.Equal(StringAlignment.Near, p.Auf(Function() schrift(schrift(0).getIndex(rahmen(1).id)).StringformatAlignment))
         Assert.Equal(20.0!, p.Auf(Function() rahmen(1).y))
+    End Sub
+
+    <Fact>
+    Public Sub TextausrichtungOrdnetEineKarteMitBild()
+        ' The wizard's card: "mit Bild" is ticked, so it has a picture frame (Data30).
+        p.Dialog(Of FrmNeueVisitenkarte)(Sub() formmain.ToolStripMenuItemNew.PerformClick(), Sub(f) f.ButtonOk.PerformClick())
+        p.Dialog(Of FrmTextausrichtung)(Sub() formmain.ToolStripButtonAusrichten.PerformClick(),
+                                        Sub(f)
+                                            f.ButtonAusrichtung2.PerformClick()
+                                            f.ButtonOk.PerformClick()
+                                        End Sub)
+        ' Layout 2 starts the lines at 26 mm and stacks them: Data11 one 9-point line under Data7.
+        Assert.Equal({26.0!, 30.0!}, p.Auf(Function() {rahmen.Skip(1).First(Function(r) r.key = "Data7").y, rahmen.Skip(1).First(Function(r) r.key = "Data11").y}))
     End Sub
 
     <Fact>

@@ -36,6 +36,28 @@ Public Class KarteTest
                   Assert.Equal(30.0!, rahmen(rahmen(0).getIndex(text)).breite)
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ZollWerdenZuMillimetern()
+        Dim vorher As Single() = p.Auf(Function() {prg.KarteBreite, prg.KarteRandLinks})
+        p.Dialog(Of FrmNeueVisitenkarte)(Sub() formmain.ToolStripMenuItemNew.PerformClick(),
+                                         Sub(f)
+                                             f.RadioButtonInch.Checked = True
+                                             ' Typed in: 3 inches wide, 1 inch left margin; then back to mm.
+                                             f.NumericUpDownWidht.Focus()
+                                             f.NumericUpDownWidht.Value = 3
+                                             f.NumericUpDownLeftBound.Focus()
+                                             f.NumericUpDownLeftBound.Value = 1
+                                             f.RadioButtonMM.Checked = True
+                                             f.ButtonOk.PerformClick()
+                                         End Sub)
+        Assert.Equal({76.2!, 25.4!}, p.Auf(Function() {dokument(1).breite, dokument(1).KarteRandlins}))
+        ' The dialog keeps its values for the next sheets; the other tests expect the usual ones.
+        p.Auf(Sub()
+                  prg.KarteBreite = vorher(0)
+                  prg.KarteRandLinks = vorher(1)
+              End Sub)
+    End Sub
 End Class
 
 ''' <summary>
@@ -152,5 +174,27 @@ Public Class RechnungTest
                   GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
               End Sub)
         Assert.Equal({"42", "42"}, p.Auf(Function() {formmain.TextBoxReNr.Text, prg.ReRechnungsnummer}))
+    End Sub
+End Class
+
+''' <summary>
+''' Labels right after the start, before any document is open.
+''' </summary>
+<Collection("SF-Etikett")>
+Public Class EtikettTest
+    Private ReadOnly p As ProgrammFixture
+
+    Public Sub New(ByVal fixture As EtikettFixture)
+        p = fixture
+    End Sub
+
+    <Fact>
+    Public Sub RundeEtikettenGleichNachDemStart()
+        p.Dialog(Of FrmNeueVisitenkarte)(Sub() formmain.ToolStripMenuItemNew.PerformClick(),
+                                         Sub(f)
+                                             f.CheckBoxRound.Checked = True
+                                             f.ButtonOk.PerformClick()
+                                         End Sub)
+        Assert.True(p.Auf(Function() dokument(1).karteRund))
     End Sub
 End Class
