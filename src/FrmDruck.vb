@@ -1284,6 +1284,11 @@ Partial Public Class FrmDruck
     ''' first sheet, 0 on every later one.
     ''' </summary>
     Private startFeld As Integer
+    ''' <summary>
+    ''' The saved tab position, read before InitializeComponent, whose Minimum of NumericUpDownTab
+    ''' sets the field to 1 and with it prg.tabPosition.
+    ''' </summary>
+    Private tabPosition As Integer = prg.tabPosition
 
     ''' <summary>
     ''' Fills the printer list (the stored printer, else the default one), the fields from prg and
@@ -1313,7 +1318,7 @@ Partial Public Class FrmDruck
         CheckBoxSchnittmarkten.Checked = prg.schnittmarken
         CheckBoxTab.Checked = prg.tabDrucken
         TextBoxTab.Text = prg.tabText
-        NumericUpDownTab.Value = prg.tabPosition
+        NumericUpDownTab.Value = tabPosition
         PictureBoxTab.BackColor = prg.tabColor
         RadioButtonSide.Checked = prg.druckSeitenweise
         RadioButtonCard.Checked = Not prg.druckSeitenweise
@@ -1396,11 +1401,14 @@ Partial Public Class FrmDruck
     ''' counters start over: the front pass, the copies of NumericUpDownAnzahl, the first page and
     ''' card, the first serial number and the first record of the range. When the front pass of a
     ''' card leaves a back pass (nochzudrucken refilled), the sheets go back into the printer and
-    ''' the backs follow as a second job.
+    ''' the backs follow as a second job. Afterwards the record and serial number of the data panel
+    ''' are back.
     ''' </summary>
     Private Sub drucken(ByVal vorschau As Boolean)
         Dim doc As Printing.PrintDocument = PrintDocumentKarte
         Dim rows As DataRowCollection = prg.dataset.Tables(0).Rows
+        Dim datensatz As Integer = prg.dataIndex
+        Dim nummer As Integer = prg.seriennummer
 
         Select Case sf.ProgrammName
             Case "SF-Visitenkarte", "SF-Etikett"
@@ -1435,6 +1443,8 @@ Partial Public Class FrmDruck
             PrintPreviewDialog1.Document = doc
             PrintPreviewDialog1.ShowDialog(Me)
         Else
+            ' Mono's preview leaves its own print controller in the document.
+            doc.PrintController = New Printing.StandardPrintController
             doc.Print()
             If durchlauf = 1 And nochzudrucken > 0 Then
                 sf.MSG("Drucken", "Bitte legen Sie die bedruckten Blätter für die Rückseiten wieder in den Drucker.", ClassSFTool.MyMessageBox.Ok)
@@ -1443,6 +1453,8 @@ Partial Public Class FrmDruck
             End If
         End If
         prg.vorschau = False
+        prg.dataIndex = datensatz
+        prg.seriennummer = nummer
     End Sub
 
     ''' <summary>
@@ -1522,7 +1534,10 @@ Partial Public Class FrmDruck
         Dim feld As New RectangleF(s.breite - 10, (prg.tabPosition - 1) * s.höhe / 10, 10, s.höhe / 10)
 
         g.FillRectangle(New SolidBrush(prg.tabColor), feld)
-        g.DrawString(prg.tabText, New Font("Arial", 8), Brushes.Black, feld)
+        ' The position goes into the transform: libgdiplus takes DrawString's own coordinates as
+        ' device units (points on paper, pixels in the preview).
+        g.TranslateTransform(feld.X, feld.Y)
+        g.DrawString(prg.tabText, New Font("Arial", 8), Brushes.Black, 0, 0)
     End Sub
 
     ''' <summary>
@@ -1546,9 +1561,11 @@ Partial Public Class FrmDruck
             g.DrawLine(p, punkt.X - 5, punkt.Y, punkt.X + 5, punkt.Y)
             g.DrawLine(p, punkt.X, punkt.Y - 5, punkt.X, punkt.Y + 5)
         Next
+        ' As for the register tab, the position goes into the transform.
+        g.TranslateTransform(20, 140)
         g.DrawString("Die Kreuze liegen 10 mm vom linken und oberen Blattrand und 190 mm bzw. 270 mm auseinander." & vbCrLf & _
                      "Abweichungen der Lage unter ""Ausdruck nach links / rechts"" und ""nach oben / unten"" eintragen," & vbCrLf & _
-                     "Abweichungen der Abstände unter Breite und Höhe in Prozent.", New Font("Arial", 8), Brushes.Black, 20, 140)
+                     "Abweichungen der Abstände unter Breite und Höhe in Prozent.", New Font("Arial", 8), Brushes.Black, 0, 0)
         e.HasMorePages = False
         blattAbschluss(g)
     End Sub

@@ -6,7 +6,8 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' Starts a new document for the running product. Business cards, labels and CD covers are set
     ''' up by their wizards; the other products get one page in the format of seite_std, and the
-    ''' calendar also gets a calendar that fills the page inside its margins.
+    ''' calendar also gets a calendar that fills the page inside its margins. A greeting card gets
+    ''' the A4 print layout of FrmDruck and its back page.
     ''' </summary>
     Private Sub ToolStripMenuItemNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemNew.Click, ToolStripButtonNew.Click, ButtonNeu.Click
         If sf.ProgrammName = "SF-Visitenkarte" Or sf.ProgrammName = "SF-Etikett" Then
@@ -32,6 +33,10 @@ Partial Public Class FrmMain
                     .breite = seite(1).breite - seite(1).randlinks - seite(1).randrechts
                     .höhe = seite(1).höhe - seite(1).randoben - seite(1).randunten
                 End With
+            End If
+            If sf.ProgrammName = "SF-Karte" Then
+                dokument(1).Key = "A4"
+                dokument(1).addSeite("Rückseite")
             End If
             dokument(1).seiteIndex = 1
             anzeige.Breite = dokument(1).breite

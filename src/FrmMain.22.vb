@@ -4,7 +4,6 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' Datei › Drucken and Vorschau and their toolbar buttons open the print window for
     ''' dokument(1); the preview entries set prg.vorschau, so the window shows the preview at once.
-    ''' Printing moves prg.dataIndex on, so the page is drawn again afterwards.
     ''' </summary>
     Private Sub ToolStripMenuItemPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemPrint.Click, ToolStripButtonPrint.Click, ToolStripMenuItemPreview.Click, ToolStripButtonPreview.Click
         Dim druck As New FrmDruck

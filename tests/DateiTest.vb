@@ -220,9 +220,10 @@ Public Class KarteDateiTest
     End Sub
 
     <Fact>
-    Public Sub NeuGibtEineLeereSeite()
+    Public Sub NeuGibtEineLeereKarte()
         p.Auf(Sub() formmain.ToolStripButtonNew.PerformClick())
-        Assert.Equal(1, p.Auf(Function() dokument(1).seiteAnzahl))
+        ' The front and the back of the A4 card.
+        Assert.Equal(2, p.Auf(Function() dokument(1).seiteAnzahl))
         Assert.Equal({210.0!, 297.0!}, p.Auf(Function() {seite(1).breite, seite(1).höhe}))
         Assert.Equal(0, p.Auf(Function() ClassRahmen.count))
     End Sub

@@ -43,16 +43,17 @@ Public MustInherit Class DruckTestBasis
     End Function
 
     ''' <summary>
-    ''' Opens Datei › Drucken, sets the print window's fields with einstellen, clicks Drucken and
-    ''' returns the PDF the printer wrote: the newest one after the click in the folders cups-pdf
-    ''' writes to (the home of the user the job runs as, or its spool folder for anonymous jobs).
+    ''' Opens Datei › Drucken, sets the print window's fields with einstellen, clicks Drucken (or the
+    ''' button knopf) and returns the PDF the printer wrote: the newest one after the click in the
+    ''' folders cups-pdf writes to (the home of the user the job runs as, or its spool folder for
+    ''' anonymous jobs).
     ''' </summary>
-    Protected Function Drucken(Optional ByVal einstellen As Action(Of Form) = Nothing) As String
+    Protected Function Drucken(Optional ByVal einstellen As Action(Of Form) = Nothing, Optional ByVal knopf As String = "ButtonDrucken") As String
         Dim start As Date = Now.AddSeconds(-1)
         p.Dialog(Sub() formmain.ToolStripMenuItemPrint.PerformClick(), Function(f) f.GetType().Name = "FrmDruck",
                  Sub(f)
                      If einstellen IsNot Nothing Then einstellen(f)
-                     Feld(Of Button)(f, "ButtonDrucken").PerformClick()
+                     Feld(Of Button)(f, knopf).PerformClick()
                  End Sub)
         Dim ordner = {Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"), "/root/PDF", "/var/spool/cups-pdf/ANONYMOUS"}
         Dim bis As Date = Now.AddSeconds(90)
@@ -144,9 +145,49 @@ Public Class DruckKarteTest
                 ' The frame's left edge at 50 mm lands 2 mm further right.
                 Assert.Equal(52, LinkerRand(bild, 40, 110), 0)
             End Using
+            ' So does the note of the test sheet, 20 mm from the left and 140 mm down.
+            Using bild = Blatt(Drucken(Sub(f) Feld(Of Button)(f, "ButtonJustierdruck").PerformClick(), "FrmDrucken"))
+                Assert.Equal(22, LinkerRand(bild, 15, 141.5), 0)
+            End Using
         Finally
             p.Auf(Sub() prg.DruckKalibrierungX = 0)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub NeueKarteDrucktIhreTexteAufDerVorderseite()
+        p.Auf(Sub()
+                  formmain.ToolStripMenuItemNew.PerformClick()
+                  For Each y As Single In {40, 200}
+                      formmain.ToolStripMenuItemInsertText.PerformClick()
+                      rahmen(ClassRahmen.index).x = 30
+                      rahmen(ClassRahmen.index).y = y
+                  Next
+              End Sub)
+        ' Without a back, no prompt for the back sheets holds the print up.
+        Dim druck = Tasks.Task.Run(Function() Drucken())
+        Assert.True(druck.Wait(120000))
+        Using bild = Blatt(druck.Result)
+            Assert.InRange(LinkerRand(bild, 20, 41.5), 30, 40)
+            Assert.InRange(LinkerRand(bild, 20, 201.5), 30, 40)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DruckenNachDerVorschauDruckt()
+        RahmenSetzen(1, 30, 40, 20, 20)
+        ' Vorschau, shown and closed, then Drucken in the same print window.
+        Dim pdf = Drucken(Sub(f)
+                              f.BeginInvoke(Sub()
+                                                Dim vorschau = Application.OpenForms.OfType(Of PrintPreviewDialog)().First()
+                                                ProgrammFixture.Alle(vorschau).OfType(Of PrintPreviewControl)().First().Refresh()
+                                                vorschau.Close()
+                                            End Sub)
+                              Feld(Of Button)(f, "ButtonDruckvorschau").PerformClick()
+                          End Sub)
+        Using bild = Blatt(pdf)
+            Assert.True(Bemalt(bild, 40, 50))
+        End Using
     End Sub
 
     <Fact>
@@ -208,6 +249,9 @@ Public Class DruckVisitenkarteTest
                   End With
                   schrift(schrift(0).getIndex(id)).dataBind = 6
                   prg.SetDatababind()
+                  ' The data panel shows the last record.
+                  tab.selectButtonLinks(3)
+                  formmain.ButtonDataEnde.PerformClick()
               End Sub)
         RahmenSetzen(1, 5, 5)
         ' Seitendruck: one sheet, 2 × 5 cards from 15/13.5 mm, 85 × 54 mm, 10 mm apart sideways.
@@ -216,6 +260,8 @@ Public Class DruckVisitenkarteTest
                                  Feld(Of RadioButton)(f, "RadioButtonDataAll").Checked = True
                              End Sub)
         Assert.Equal(1, Seitenzahl(pdf))
+        ' Afterwards the record and the serial number are again those of the data panel.
+        Assert.Equal({9, 0}, p.Auf(Function() {prg.dataIndex, prg.seriennummer}))
         Using bild = Blatt(pdf)
             For karte As Integer = 0 To 9
                 Assert.True(Bemalt(bild, 15 + (karte Mod 2) * 95 + 10, 13.5! + (karte \ 2) * 54 + 10))
@@ -353,11 +399,17 @@ Public Class DruckOrdnerTest
                   seite(1).höhe = 280
               End Sub)
         RahmenSetzen(1, 10, 20)
+        ' The tab position chosen in one print window is kept for the next.
+        p.Dialog(Sub() formmain.ToolStripMenuItemPrint.PerformClick(), Function(f) f.GetType().Name = "FrmDruck",
+                 Sub(f)
+                     Feld(Of NumericUpDown)(f, "NumericUpDownTab").Value = 3
+                     Feld(Of Button)(f, "FrmDrucken").PerformClick()
+                 End Sub)
         Dim pdf = Drucken(Sub(f)
                                  Feld(Of CheckBox)(f, "CheckBoxTab").Checked = True
-                                 Feld(Of TextBox)(f, "TextBoxTab").Text = "A"
-                                 Feld(Of NumericUpDown)(f, "NumericUpDownTab").Value = 3
+                                 Feld(Of TextBox)(f, "TextBoxTab").Text = "A-K"
                              End Sub)
+        Assert.Contains("A-K", PdfText(pdf))
         Using bild = Blatt(pdf)
             Assert.True(Bemalt(bild, 15, 25))
             ' Tab 3 of 10 on the 280 mm label: 56..84 mm down its right 10 mm.
