@@ -459,6 +459,8 @@ Public Class ClassDaten
       formmain.ButtonBilder.Visible = False
       For i = 0 To ClassRahmen.count
         If rahmen(i).typ = ClassRahmen.MyRahmentyp.Kalender Then
+          ' Calendars paint the title from TextBoxTitle, so it takes the loaded one.
+          formmain.TextBoxTitle.Text = schrift(schrift(0).getIndex(kalender(kalender(0).getIndex(rahmen(i).id)).IdSchriftTitel)).text
           ' Looks up the calendar that belongs to this frame, then the frame of its picture; the
           ' button is shown if any such picture frame is visible.
           If rahmen(rahmen(0).getIndex(kalender(kalender(0).getIndex(rahmen(i).id)).IdRahmenBild)).sichtbar = True Then
@@ -520,8 +522,7 @@ Public Class ClassDaten
         WriteLine(1, sf.stringSave(ClassKalender.termin(monat, tag)))
         WriteLine(1, "-1")
         WriteLine(1, "")
-        ' A fully transparent colour (alpha 0) is saved as "", so on loading that day keeps
-        ' whatever colour it already had.
+        ' A fully transparent colour (alpha 0) is saved as "", which loads as no colour.
         If (ClassKalender.terminFarbeHintergrund(monat, tag).A) > 0 Then
           WriteLine(1, ClassKalender.terminFarbeHintergrund(monat, tag).ToArgb.ToString)
         Else
@@ -554,11 +555,11 @@ Public Class ClassDaten
         If ClassKalender.termin(monat, tag) = "#ERROR 448#" Then ClassKalender.termin(monat, tag) = ""
 
         ' The first read skips the empty line written after "-1"; the second holds the
-        ' background colour as an ARGB integer, or "" to leave the colour unchanged.
+        ' background colour as an ARGB integer, or "" for no colour.
         Input(1, Version)
         Input(1, Version)
 
-        If Version <> "" Then ClassKalender.terminFarbeHintergrund(monat, tag) = Color.FromArgb(CInt(Version))
+        ClassKalender.terminFarbeHintergrund(monat, tag) = If(Version <> "", Color.FromArgb(CInt(Version)), Color.Transparent)
       Next tag
     Next monat
   End Sub

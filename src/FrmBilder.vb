@@ -25,7 +25,16 @@ Public Class FrmBilder
     Private Sub ButtonBild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBild.Click
         formmain.OpenFileDialog1.Filter = "Bilder (*.jpg;*.png;*.bmp;*.gif)|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
         formmain.OpenFileDialog1.FileName = ""
-        If formmain.OpenFileDialog1.ShowDialog() = DialogResult.OK Then bildSetzen(formmain.OpenFileDialog1.FileName)
+        If formmain.OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        ' A file that is no picture leaves the month as it was.
+        Try
+            Image.FromFile(formmain.OpenFileDialog1.FileName).Dispose()
+        Catch ex As Exception
+            sf.MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Fehler beim Laden der Datei!") & vbNewLine & ex.Message, ClassSFTool.MyMessageBox.Ok)
+            sf.fehlerLog("Bilder - " & ex.Message)
+            Exit Sub
+        End Try
+        bildSetzen(formmain.OpenFileDialog1.FileName)
     End Sub
 
     Private Sub ButtonEntfernen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEntfernen.Click

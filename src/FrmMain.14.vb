@@ -45,13 +45,20 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' Asks for a picture file and shows it in a new Form frame filled with the picture, centred
-    ''' and in its own aspect ratio. Cancel inserts nothing.
+    ''' and in its own aspect ratio. Cancel, or a file that is no picture, inserts nothing.
     ''' </summary>
     Private Sub ToolStripMenuItemInsertImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemInsertImage.Click
         Dim id As Integer
         OpenFileDialog1.Filter = sprache.GetString("Bilddatei") & "|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Try
+            Image.FromFile(OpenFileDialog1.FileName).Dispose()
+        Catch ex As Exception
+            sf.MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Fehler beim Laden der Datei!") & vbNewLine & ex.Message, ClassSFTool.MyMessageBox.Ok)
+            sf.fehlerLog("Bild einfügen - " & ex.Message)
+            Exit Sub
+        End Try
 
         id = rahmenEinfügen(ClassRahmen.MyRahmentyp.Form)
         Using bild As Image = Image.FromFile(OpenFileDialog1.FileName)

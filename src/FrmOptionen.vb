@@ -60,6 +60,9 @@ Public Class FrmOptionen
             ClassKalender.feiertagOwn3Date = DateTimePicker3.Value
             ClassKalender.feiertagOwn4Date = DateTimePicker4.Value
             ClassKalender.feiertagOwn5Date = DateTimePicker5.Value
+            ' Drawing the calendars builds their holiday table anew.
+            kalender(0).imageNeuzeichnen()
+            anzeige.paint()
 
 
         End If

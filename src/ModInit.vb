@@ -1095,10 +1095,8 @@ Module ModInit
             formmain.PanelZoom.BackColor = Color.FromArgb(255, 214, 223, 247)
 
 
-            ' The window is 800 × 600 unless parameterLaden changed it. fensterMaximize overrides
-            ' this size when the form is shown.
-            formmain.Width = prg.FensterBreite
-            formmain.Height = prg.FensterHöhe
+            ' FrmMain_Load sets the saved size and position. fensterMaximize overrides them when
+            ' the form is shown.
             If prg.fensterMaximize = True Then formmain.WindowState = FormWindowState.Maximized
 
             ' The base name must match the full name of the embedded resource. GetString follows

@@ -17,6 +17,10 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono scales the form for its font before Load; the window is 800 × 600 at 0, 0 unless
+        ' parameterLaden read the saved bounds.
+        StartPosition = FormStartPosition.Manual
+        DesktopBounds = New Rectangle(prg.FensterX, prg.FensterY, prg.FensterBreite, prg.FensterHöhe)
         ToolStrip2.Visible = False
         CheckBoxKalenderMond.Checked = False
         CheckBoxKalenderTermine.Checked = False

@@ -69,6 +69,21 @@ Public Class DateiTest
     End Sub
 
     <Fact>
+    Public Sub GeöffneterKalenderZeigtSeinenTitel()
+        Dim datei As String = Path.Combine(ordner, "titel.kal")
+        p.Auf(Sub()
+                  formmain.ButtonNeu.PerformClick()
+                  formmain.TextBoxTitle.Text = "Familie Test"
+                  anzeige.paint()
+              End Sub)
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemSaveAs.PerformClick(), datei)
+        ' As at the next start, the box holds its preset title again.
+        p.Auf(Sub() formmain.TextBoxTitle.Text = "Mein Kalender")
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemOpen.PerformClick(), datei)
+        Assert.Equal("Familie Test", p.Auf(Function() schrift(schrift(0).getIndex(kalender(1).IdSchriftTitel)).text))
+    End Sub
+
+    <Fact>
     Public Sub GespeicherteDateiStehtAlsDatei1ImMenüUndÖffnetSich()
         Dim datei As String = Gespeichert("zuletzt.kal")
         Assert.True(p.Auf(Function() formmain.ToolStripMenuItemDatei1.Available))

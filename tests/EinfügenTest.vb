@@ -98,6 +98,24 @@ Public Class EinfügenTest
     End Sub
 
     <Fact>
+    Public Sub BildEinfügenMitKaputterDateiMeldetEsUndFügtNichtsEin()
+        p.NeuesDokument()
+        Dim datei = Path.Combine(Path.GetTempPath(), "kaputt.png")
+        File.WriteAllText(datei, "kein Bild")
+        ' The program's message comes after the file dialog; it is answered with OK.
+        Dim meldung = Task.Run(Function()
+                                   For i As Integer = 1 To 150
+                                       Threading.Thread.Sleep(200)
+                                       If p.Auf(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")) Then Return p.DialogeSchließen()
+                                   Next
+                                   Return 0
+                               End Function)
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemInsertImage.PerformClick(), datei)
+        Assert.Equal(1, meldung.Result)
+        Assert.Equal(0, p.Auf(Function() seite(ClassSeite.index).rahmenAnzahl))
+    End Sub
+
+    <Fact>
     Public Sub KalenderEinfügenFülltDieSeiteMitDemKalenderDesJahres()
         p.NeuesDokument()
         Dim id = Einfügen(p.Auf(Function() formmain.ToolStripMenuItemInsertKalender))

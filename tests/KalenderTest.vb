@@ -124,6 +124,19 @@ Public Class KalenderTest
         p.Auf(Sub() ClassKalender.termin(3, 3) = "")
     End Sub
 
+    <Fact>
+    Public Sub ImportGibtJedemTagDieFarbeDerDatei()
+        NeuerKalender()
+        Dim datei = Path.Combine(Path.GetTempPath(), "KalenderTest-Farben.txt")
+        File.Delete(datei)
+        p.Auf(Sub() ClassKalender.terminFarbeHintergrund(3, 5) = Color.Transparent)
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemExportTerms.PerformClick(), datei)
+        p.Auf(Sub() ClassKalender.terminFarbeHintergrund(3, 5) = Color.Red)
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemImportTerms.PerformClick(), datei)
+        ' The file gives 5 March no colour, so the red is gone.
+        Assert.Equal(0, ClassKalender.terminFarbeHintergrund(3, 5).A)
+    End Sub
+
     Private Shared Function Rot(ByVal bild As Bitmap) As Integer
         Dim n As Integer
         For y As Integer = 0 To bild.Height - 1 Step 2
@@ -275,5 +288,22 @@ Public Class KalenderTest
                                  End Sub)
         Assert.False(ClassKalender.feiertagFronleichnam)
         Jahr(Today.Year)
+    End Sub
+
+    <Fact>
+    Public Sub EigenerFeiertagGiltGleichNachOk()
+        NeuerKalender()
+        p.Auf(Sub() formmain.CheckBoxHolidays.Checked = True)
+        p.Dialog(Of FrmOptionen)(Sub() formmain.ButtonFeiertage.PerformClick(),
+                                 Sub(f)
+                                     f.ComboBoxLand.SelectedIndex = 2
+                                     f.CheckBoxOwn1.Checked = True
+                                     f.TextBoxOwn1.Text = "Omas Tag"
+                                     f.DateTimePicker1.Value = New Date(Today.Year, 1, 15)
+                                     f.ButtonOk.PerformClick()
+                                 End Sub)
+        ' The page is drawn again with the new holidays, without a change of year.
+        Assert.Equal("Omas Tag", ClassKalender.feiertag(1, 15))
+        p.Auf(Sub() ClassKalender.feiertagOwn1 = False)
     End Sub
 End Class
