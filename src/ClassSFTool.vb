@@ -302,20 +302,6 @@ Public Class ClassSFTool
     End Function
 
     ''' <summary>
-    ''' MeasureString in the page units of p_gr. Mono's libgdiplus measures in device pixels
-    ''' whatever the page unit and transform, so on millimetre pages the result is turned back into
-    ''' page units there; elsewhere it already is.
-    ''' </summary>
-    Function textGröße(ByVal p_gr As Graphics, ByVal text As String, ByVal schrift As Font) As SizeF
-        Dim s As SizeF = p_gr.MeasureString(text, schrift)
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso p_gr.PageUnit = GraphicsUnit.Millimeter Then
-            Dim m() As Single = p_gr.Transform.Elements
-            s = New SizeF(CSng(s.Width * 25.4 / p_gr.DpiX / Math.Sqrt(m(0) * m(0) + m(1) * m(1))), CSng(s.Height * 25.4 / p_gr.DpiY / Math.Sqrt(m(2) * m(2) + m(3) * m(3))))
-        End If
-        Return s
-    End Function
-
-    ''' <summary>
     ''' The transform for a texture or gradient brush drawn in p_gr. Mono's libgdiplus applies a brush
     ''' transform without the page unit, so on millimetre pages it is scaled to device pixels
     ''' there; elsewhere the matrix stays as it is.

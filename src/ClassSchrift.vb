@@ -1184,9 +1184,13 @@ Public Class ClassSchrift
         ' same Graphics is shifted.
         If drehung90 > 0 Then
             p_gr.TranslateTransform(r.X, r.Y)
-            ' Translate by the frame height, then rotate 90 degrees: the rotated content's
-            ' top-left lands on the frame's top-right corner, so turned text still sits inside the
-            ' frame. For 180 the offset is width and height; for 270 it is the width along y.
+            ' A quarter turn lays the text along the frame, so its box has the frame's height as
+            ' width and the frame's width as height.
+            If drehung90 = 90 Or drehung90 = 270 Then r.Size = New SizeF(r.Height, r.Width)
+            ' Translate by the frame width (the turned box's height), then rotate 90 degrees: the
+            ' rotated content's top-left lands on the frame's top-right corner, so turned text still
+            ' sits inside the frame. For 180 the offset is width and height; for 270 it is the
+            ' frame height along y.
             If drehung90 = 90 Then
                 p_gr.TranslateTransform(r.Height, 0)
                 p_gr.RotateTransform(90)
@@ -1319,10 +1323,14 @@ Public Class ClassSchrift
             ' at Size × zoom, so dividing by zoom keeps the path in unzoomed page units. Example:
             ' Size 12 at zoom 2 gives a 24 pt font and 24/72 = 0.333 inch before conversion, then
             ' the converted value is halved.
-            gp.AddString(txt, o_font.FontFamily, o_font.Style, sf.ZollinMM(o_font.Size * 0.013888888888888888) / anzeige.zoom, rBuffer, strFormat)
+            gp.AddString(txt, o_font.FontFamily, o_font.Style, sf.ZollinMM(o_font.Size * 0.013888888888888888) / anzeige.zoom * 100, New RectangleF(rBuffer.X * 100, rBuffer.Y * 100, rBuffer.Width * 100, rBuffer.Height * 100), strFormat)
         Else
-            gp.AddString(txt, o_font.FontFamily, o_font.Style, sf.ZollinMM(o_font.Size * 0.013888888888888888) / anzeige.zoom, r, strFormat)
+            gp.AddString(txt, o_font.FontFamily, o_font.Style, sf.ZollinMM(o_font.Size * 0.013888888888888888) / anzeige.zoom * 100, New RectangleF(r.X * 100, r.Y * 100, r.Width * 100, r.Height * 100), strFormat)
         End If
+        ' libgdiplus (Mono) rounds the letter steps of a path to whole units of its em size, so at
+        ' an em of a few millimetres the letters run into each other. The text is therefore laid
+        ' out 100 times as large and scaled back.
+        gp.Transform(New Matrix(0.01!, 0, 0, 0.01!, 0, 0))
 
 
         ' Shadow and fill are skipped for empty text. The frame outline below is still processed.
@@ -1331,7 +1339,8 @@ Public Class ClassSchrift
             ' bent around a circle. The x position becomes the angle, so the full text width makes
             ' one turn. The distance from the centre is the radius minus the point's y.
             If kreisförmig Then
-                roundPath.AddString(txt, o_font.FontFamily, o_font.Style, sf.ZollinMM(o_font.Size * 0.013888888888888888) / anzeige.zoom, New PointF(0, 0), New StringFormat())
+                roundPath.AddString(txt, o_font.FontFamily, o_font.Style, sf.ZollinMM(o_font.Size * 0.013888888888888888) / anzeige.zoom * 100, New PointF(0, 0), New StringFormat())
+                roundPath.Transform(New Matrix(0.01!, 0, 0, 0.01!, 0, 0))
                 ' These assignments write the stored alignment properties. After one circular
                 ' paint the element keeps Near/Near, even if kreisförmig is switched off again.
                 StringformatAlignment = StringAlignment.Near
@@ -2275,9 +2284,9 @@ Public Class ClassSchrift
         End If
     End Sub
     ''' <summary>
-    ''' Sets Size so that one line of text fills 80 percent of höhe. It measures a line in a font of
-    ''' 10 × zoom and scales 10 by the ratio. Example at zoom 1: höhe 10 and a measured line height
-    ''' of 4 give Size = 8 / 4 × 10 = 20.
+    ''' Sets Size so that one line of text fills 80 percent of höhe. It takes the line height of a
+    ''' 10 pt font in the page units of gr and scales 10 by the ratio. Example: höhe 10 and a line
+    ''' height of 4 give Size = 8 / 4 × 10 = 20. Size is in unzoomed points, as paint uses it.
     ''' </summary>
     Public Sub setStretchHeight(ByVal gr As System.Drawing.Graphics, ByVal höhe As Single)
         Dim av_font As Font
@@ -2287,9 +2296,10 @@ Public Class ClassSchrift
         ' Switches gr to millimetres and leaves it there. The measurement is taken in millimetres,
         ' and the rest of paint draws in this unit.
         gr.PageUnit = GraphicsUnit.Millimeter
-        av_font = New Font(fontName, 10 * anzeige.zoom)
+        av_font = New Font(fontName, 10)
         av_SizeF1 = gr.MeasureString("f", av_font)
-        av_SizeF = sf.textGröße(gr, "Tg", av_font)
+        ' GetHeight, unlike MeasureString under Mono, gives page units on every device and zoom.
+        av_SizeF.Height = av_font.GetHeight(gr)
         ' Conversion to Integer rounds to the nearest whole size, with banker's rounding at .5. A
         ' very small höhe can give 0, which the Font constructor in paint rejects.
         Size = CType(((höhe) / av_SizeF.Height) * 10, Integer)

@@ -12,6 +12,10 @@ Public Class ClassSeite
     Private Shared i21 As Integer
     Private Shared i22 As Integer
     Private Shared schrift1 As New Font("Arial", 10)
+    ''' <summary>
+    ''' True while FrmDruck draws a sheet for the printer, not for the preview.
+    ''' </summary>
+    Friend Shared aufDrucker As Boolean
 
     Private i1 As Integer
     Private i2 As Integer
@@ -321,6 +325,9 @@ Public Class ClassSeite
 
         If rechtsbündig Then ausrichtung.Alignment = StringAlignment.Far
         g.TranslateTransform(x, y)
+        ' libgdiplus (Mono) sizes text in screen pixels, which the printer takes as points (72 to
+        ' the inch), so printed text is scaled by 72 / screen dpi.
+        If aufDrucker And Type.GetType("Mono.Runtime") IsNot Nothing Then g.ScaleTransform(72 / (anzeige.y_mm * 25.4!), 72 / (anzeige.y_mm * 25.4!))
         g.DrawString(text, schrift1, Brushes.Black, 0, 0, ausrichtung)
         g.Restore(st)
     End Sub

@@ -61,6 +61,7 @@ Partial Public Class FrmDruck
         Dim g As Graphics = e.Graphics
 
         prg.drucken = True
+        ClassSeite.aufDrucker = Not prg.vorschau
         'Qualität auf hoch einstellen
         g.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
@@ -136,6 +137,7 @@ Partial Public Class FrmDruck
             g.DrawString("Sharewareversion - " & sf.ProgrammName, New Font("Arial", 6), Brushes.Gray, 10 / 25.4! * 72, 291 / 25.4! * 72)
         End If
         prg.drucken = False
+        ClassSeite.aufDrucker = False
     End Sub
 
     ''' <summary>

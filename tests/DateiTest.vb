@@ -139,6 +139,29 @@ Public Class DateiTest
     End Sub
 
     <Fact>
+    Public Sub AlsBildSpeichernZeigtDenMonatSoHochWieDerBildschirmBei100Prozent()
+        Dim datei As String = Path.Combine(ordner, "kalender.png")
+        p.Auf(Sub() formmain.ButtonNeu.PerformClick())
+        Dim monat As RectangleF = p.Auf(Function() rahmen(rahmen(0).getIndex(kalender(kalender(0).getIndex(rahmen(1).id)).IdSchriftMonat)).rect)
+        ' The height (mm) of the dark paint in the month frame, 1 mm of its edges left out.
+        Dim höhe = Function(bild As Bitmap, proMM As Single, versatz As Integer) As Single
+                       Dim zeilen = Enumerable.Range(CInt((monat.Top + 1) * proMM) + versatz, CInt((monat.Height - 2) * proMM)).
+                           Where(Function(y) Enumerable.Range(CInt((monat.Left + 1) * proMM) + versatz, CInt((monat.Width - 2) * proMM)).
+                           Any(Function(x) bild.GetPixel(x, y).GetBrightness() < 0.3)).ToList()
+                       Return (zeilen.Last - zeilen.First + 1) / proMM
+                   End Function
+        ' Saved at the zoom Neu chose (about 34 %), compared with the screen at 100 %.
+        Dim dpi As Integer = p.Auf(Function() prg.DpiExport)
+        p.Auf(Sub() prg.DpiExport = 100)
+        p.DateiDialog(Sub() formmain.ToolStripMenuItemImageExport.PerformClick(), datei)
+        p.Auf(Sub() prg.DpiExport = dpi)
+        p.Auf(Sub() formmain.ToolStripMenuItemZ100.PerformClick())
+        Using bild As New Bitmap(datei), schirm As Bitmap = p.Auf(Function() New Bitmap(formmain.PictureBoxAnzeige.Image))
+            Assert.Equal(höhe(schirm, p.Auf(Function() anzeige.y_mm), ClassAnzeige.seitenVersatz), höhe(bild, 100 / 25.4!, 0), 0.5)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RasterabstandBleibtFürDenNächstenStart()
         Dim vorher As Single = p.Auf(Function() prg.rasterLinieX)
         Try

@@ -178,6 +178,26 @@ Public Class FormatTest
     End Sub
 
     <Fact>
+    Public Sub KleineSchriftStehtSoWeitWieGroße()
+        p.NeuesDokument()
+        Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertText)
+        p.Auf(Sub()
+                  rahmen(rahmen(0).getIndex(id)).x = 10
+                  rahmen(rahmen(0).getIndex(id)).breite = 190
+                  schrift(schrift(0).getIndex(id)).text = "mmmmmmmm"
+              End Sub)
+        Dim r = p.Auf(Function() rahmen(rahmen(0).getIndex(id)).rect)
+        Dim breite = Function(größe As String) As Single
+                         p.Auf(Sub() formmain.ToolStripComboBoxFontSize.Text = größe)
+                         Dim bild = Seitenbild()
+                         Dim spalten = Enumerable.Range(CInt(r.Left * 10), CInt(r.Width * 10)).Where(Function(x) Enumerable.Range(CInt(r.Top * 10), CInt(r.Height * 10)).Any(Function(y) bild.GetPixel(x, y).G < 128)).ToList()
+                         Return spalten.Last - spalten.First
+                     End Function
+        ' At 8 pt the line is a tenth as wide as at 80 pt: its letters do not run into each other.
+        Assert.Equal(1, breite("8") * 10 / breite("80"), 0.03)
+    End Sub
+
+    <Fact>
     Public Sub RandlinieZweiMillimeterBlau()
         p.NeuesDokument()
         Dim id = Einfügen(Function() formmain.ToolStripMenuItemInsertShape)
