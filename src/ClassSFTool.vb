@@ -303,25 +303,25 @@ Public Class ClassSFTool
 
     ''' <summary>
     ''' The transform for a texture or gradient brush drawn in p_gr. Mono's libgdiplus applies a brush
-    ''' transform without the page unit, so on millimetre pages it is scaled to device pixels
-    ''' there; elsewhere the matrix stays as it is.
+    ''' transform without the page unit, so on millimetre pages it is scaled to device units
+    ''' there: pixels, or on the printer (ClassSeite.aufDrucker) points, whatever its DpiX.
+    ''' Elsewhere the matrix stays as it is.
     ''' </summary>
     Function pinselMatrix(ByVal m As Matrix, ByVal p_gr As Graphics) As Matrix
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso p_gr.PageUnit = GraphicsUnit.Millimeter Then
-            m.Scale(p_gr.DpiX / 25.4!, p_gr.DpiY / 25.4!, MatrixOrder.Append)
+            m.Scale(If(ClassSeite.aufDrucker, 72, p_gr.DpiX) / 25.4!, If(ClassSeite.aufDrucker, 72, p_gr.DpiY) / 25.4!, MatrixOrder.Append)
         End If
         Return m
     End Function
 
     ''' <summary>
     ''' The width for a pen of breite page units drawn in p_gr. Mono's libgdiplus draws a pen width
-    ''' without the page unit, so on millimetre pages it is scaled to device units there: pixels, or
-    ''' on the printer's Graphics (the one without visible bounds) points, whatever its DpiX.
-    ''' Elsewhere the width stays as it is.
+    ''' without the page unit, so on millimetre pages it is scaled to device units there, as
+    ''' pinselMatrix does. Elsewhere the width stays as it is.
     ''' </summary>
     Function stiftBreite(ByVal breite As Single, ByVal p_gr As Graphics) As Single
         If Type.GetType("Mono.Runtime") Is Nothing OrElse p_gr.PageUnit <> GraphicsUnit.Millimeter Then Return breite
-        Return breite * If(p_gr.VisibleClipBounds.IsEmpty, 72, p_gr.DpiX) / 25.4!
+        Return breite * If(ClassSeite.aufDrucker, 72, p_gr.DpiX) / 25.4!
     End Function
 
     ''' <summary>

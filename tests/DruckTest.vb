@@ -138,6 +138,23 @@ Public Class DruckKarteTest
     End Sub
 
     <Fact>
+    Public Sub VerlaufLäuftAufDemPapierEinmalÜberDieForm()
+        Dim id = RahmenSetzen(1, 20, 20, 100, 30)
+        p.Auf(Sub()
+                  With formen(formen(0).getIndex(id))
+                      .füllungFarbart = ClassForm.MyFüllartTyp.VerlaufHorizontal
+                      .füllungColor1 = Color.Red
+                      .füllungColor2 = Color.Blue
+                  End With
+              End Sub)
+        Using bild = Blatt(Drucken())
+            Dim links = bild.GetPixel(CInt(22 / 25.4 * 100), CInt(35 / 25.4 * 100))
+            Dim rechts = bild.GetPixel(CInt(118 / 25.4 * 100), CInt(35 / 25.4 * 100))
+            Assert.True(links.R > 200 And links.B < 60 And rechts.B > 200 And rechts.R < 60, links.ToString() & " " & rechts.ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KalibrierungVerschiebtDenAusdruck()
         RahmenSetzen(1, 50, 100, 20, 20)
         Try
