@@ -325,6 +325,20 @@ Public Class ClassSFTool
     End Function
 
     ''' <summary>
+    ''' The picture in datei, or Nothing when the file is none: then the program's error message
+    ''' shows and the error log names ort.
+    ''' </summary>
+    Function bildLaden(ByVal datei As String, ByVal ort As String) As Image
+        Try
+            Return Image.FromFile(datei)
+        Catch ex As Exception
+            MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Fehler beim Laden der Datei!") & vbNewLine & ex.Message, MyMessageBox.Ok)
+            fehlerLog(ort & " - " & ex.Message)
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Cuts the centre of bild to the aspect ratio of r, so stretching it to r does not distort
     ''' it. Nothing gives Nothing. The input is disposed.
     ''' </summary>

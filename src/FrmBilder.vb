@@ -27,13 +27,9 @@ Public Class FrmBilder
         formmain.OpenFileDialog1.FileName = ""
         If formmain.OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' A file that is no picture leaves the month as it was.
-        Try
-            Image.FromFile(formmain.OpenFileDialog1.FileName).Dispose()
-        Catch ex As Exception
-            sf.MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Fehler beim Laden der Datei!") & vbNewLine & ex.Message, ClassSFTool.MyMessageBox.Ok)
-            sf.fehlerLog("Bilder - " & ex.Message)
-            Exit Sub
-        End Try
+        Using bild As Image = sf.bildLaden(formmain.OpenFileDialog1.FileName, "Bilder")
+            If bild Is Nothing Then Exit Sub
+        End Using
         bildSetzen(formmain.OpenFileDialog1.FileName)
     End Sub
 

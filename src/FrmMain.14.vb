@@ -52,16 +52,10 @@ Partial Public Class FrmMain
         OpenFileDialog1.Filter = sprache.GetString("Bilddatei") & "|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
-        Try
-            Image.FromFile(OpenFileDialog1.FileName).Dispose()
-        Catch ex As Exception
-            sf.MSG(sprache.GetString("Fehlermeldung"), sprache.GetString("Fehler beim Laden der Datei!") & vbNewLine & ex.Message, ClassSFTool.MyMessageBox.Ok)
-            sf.fehlerLog("Bild einfügen - " & ex.Message)
-            Exit Sub
-        End Try
 
-        id = rahmenEinfügen(ClassRahmen.MyRahmentyp.Form)
-        Using bild As Image = Image.FromFile(OpenFileDialog1.FileName)
+        Using bild As Image = sf.bildLaden(OpenFileDialog1.FileName, "Bild einfügen")
+            If bild Is Nothing Then Exit Sub
+            id = rahmenEinfügen(ClassRahmen.MyRahmentyp.Form)
             rahmen(rahmen(0).getIndex(id)).höhe = rahmen(rahmen(0).getIndex(id)).breite * bild.Height / bild.Width
         End Using
         With formen(formen(0).getIndex(id))
