@@ -1646,8 +1646,6 @@ Public Class ClassKalender
             .id = p_id
             .winkel = 0
             .typ = MyKalendertyp.Monat
-            ' jahr is Shared, so adding a calendar sets every calendar to the current year.
-            jahr = Today().Year
             .monat = 1
             .AnzahlMonatX = 1
             .AnzahlMonatY = 1
@@ -2684,11 +2682,12 @@ Public Class ClassKalender
                         ' drawing.
                         If Me.typ = MyKalendertyp.Woche Then
                             datConstTag2 = Me.monat
-                            ' The stored week number is lowered by one unless week 1 of the year
-                            ' begins on 1 January. Week 1 begins on 1 January only when its Monday
-                            ' has Day = 1. Example for 2021: week 1 starts on 4 January, so a
-                            ' value of 1 becomes 0, and week 0 is the Monday 28 December 2020.
-                            If Me.GetStartOfCalendarWeek(Me.jahr, 1).Day > 1 Then datConstTag2 -= 1
+                            ' The stored week number is lowered by one when week 1 of the year
+                            ' begins after 1 January, so that the first week shown holds 1 January.
+                            ' Example for 2021: week 1 starts on 4 January, so a value of 1 becomes
+                            ' 0, and week 0 is the Monday 28 December 2020. Week 1 of 2026 starts on
+                            ' 29 December 2025 and is shown as it is.
+                            If Me.GetStartOfCalendarWeek(Me.jahr, 1) > New Date(Me.jahr, 1, 1) Then datConstTag2 -= 1
                             If datConstTag2 > 0 Then
                                 Me.monat = Me.GetStartOfCalendarWeek(Me.jahr, datConstTag2).Month
                             Else
@@ -2727,7 +2726,7 @@ Public Class ClassKalender
                 If Me.typ = MyKalendertyp.Woche Then
                     Dim datConstTag2 As Integer
                     datConstTag2 = Me.monat
-                    If Me.GetStartOfCalendarWeek(Me.jahr, 1).Day > 1 Then datConstTag2 -= 1
+                    If Me.GetStartOfCalendarWeek(Me.jahr, 1) > New Date(Me.jahr, 1, 1) Then datConstTag2 -= 1
                     Dim datTemp As Date = Me.GetStartOfCalendarWeek(Me.jahr, datConstTag2)
                     datConstTag = datTemp.Day
 

@@ -70,7 +70,7 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' Fills the current page inside its margins with a calendar. ClassRahmen.add builds the
-    ''' calendar of the current year and its child frames.
+    ''' calendar of the year in the Jahr box and its child frames.
     ''' </summary>
     Private Sub ToolStripMenuItemInsertKalender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemInsertKalender.Click
         Dim id As Integer = rahmenEinfügen(ClassRahmen.MyRahmentyp.Kalender)

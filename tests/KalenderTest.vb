@@ -21,7 +21,7 @@ Public Class KalenderTest
                      End Function)
     End Function
 
-    ''' <summary>Sets the year box as a user does; a new calendar has set the year to this year.</summary>
+    ''' <summary>Sets the year box as a user does, from this year on, so that the box reports a change.</summary>
     Private Sub Jahr(ByVal wert As Integer)
         p.Auf(Sub()
                   formmain.NumericUpDownJahr.Value = Today.Year
@@ -61,6 +61,31 @@ Public Class KalenderTest
         ' Weekday 6 counts from Sunday; the calendar keeps its first two letters.
         Assert.StartsWith(ClassKalender.wochentag(1, 1), p.Auf(Function() sprache.GetString("Wochentag6")))
         Assert.Equal(p.Auf(Function() sprache.GetString("FeiertagNeujahr")), ClassKalender.feiertag(1, 1))
+        Jahr(Today.Year)
+    End Sub
+
+    <Fact>
+    Public Sub KopierterUndEingefügterKalenderBehaltenDasJahr()
+        NeuerKalender()
+        Jahr(2027)
+        p.Auf(Sub()
+                  formmain.ToolStripMenuItemCopy.PerformClick()
+                  formmain.ToolStripMenuItemPaste.PerformClick()
+                  formmain.ToolStripMenuItemInsertKalender.PerformClick()
+              End Sub)
+        Assert.Equal(2027, ClassKalender.jahr)
+        Assert.Equal(2027, p.Auf(Function() formmain.NumericUpDownJahr.Value))
+        Jahr(Today.Year)
+    End Sub
+
+    <Fact>
+    Public Sub Woche1Von2026BeginntAm29Dezember2025()
+        Dim kal = NeuerKalender()
+        Jahr(2026)
+        p.Auf(Sub() formKalender.RadioButton2.Checked = True)
+        Seitenbild()
+        ' The week's last cell is its Sunday: 4 January 2026, not 28 December 2025.
+        Assert.Equal("4", p.Auf(Function() schrift(schrift(0).getIndex(kal.IdSchriftDatumSonntag)).text))
         Jahr(Today.Year)
     End Sub
 
