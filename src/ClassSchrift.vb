@@ -1100,9 +1100,8 @@ Public Class ClassSchrift
             If av_dh > 0 Then
 
                 av_time1 = Date.Today
-                ' DayOfWeek.ToString() returns the enum name, which does not follow the current
-                ' culture, unlike the month name above.
-                txt = Replace(txt, avt, av_time1.DayOfWeek.ToString())
+                ' "dddd" gives the full day name in the current culture, as "MMMM" the month name.
+                txt = Replace(txt, avt, av_time1.ToString("dddd"))
             End If
             avt = "#" + sprache.GetString("Seriennummer") + "#"
             av_dh = InStr(txt, avt, CompareMethod.Binary)

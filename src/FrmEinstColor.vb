@@ -24,6 +24,11 @@ Public Class FrmEinstColor
         ' As in FrmEinstKalender, the panel takes its background from the shared design settings.
         Me.BackColor = ModInit.design.OptionenColor1
         PictureBoxFarbwahl.Image = prg.bildFarbwahl
+        musterAnzeigen()
+    End Sub
+
+    ''' <summary>Shows the pattern list prg.createImages last drew.</summary>
+    Public Sub musterAnzeigen()
         PictureBoxBildmuster.Image = prg.bildMusterwahl
         PictureBoxBildmuster.Height = prg.bildMusterwahl.Height
     End Sub

@@ -287,7 +287,7 @@ Partial Public Class FrmMain
     ''' A handle of a selected frame (steuerung_rahmen = 3 × column + row, 0 to 8 without the centre
     ''' 4) starts a resize, a frame selects it (Ctrl adds it) and starts a move, the empty page
     ''' starts a rubber band. A right click on a frame shows ContextMenu1. A verankert frame keeps
-    ''' its position: only its right and bottom handles resize it.
+    ''' its position: only its right and bottom handles resize it, its other handles do nothing.
     ''' </summary>
     Friend Sub PictureBoxAnzeige_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxAnzeige.MouseDown
         Dim p As PointF = seitenPunkt(e.Location)
@@ -308,7 +308,9 @@ Partial Public Class FrmMain
                 If rahmen(nr).selektiert Then
                     For a As Integer = 0 To 2
                         For b As Integer = 0 To 2
-                            If (a <> 1 Or b <> 1) AndAlso (Not rahmen(nr).verankert Or a > 0 And b > 0) AndAlso Math.Abs(p.X - r.X - r.Width * a / 2) <= punkt AndAlso Math.Abs(p.Y - r.Y - r.Height * b / 2) <= punkt Then
+                            If (a <> 1 Or b <> 1) AndAlso Math.Abs(p.X - r.X - r.Width * a / 2) <= punkt AndAlso Math.Abs(p.Y - r.Y - r.Height * b / 2) <= punkt Then
+                                ' A verankert frame's other handles do nothing; the press reaches no frame beneath.
+                                If rahmen(nr).verankert And (a = 0 Or b = 0) Then Exit Sub
                                 select_start = nr
                                 steuerung_rahmen = 3 * a + b
                                 rect_einfügen = r

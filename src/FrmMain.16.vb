@@ -61,7 +61,8 @@ Partial Public Class FrmMain
         Dim s As ClassSchrift = CType(inhalt, ClassSchrift)
         formSchrift.anzeigen(s)
         ToolStripComboboxFontFamily.Text = s.fontName
-        ToolStripComboBoxFontSize.Text = CStr(s.Size)
+        ' A size being typed stays as typed (Mono selects the whole text when it is set).
+        If Not ToolStripComboBoxFontSize.Focused Then ToolStripComboBoxFontSize.Text = CStr(s.Size)
         ToolStripButtonFontBold.Checked = s.Bold
         ToolStripButtonFontItalic.Checked = s.Italic
         ToolStripButtonFontStretch.Checked = s.gefüllt
@@ -74,6 +75,8 @@ Partial Public Class FrmMain
 
     Private Sub schriftÄndern(ByVal ändern As Action(Of ClassSchrift))
         inhaltÄndern(True, False, Sub(o) ändern(CType(o, ClassSchrift)))
+        ' The panels show the frame's new values.
+        If Not prg.optionenSetzen Then rahmen(ClassRahmen.index).optionen()
     End Sub
 
 #Region "Font toolbar"
@@ -156,8 +159,6 @@ Partial Public Class FrmMain
                           s.füllungFarbart = 1
                           s.füllungColor1 = ColorDialog1.Color
                       End Sub)
-        ' The Farbe panel shows the new colour.
-        rahmen(ClassRahmen.index).optionen()
     End Sub
 
     Private Sub ToolStripButtonFontShadow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButtonFontShadow.Click

@@ -42,13 +42,18 @@ Partial Public Class FrmMain
             IO.Directory.CreateDirectory(prg.pfadMuster)
             For Each datei As String In OpenFileDialog1.FileNames
                 Dim nr As String = (prg.countMuster + 1).ToString("0000")
-                Using bild As Image = Image.FromFile(datei), klein As New Bitmap(bild, 60, 60)
+                ' A file that is no picture gets the program's message and is skipped.
+                Using bild As Image = sf.bildLaden(datei, "Hintergrundmuster laden"), klein As Bitmap = If(bild Is Nothing, Nothing, New Bitmap(bild, 60, 60))
+                    If bild Is Nothing Then Continue For
                     bild.Save(sf.datei(prg.pfadMuster & "\SF_Muster" & nr & ".jpg"), ImageFormat.Jpeg)
                     klein.Save(sf.datei(prg.pfadMuster & "\SF_MusterKlein" & nr & ".jpg"), ImageFormat.Jpeg)
                 End Using
                 prg.musterAdd(prg.pfadMuster & "\SF_MusterKlein" & nr & ".jpg")
             Next
             prg.createImages()
+            formColor.musterAnzeigen()
+            formRahmen.musterAnzeigen()
+            formSchatten.musterAnzeigen()
         End If
         OpenFileDialog1.Multiselect = False
     End Sub

@@ -118,6 +118,19 @@ Public Class AnsichtTest
     End Sub
 
     <Fact>
+    Public Sub ZiehpunktEinesVerankertenRahmensVerschiebtKeinenRahmenDarunter()
+        p.NeuesDokument()
+        Dim unten As Integer = textrahmen(20, 30)
+        Dim oben As Integer = textrahmen(40, 40)
+        p.Auf(Sub() rahmen(oben).verankert = True)
+        ziehen(50, 45, 50, 45)
+        ' The upper left handle reaches 1 mm beyond the locked frame's corner, over the frame beneath.
+        ziehen(39, 39, 60, 70)
+        Assert.Equal(New PointF(20, 30), p.Auf(Function() rahmen(unten).rect.Location))
+        Assert.Equal(New PointF(40, 40), p.Auf(Function() rahmen(oben).rect.Location))
+    End Sub
+
+    <Fact>
     Public Sub PfeiltastenVerschiebenDieAuswahlUm1Mm()
         p.NeuesDokument()
         p.Auf(Sub() prg.AusrichtenRasterlinien = False)

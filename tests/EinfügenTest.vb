@@ -98,21 +98,26 @@ Public Class EinfügenTest
     End Sub
 
     <Fact>
-    Public Sub BildEinfügenMitKaputterDateiMeldetEsUndFügtNichtsEin()
+    Public Sub BildUndMusterAusKaputterDateiMeldenEsUndFügenNichtsEin()
         p.NeuesDokument()
         Dim datei = Path.Combine(Path.GetTempPath(), "kaputt.png")
         File.WriteAllText(datei, "kein Bild")
-        ' The program's message comes after the file dialog; it is answered with OK.
-        Dim meldung = Task.Run(Function()
-                                   For i As Integer = 1 To 150
-                                       Threading.Thread.Sleep(200)
-                                       If p.Auf(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")) Then Return p.DialogeSchließen()
-                                   Next
-                                   Return 0
-                               End Function)
-        p.DateiDialog(Sub() formmain.ToolStripMenuItemInsertImage.PerformClick(), datei)
-        Assert.Equal(1, meldung.Result)
+        Dim muster = p.Auf(Function() prg.countMuster)
+        ' Einfügen › Bild and Hilfe › Mehr Hintergrundmuster laden.
+        For Each menü In p.Auf(Function() {formmain.ToolStripMenuItemInsertImage, formmain.ToolStripMenuItemGraphicExtension})
+            ' The program's message comes after the file dialog; it is answered with OK.
+            Dim meldung = Task.Run(Function()
+                                       For i As Integer = 1 To 150
+                                           Threading.Thread.Sleep(200)
+                                           If p.Auf(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")) Then Return p.DialogeSchließen()
+                                       Next
+                                       Return 0
+                                   End Function)
+            p.DateiDialog(Sub() menü.PerformClick(), datei)
+            Assert.Equal(1, meldung.Result)
+        Next
         Assert.Equal(0, p.Auf(Function() seite(ClassSeite.index).rahmenAnzahl))
+        Assert.Equal(muster, p.Auf(Function() prg.countMuster))
     End Sub
 
     <Fact>
@@ -177,6 +182,25 @@ Public Class EinfügenTest
         Dim mitCode = Pixel(Seitenbild(), id)
         p.Auf(Sub() schrift(schrift(0).getIndex(id)).text = Today.ToShortDateString())
         Assert.True(mitCode.SequenceEqual(Pixel(Seitenbild(), id)))
+    End Sub
+
+    <Fact>
+    Public Sub WochentagscodeZeigtDenTagInDerKultur()
+        p.NeuesDokument()
+        Dim id = Einfügen(p.Auf(Function() formmain.ToolStripMenuItemInsertText))
+        Dim deutsch As New Globalization.CultureInfo("de-DE")
+        ' The calls on the main window's thread take the culture of this one.
+        Dim kultur = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = deutsch
+        Try
+            p.Auf(Sub() schrift(schrift(0).getIndex(id)).text = "#" & sprache.GetString("Wochentag") & "#")
+            Dim mitCode = Pixel(Seitenbild(), id)
+            ' "Dienstag" on a Tuesday, as the month name follows the culture.
+            p.Auf(Sub() schrift(schrift(0).getIndex(id)).text = Today.ToString("dddd", deutsch))
+            Assert.True(mitCode.SequenceEqual(Pixel(Seitenbild(), id)))
+        Finally
+            Thread.CurrentThread.CurrentCulture = kultur
+        End Try
     End Sub
 
     <Fact>
