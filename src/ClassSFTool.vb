@@ -325,6 +325,19 @@ Public Class ClassSFTool
     End Function
 
     ''' <summary>
+    ''' Fills pfad with pinsel in p_gr. Mono's libgdiplus strokes a filled path one device unit wide
+    ''' and moves it half a unit when the drawing matrix has no scale (the printer, the view at
+    ''' 100 %), so there the fill runs under a scale one Single step above 1: no stroke and no shift,
+    ''' the geometry the path has at every other scale. Elsewhere the path is filled as it is.
+    ''' </summary>
+    Sub pfadFüllen(ByVal pinsel As Brush, ByVal pfad As GraphicsPath, ByVal p_gr As Graphics)
+        Dim zustand As GraphicsState = p_gr.Save()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then p_gr.ScaleTransform(1.0000001!, 1.0000001!)
+        p_gr.FillPath(pinsel, pfad)
+        p_gr.Restore(zustand)
+    End Sub
+
+    ''' <summary>
     ''' The picture in datei, or Nothing when the file is none: then the program's error message
     ''' shows and the error log names ort.
     ''' </summary>

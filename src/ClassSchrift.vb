@@ -1596,7 +1596,7 @@ Public Class ClassSchrift
                     End Select
 
                     If Not schattenVerlauf Then
-                        p_gr.FillPath(av_brushSchatten, av_pathSchatten)
+                        sf.pfadFüllen(av_brushSchatten, av_pathSchatten, p_gr)
                     Else
                         ' Layered shadows use schattenFarbart 2 for any value above 2. This writes
                         ' the stored property, so the change persists after paint.
@@ -1663,7 +1663,7 @@ Public Class ClassSchrift
                                 av_brushSchatten = av_lbSchatten
                             End If
 
-                            p_gr.FillPath(av_brushSchatten, av_pathSchatten)
+                            sf.pfadFüllen(av_brushSchatten, av_pathSchatten, p_gr)
                         Next av_lbs
                     End If
                     ' Replaces the clip with the plain frame rectangle. This drops the shadow
@@ -1788,9 +1788,9 @@ Public Class ClassSchrift
                     ' On screen, a bound field still showing its "#Data…#" placeholder is filled
                     ' light grey instead of with its real fill.
                     If dataBind > 0 And Not prg.drucken And Left(txt, 5) = "#Data" Then
-                        p_gr.FillPath(Brushes.LightGray, gp)
+                        sf.pfadFüllen(Brushes.LightGray, gp, p_gr)
                     Else
-                        p_gr.FillPath(av_brushFüllung, gp)
+                        sf.pfadFüllen(av_brushFüllung, gp, p_gr)
                     End If
                 End If
 

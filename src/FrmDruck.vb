@@ -1386,8 +1386,16 @@ Partial Public Class FrmDruck
 
     ''' <summary>
     ''' Stores the window's choices in prg (printer, calibration, marks) and gives doc the printer.
+    ''' First each number field takes the number it shows: Mono's NumericUpDown leaves its
+    ''' ChangingText flag set when it writes back the text it already shows, so a number typed over
+    ''' that text next does not count as typed and Value keeps the one before.
     ''' </summary>
     Private Sub einstellungenÜbernehmen(ByVal doc As Printing.PrintDocument)
+        Dim zahl As Decimal
+        For Each feld As NumericUpDown In {NumericUpDownX, NumericUpDownY, NumericUpDownPosx, NumericUpDownPosy, NumericUpDownAnzahl, NumericUpDownFirstCard,
+                NumericUpDownSerielnumber, NumericUpDownKalenderVon, NumericUpDownKalenderBis, NumericUpDownDataFrom, NumericUpDownDataTo, NumericUpDownTab}
+            If Decimal.TryParse(feld.Text, zahl) Then feld.Value = Math.Min(Math.Max(zahl, feld.Minimum), feld.Maximum)
+        Next
         prg.DruckerName = ComboBoxDruckerwahl.Text
         prg.DruckProzentX = NumericUpDownX.Value / 100
         prg.DruckProzentY = NumericUpDownY.Value / 100

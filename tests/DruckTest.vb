@@ -303,6 +303,47 @@ Public Class DruckVisitenkarteTest
     End Sub
 End Class
 
+<Collection("SF-Etikett")>
+Public Class DruckEtikettTest
+    Inherits DruckTestBasis
+
+    Public Sub New(ByVal fixture As EtikettFixture)
+        MyBase.New(fixture)
+    End Sub
+
+    <Fact>
+    Public Sub EtikettenbogenDrucktDieBuchstabenGetrennt()
+        ' A new sheet of 70 × 37 mm labels (3 × 8) with its address lines, three records.
+        p.Dialog(Of FrmNeueVisitenkarte)(Sub() formmain.ToolStripMenuItemNew.PerformClick(),
+                                         Sub(f)
+                                             f.ComboBoxEtiketten.SelectedIndex = 3
+                                             f.ButtonOk.PerformClick()
+                                         End Sub)
+        p.Auf(Sub()
+                  Dim tabelle As DataTable = prg.dataset.Tables(0)
+                  tabelle.Clear()
+                  For Each name As String In {"Anna Muster", "Bernd Beispiel", "Clara Probe"}
+                      Dim zeile = tabelle.NewRow()
+                      zeile(2) = name : zeile(3) = "Lindenweg 12" : zeile(4) = "35037 Marburg"
+                      tabelle.Rows.Add(zeile)
+                  Next
+              End Sub)
+        Using bild = Blatt(Drucken(Sub(f) Feld(Of RadioButton)(f, "RadioButtonSide").Checked = True))
+            ' Across "Lindenweg 12" on the first label (9.5 to 13.5 mm down) the letters' stems
+            ' are painted apart; a stroke around each letter runs them into a few black bands.
+            Dim striche As Integer = 0
+            For y As Single = 9.5! To 13.5! Step 0.25!
+                Dim anzahl As Integer = 0
+                For x As Single = 0.1! To 70 Step 0.1!
+                    If Bemalt(bild, x, y) And Not Bemalt(bild, x - 0.1!, y) Then anzahl += 1
+                Next
+                striche = Math.Max(striche, anzahl)
+            Next
+            Assert.True(striche >= 13, striche & " Striche")
+        End Using
+    End Sub
+End Class
+
 <Collection("SF-Kalender")>
 Public Class DruckKalenderTest
     Inherits DruckTestBasis
@@ -425,6 +466,9 @@ Public Class DruckOrdnerTest
         Dim pdf = Drucken(Sub(f)
                                  Feld(Of CheckBox)(f, "CheckBoxTab").Checked = True
                                  Feld(Of TextBox)(f, "TextBoxTab").Text = "A-K"
+                                 ' Typed over: 15 is shown as 10, the largest, then 3 is typed.
+                                 Feld(Of NumericUpDown)(f, "NumericUpDownTab").Text = "15"
+                                 Feld(Of NumericUpDown)(f, "NumericUpDownTab").Text = "3"
                              End Sub)
         Assert.Contains("A-K", PdfText(pdf))
         Using bild = Blatt(pdf)
