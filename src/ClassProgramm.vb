@@ -1554,6 +1554,9 @@ Partial Public Class ClassProgramm
     ''' </summary>
     Public Sub SetDatababind()
         Dim tabelle As DataTable = dataset.Tables(0)
+        ' Invoice and letterhead hide the record navigation: their one record, the sender under
+        ' "Meine Adresse", is there for the fields to write to.
+        If (sf.ProgrammName = "SF-Rechnung" Or sf.ProgrammName = "SF-Briefkopf") And tabelle.Rows.Count = 0 Then tabelle.Rows.Add(tabelle.NewRow())
         ' Same height rule as the column choice in FrmDatenauswahl: 355 pixels plus 43 for each
         ' visible column, and 43 more each for columns 31 and 32.
         Dim höhe As Integer = 355
@@ -1568,6 +1571,12 @@ Partial Public Class ClassProgramm
                 Case Else
                     beschriftung = formmain.PanelDatenfelder.Controls("LabelData" & i)
             End Select
+            ' Mono keeps a removed binding at work on the record list; after a column is renamed it
+            ' would fill the field with the whole record, so it is stopped first.
+            For Each alt As Binding In feld.DataBindings
+                alt.ControlUpdateMode = ControlUpdateMode.Never
+                alt.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            Next
             feld.DataBindings.Clear()
             feld.DataBindings.Add("Text", tabelle, tabelle.Columns(i).ColumnName)
             beschriftung.Text = tabelle.Columns(i).ColumnName

@@ -738,7 +738,6 @@ Partial Public Class FrmMain
         Me.LinkLabelReNeu.TabIndex = 47
         Me.LinkLabelReNeu.TabStop = True
         Me.LinkLabelReNeu.Text = "Neu"
-        Me.LinkLabelReNeu.TextAlign = System.Drawing.ContentAlignment.TopRight
         'CheckBoxNettopreise
         Me.CheckBoxNettopreise.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.CheckBoxNettopreise.Location = New System.Drawing.Point(8, 497)

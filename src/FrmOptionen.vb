@@ -160,7 +160,9 @@ Public Class FrmOptionen
             TabControl1.Visible = True
 
             ' Tab 1 must be removed before tab 0. Removing 0 first would shift the database tab to
-            ' index 1 and remove it instead. Only the Datenbank tab is left.
+            ' index 1 and remove it instead. Only the Datenbank tab is left. It is selected first:
+            ' Mono does not show a page that becomes the selected one by the removal.
+            TabControl1.SelectedTab = TabPageDatabase
             TabControl1.TabPages.Remove(TabControl1.TabPages(1))
             TabControl1.TabPages.Remove(TabControl1.TabPages(0))
 

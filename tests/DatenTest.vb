@@ -73,7 +73,7 @@ Public Class DatenTest
     End Sub
 
     ''' <summary>The page as ClassSeite paints it, as PNG bytes.</summary>
-    Private Shared Function Seitenbild() As Byte()
+    Friend Shared Function Seitenbild() As Byte()
         Using bild As New Bitmap(CInt(seite(1).breite * 4), CInt(seite(1).höhe * 4)), g As Graphics = Graphics.FromImage(bild), ms As New MemoryStream
             g.Clear(Color.White)
             g.PageUnit = GraphicsUnit.Millimeter
@@ -201,6 +201,34 @@ Public Class DatenTest
         p.DateiDialog(Sub() LinkKlicken(formmain.LinkLabelBilddatei), datei)
         Assert.Equal(datei, p.Auf(Function() CStr(prg.dataset.Tables(0).Rows(0)(30))))
         File.Delete(datei)
+    End Sub
+
+    <Fact>
+    Public Sub OptionenBenennenDasDatenfeldUm()
+        KarteMitNachname()
+        Dim vorher As String = p.Auf(Function() prg.dataset.Tables(0).Columns(5).ColumnName)
+        Dim liste As Boolean
+        p.Dialog(Of FrmOptionen)(Sub() formmain.ToolStripMenuItemSettings.PerformClick(),
+                                 Sub(f)
+                                     ' Only the Datenbank tab is left, and it shows its column list.
+                                     liste = f.ListBoxCaption.Visible
+                                     f.ListBoxCaption.SelectedIndex = 5
+                                     f.TextBoxCaption.Focus()
+                                     f.TextBoxCaption.Text = "Familienname"
+                                     f.ButtonOk.Focus()
+                                     f.ButtonOk.PerformClick()
+                                 End Sub)
+        Dim feld As String = p.Auf(Function() formmain.LabelData5.Text)
+        ' The renamed field goes on writing its column, record by record.
+        Eingeben("Maier", "Huber")
+        Dim namen As String() = Nachnamen()
+        p.Auf(Sub()
+                  prg.dataset.Tables(0).Columns(5).ColumnName = vorher
+                  prg.SetDatababind()
+              End Sub)
+        Assert.True(liste)
+        Assert.Equal("Familienname", feld)
+        Assert.Equal({"Maier", "Huber"}, namen)
     End Sub
 
     <Fact>

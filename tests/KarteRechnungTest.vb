@@ -170,10 +170,49 @@ Public Class RechnungTest
         p.Auf(Sub()
                   tab.selectButtonLinks(5)
                   formmain.TextBoxReNr.Text = "41"
-                  Dim link As LinkLabel = formmain.LinkLabelReNeu
-                  GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                  ' A mouse click on the word, at the left of the label where it is drawn.
+                  For Each ereignis As String In {"OnMouseDown", "OnMouseUp"}
+                      GetType(LinkLabel).GetMethod(ereignis, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(formmain.LinkLabelReNeu, {New MouseEventArgs(MouseButtons.Left, 1, 5, 8, 0)})
+                  Next
               End Sub)
         Assert.Equal({"42", "42"}, p.Auf(Function() {formmain.TextBoxReNr.Text, prg.ReRechnungsnummer}))
+    End Sub
+
+    <Fact>
+    Public Sub AbsenderStehtAufDerSeiteUndInDerDatei()
+        ' A frame bound to Firma (column 2), the sender on the letter.
+        p.NeuesDokument()
+        p.Auf(Sub()
+                  Dim id As Integer = seite(1).addRahmen(ClassRahmen.MyRahmentyp.Schrift)
+                  With rahmen(rahmen(0).getIndex(id))
+                      .x = 20 : .y = 10 : .breite = 100 : .höhe = 10
+                  End With
+                  schrift(schrift(0).getIndex(id)).dataBind = 3
+                  tab.selectButtonLinks(3)
+              End Sub)
+        p.Dialog(Of FrmDatenauswahl)(Sub() formmain.ToolStripButtonDatenwahl.PerformClick(),
+                                     Sub(f)
+                                         f.CheckedListBoxData.SetItemChecked(2, True)
+                                         f.ButtonOk.PerformClick()
+                                     End Sub)
+        p.Auf(Sub() formmain.TextBoxData2.Text = "Muster GmbH")
+        Dim absender As Byte() = p.Auf(Function() DatenTest.Seitenbild())
+        Dim datei As String = Path.Combine(Path.GetTempPath(), "absender" & Guid.NewGuid().ToString("N") & ".rec")
+        p.Auf(Sub()
+                  daten.speichern(datei)
+                  formmain.TextBoxData2.Text = "Andere AG"
+                  daten.laden(datei)
+              End Sub)
+        File.Delete(datei)
+        Assert.Equal("Muster GmbH", p.Auf(Function() formmain.TextBoxData2.Text))
+        ' The same frame with the name as free text paints the same page.
+        Dim frei As Byte() = p.Auf(Function()
+                                       Dim s As ClassSchrift = schrift(schrift(0).getIndex(seite(1)(1)))
+                                       s.dataBind = 0
+                                       s.text = "Muster GmbH"
+                                       Return DatenTest.Seitenbild()
+                                   End Function)
+        Assert.Equal(frei, absender)
     End Sub
 End Class
 
