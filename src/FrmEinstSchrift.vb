@@ -28,7 +28,7 @@ Public Class FrmEinstSchrift
     Private Sub ändern(ByVal setzen As Action(Of ClassSchrift))
         ' The designer code runs before formmain exists; the values it sets are no edits.
         If formmain Is Nothing Then Exit Sub
-        formmain.inhaltÄndern(True, False, Sub(o) setzen(CType(o, ClassSchrift)))
+        formmain.schriftÄndern(setzen)
     End Sub
 
     Private Sub ComboBoxSchriftart_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxSchriftart.SelectedIndexChanged

@@ -60,7 +60,8 @@ Partial Public Class FrmMain
         If Not TypeOf inhalt Is ClassSchrift Then Exit Sub
         Dim s As ClassSchrift = CType(inhalt, ClassSchrift)
         formSchrift.anzeigen(s)
-        ToolStripComboboxFontFamily.Text = s.fontName
+        ' A family that the list does not hold shows none, so that leaving the box changes nothing.
+        ToolStripComboboxFontFamily.SelectedIndex = ToolStripComboboxFontFamily.Items.IndexOf(s.fontName)
         ' A size being typed stays as typed (Mono selects the whole text when it is set).
         If Not ToolStripComboBoxFontSize.Focused Then ToolStripComboBoxFontSize.Text = CStr(s.Size)
         ToolStripButtonFontBold.Checked = s.Bold
@@ -73,9 +74,9 @@ Partial Public Class FrmMain
         If ToolStripComboBoxFontGrößeProzent.Enabled Then ToolStripComboBoxFontGrößeProzent.Text = prg.KeyWert & "%"
     End Sub
 
-    Private Sub schriftÄndern(ByVal ändern As Action(Of ClassSchrift))
+    Friend Sub schriftÄndern(ByVal ändern As Action(Of ClassSchrift))
         inhaltÄndern(True, False, Sub(o) ändern(CType(o, ClassSchrift)))
-        ' The panels show the frame's new values.
+        ' The panels and the font toolbar show the frame's new values.
         If Not prg.optionenSetzen Then rahmen(ClassRahmen.index).optionen()
     End Sub
 

@@ -151,6 +151,7 @@ Partial Class FrmOptionen
         '
         'DateTimePicker5
         '
+        Me.DateTimePicker5.CustomFormat = "dd.MM."
         Me.DateTimePicker5.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker5.Location = New System.Drawing.Point(448, 294)
         Me.DateTimePicker5.Name = "DateTimePicker5"
@@ -159,6 +160,7 @@ Partial Class FrmOptionen
         '
         'DateTimePicker4
         '
+        Me.DateTimePicker4.CustomFormat = "dd.MM."
         Me.DateTimePicker4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker4.Location = New System.Drawing.Point(448, 270)
         Me.DateTimePicker4.Name = "DateTimePicker4"
@@ -167,6 +169,7 @@ Partial Class FrmOptionen
         '
         'DateTimePicker3
         '
+        Me.DateTimePicker3.CustomFormat = "dd.MM."
         Me.DateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker3.Location = New System.Drawing.Point(448, 246)
         Me.DateTimePicker3.Name = "DateTimePicker3"
@@ -175,6 +178,7 @@ Partial Class FrmOptionen
         '
         'DateTimePicker2
         '
+        Me.DateTimePicker2.CustomFormat = "dd.MM."
         Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker2.Location = New System.Drawing.Point(448, 222)
         Me.DateTimePicker2.Name = "DateTimePicker2"
@@ -595,6 +599,7 @@ Partial Class FrmOptionen
         '
         'DateTimePicker1
         '
+        Me.DateTimePicker1.CustomFormat = "dd.MM."
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(448, 198)
         Me.DateTimePicker1.Name = "DateTimePicker1"

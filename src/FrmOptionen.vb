@@ -70,6 +70,8 @@ Public Class FrmOptionen
         ' This runs in every edition. Column renames are not applied here but in
         ' TextBoxCaption_LostFocus, which fires as focus moves to this button.
         prg.SetDatababind()
+        ' The page shows the record that the data panel now shows.
+        anzeige.paint()
         Me.Close()
     End Sub
 

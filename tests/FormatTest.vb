@@ -328,4 +328,30 @@ Public Class FormatTest
         Assert.Equal(3.0!, p.Auf(Function() formen(formen(0).getIndex(form)).rahmenStärke))
         Assert.Equal(1.5!, p.Auf(Function() schrift(schrift(0).getIndex(text)).rahmenStärke))
     End Sub
+
+    ''' <summary>
+    ''' A change on the Schrift page shows in the font toolbar, so that clicking into a toolbar box
+    ''' and out again changes no text, also for a family that the toolbar's list does not hold.
+    ''' </summary>
+    <Fact>
+    Public Sub VerlassenDerSchriftleisteÄndertKeinenText()
+        p.NeuesDokument()
+        Dim erster = Einfügen(Function() formmain.ToolStripMenuItemInsertText)
+        Dim verlassen = Sub(box As ToolStripComboBox) GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box.ComboBox, {EventArgs.Empty})
+        p.Auf(Sub()
+                  formSchrift.NumericUpDownGröße.Value = 15
+                  formSchrift.CheckBoxKursiv.Checked = True
+                  verlassen(formmain.ToolStripComboBoxFontSize)
+                  formmain.ToolStripComboboxFontFamily.Text = "DejaVu Sans"
+              End Sub)
+        Assert.True(p.Auf(Function() formmain.ToolStripButtonFontItalic.Checked))
+        With p.Auf(Function() schrift(schrift(0).getIndex(erster)))
+            Assert.Equal(15, .Size)
+            Assert.True(.Italic)
+        End With
+        Dim zweiter = Einfügen(Function() formmain.ToolStripMenuItemInsertText)
+        Dim familie = p.Auf(Function() schrift(schrift(0).getIndex(zweiter)).fontName)
+        p.Auf(Sub() verlassen(formmain.ToolStripComboboxFontFamily))
+        Assert.Equal(familie, p.Auf(Function() schrift(schrift(0).getIndex(zweiter)).fontName))
+    End Sub
 End Class
