@@ -60,9 +60,8 @@ Public Class FrmOptionen
             ClassKalender.feiertagOwn3Date = DateTimePicker3.Value
             ClassKalender.feiertagOwn4Date = DateTimePicker4.Value
             ClassKalender.feiertagOwn5Date = DateTimePicker5.Value
-            ' Drawing the calendars builds their holiday table anew.
+            ' Drawing the calendars, at the end, builds their holiday table anew.
             kalender(0).imageNeuzeichnen()
-            anzeige.paint()
 
 
         End If
@@ -70,7 +69,7 @@ Public Class FrmOptionen
         ' This runs in every edition. Column renames are not applied here but in
         ' TextBoxCaption_LostFocus, which fires as focus moves to this button.
         prg.SetDatababind()
-        ' The page shows the record that the data panel now shows.
+        ' The page shows the new holidays and the record that the data panel now shows.
         anzeige.paint()
         Me.Close()
     End Sub
