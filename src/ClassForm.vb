@@ -1178,7 +1178,7 @@ Public Class ClassForm
                                     fueBrush = Brushes.Transparent
                                 End If
                             End If
-                            If IsNothing(image) And stretch = True And imageCenter = True Then
+                            If Not IsNothing(image) And stretch = True And imageCenter = True Then
                                 image = sf.bildZentriertAnpassen(CType(image, Bitmap), rec_Container)
                             End If
                         Else
@@ -1197,7 +1197,7 @@ Public Class ClassForm
                                         image = sf.bildVerkleinernAufStandardgröße(Image.FromFile(sf.datei(füllungBildmusterFile)), prg.recBildStandardgröße)
                                     End If
                                 End If
-                                If IsNothing(image) And stretch = True And imageCenter = True Then
+                                If Not IsNothing(image) And stretch = True And imageCenter = True Then
                                     image = sf.bildZentriertAnpassen(CType(image, Bitmap), rec_Container)
                                 End If
                             Else
@@ -1294,7 +1294,7 @@ Public Class ClassForm
             End Select
             If TypeOf fueBrush Is LinearGradientBrush Then CType(fueBrush, LinearGradientBrush).Transform = sf.pinselMatrix(CType(fueBrush, LinearGradientBrush).Transform, p_gr)
 
-            'imageCenter soll das Bild Center zeichnen, image stretch fehler, da + isNothing(image)
+            'imageCenter soll das Bild Center zeichnen
             If füllungSichtbar = True And IsNothing(fueBrush) = False Then
                 'DatenbildmusterCenter zieht Datenbildmuster hoch oder unter zentriert
                 If (füllungFarbart = 7 And imageCenter = True) Then

@@ -3278,7 +3278,7 @@ Public Class ClassKalender
                                             If Me.Feiertag(Me.monat, datConstTag) > "" Then
 
                                                 ' --- Rahmen Schrift Feiertag positionieren
-                                                If Me.terminOderFeiertag = False Or Me.termin(Me.monat, datConstTag) = "" Then
+                                                If Me.terminOderFeiertag = False Or Me.termin(Me.monat, datConstTag) = "" Or Not Terminanzeige Then
                                                     Dim rahmenSchriftFeiertag As ClassRahmen
                                                     rahmenSchriftFeiertag = rahmen(rahmen(0).getIndex(Me.IdSchriftFeiertag))
                                                     If rahmenSchriftFeiertag.sichtbar Then

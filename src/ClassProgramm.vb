@@ -1376,7 +1376,8 @@ Partial Public Class ClassProgramm
 #Region "Undo"
     ''' <summary>
     ''' Kind of element an undo step holds a copy of. Every step also keeps the frame's position,
-    ''' size, visibility and place on the page, so Rahmenänderung needs no copy of its own.
+    ''' size, visibility and place on the page; Rahmenänderung holds a copy of the frame itself, for
+    ''' its effects.
     ''' Rahmenlöschung is recorded before a frame is deleted and brings it back; Rahmenneu after a
     ''' frame is made and takes it away again.
     ''' </summary>
@@ -1453,6 +1454,8 @@ Partial Public Class ClassProgramm
             If .idSeite > 0 Then eintrag.platz = seite(.idSeite).platz(id)
         End With
         Select Case typ
+            Case MyUndotyp.Rahmenänderung
+                eintrag.inhalt = rahmen(rahmen(0).getIndex(id)).copy()
             Case MyUndotyp.Schriftänderung
                 eintrag.inhalt = schrift(0).copy(schrift(schrift(0).getIndex(id)))
             Case MyUndotyp.Kalenderänderung
@@ -1515,6 +1518,10 @@ Partial Public Class ClassProgramm
             End With
             ' The stored copy itself goes into the array; it is no longer held by either list.
             Select Case eintrag.typ
+                Case MyUndotyp.Rahmenänderung
+                    ' The selection stays as it is now.
+                    CType(eintrag.inhalt, ClassRahmen).selektiert = rahmen(rahmen(0).getIndex(eintrag.id)).selektiert
+                    rahmen(rahmen(0).getIndex(eintrag.id)) = CType(eintrag.inhalt, ClassRahmen)
                 Case MyUndotyp.Schriftänderung
                     schrift(schrift(0).getIndex(eintrag.id)) = CType(eintrag.inhalt, ClassSchrift)
                 Case MyUndotyp.Kalenderänderung

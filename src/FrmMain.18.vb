@@ -123,14 +123,16 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Selects all selectable frames of the page shown.
+    ''' Selects all selectable frames of the page shown; the last one is the current frame, as
+    ''' after a rubber band.
     ''' </summary>
     Private Sub LinkLabelDataAlign_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelDataAlign.LinkClicked
-        Dim nr As Integer
+        Dim nr, letzter As Integer
         For i As Integer = 1 To seite(anzeige.Seiten_id).rahmenAnzahl
             nr = rahmen(0).getIndex(seite(anzeige.Seiten_id)(i))
-            If nr > 0 AndAlso rahmen(nr).seleketierbar Then rahmen(nr).selektiert = True
+            If nr > 0 AndAlso rahmen(nr).seleketierbar Then rahmen(nr).selektiert = True : letzter = nr
         Next
+        If letzter > 0 Then rahmen(letzter).optionen()
         anzeige.paint()
     End Sub
 End Class

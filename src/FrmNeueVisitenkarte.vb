@@ -47,8 +47,9 @@ Public Class FrmNeueVisitenkarte
         Me.NumericUpDownLeftBound.Maximum = 200
         Me.NumericUpDownTopbound.Maximum = 290
         ' Index 0 is a placeholder. Setting it raises ComboBoxEtiketten_SelectedIndexChanged,
-        ' which only clears EigeneEinstellung, because nothing is loaded for index 0.
-        Me.ComboBoxEtiketten.Items.Add(sprache.GetString("Vordefinierte Etiketten"))
+        ' which only clears EigeneEinstellung, because nothing is loaded for index 0. The window
+        ' is shown again with its list, so the placeholder is added once.
+        If Me.ComboBoxEtiketten.Items.Count = 0 Then Me.ComboBoxEtiketten.Items.Add(sprache.GetString("Vordefinierte Etiketten"))
         Me.ComboBoxEtiketten.SelectedIndex = 0
         Me.GroupBoxEtiketten.Visible = True
 

@@ -75,9 +75,10 @@ Public Class FrmRechnung
         For i As Integer = 1 To 20
             prg.ReZeile(i, 0) = Panel1.Controls("TextBoxA" & i).Text
             prg.ReZeile(i, 1) = zahlFeld("M", i).Value.ToString
-            ' A line without a price leaves the side panel's price box empty.
+            ' A line without a price leaves the side panel's price box empty, and its rate follows
+            ' the side panel's VAT rate.
             prg.ReZeile(i, 2) = If(zahlFeld("P", i).Value = 0, "", zahlFeld("P", i).Value.ToString)
-            prg.ReZeile(i, 3) = zahlFeld("S", i).Value.ToString
+            prg.ReZeile(i, 3) = If(zahlFeld("P", i).Value = 0, "", zahlFeld("S", i).Value.ToString)
         Next
         formmain.DateTimePickerReDatum.Value = DateTimePickerDatum.Value
         formmain.rechnungZeigen()

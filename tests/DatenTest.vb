@@ -275,5 +275,7 @@ Public Class DatenTest
         p.Auf(Sub() seite(1).addRahmen(ClassRahmen.MyRahmentyp.Schrift))
         p.Auf(Sub() LinkKlicken(formmain.LinkLabelDataAlign))
         Assert.True(p.Auf(Function() rahmen(1).selektiert And rahmen(2).selektiert))
+        ' The selection can be acted on, as after a rubber band.
+        Assert.True(p.Auf(Function() formmain.ToolStripButtonDelete.Enabled))
     End Sub
 End Class

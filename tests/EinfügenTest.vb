@@ -87,6 +87,14 @@ Public Class EinfügenTest
         ' The page shows the picture in the frame.
         Dim rot = Pixel(Seitenbild(), id).Where(Function(c) c.ToArgb() = Color.Red.ToArgb()).Count()
         Assert.True(rot > Pixel(Seitenbild(), id).Count * 0.9)
+        ' Made square and stretched, the picture is cut to the frame's shape.
+        p.Auf(Sub()
+                  rahmen(rahmen(0).getIndex(id)).höhe = r.Width
+                  formColor.CheckBoxStretch.Checked = True
+              End Sub)
+        Seitenbild()
+        Dim größe = p.Auf(Function() formen(formen(0).getIndex(id)).image.Size)
+        Assert.Equal(größe.Width, größe.Height)
     End Sub
 
     <Fact>

@@ -303,6 +303,9 @@ Public Class FormatTest
         Dim bild = Seitenbild()
         Assert.True(Anzahl(bild, ecke, Color.FromArgb(127, 127, 255)) > 1000)
         Assert.Equal(0, Anzahl(bild, mitte, Color.FromArgb(127, 127, 255)))
+        ' Undo takes the clip back.
+        p.Auf(Sub() prg.undo())
+        Assert.Equal(0, p.Auf(Function() rahmen(rahmen(0).getIndex(id)).clipProzente))
     End Sub
 
     <Fact>

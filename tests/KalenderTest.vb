@@ -118,6 +118,21 @@ Public Class KalenderTest
     End Sub
 
     <Fact>
+    Public Sub VerborgenerTerminVerdecktDenFeiertagNicht()
+        Dim kal = NeuerKalender()
+        p.Auf(Sub()
+                  formmain.CheckBoxHolidays.Checked = True
+                  formmain.CheckBoxKalenderTermine.Checked = False
+                  formKalender.NumericUpDownKalMonatStart.Value = 1
+                  ClassKalender.termin(1, 6) = "Brunch"
+              End Sub)
+        Seitenbild()
+        ' 6 January is the month's last holiday, so the holiday frame was last given its name.
+        Assert.Equal(ClassKalender.feiertag(1, 6), p.Auf(Function() schrift(schrift(0).getIndex(kal.IdSchriftFeiertag)).text))
+        p.Auf(Sub() ClassKalender.termin(1, 6) = "")
+    End Sub
+
+    <Fact>
     Public Sub TerminAm3MärzErscheintUndÜberstehtExportUndImport()
         Dim kal = NeuerKalender()
         p.Auf(Sub()

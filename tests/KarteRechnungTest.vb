@@ -145,6 +145,9 @@ Public Class RechnungTest
         Assert.Equal({50D, 9.5D, 59.5D}, p.Auf(Function() prg.ReSummen()))
         ' Lines 1 to 8 are those of the side panel.
         Assert.Equal({"7", "Beratung", "10"}, p.Auf(Function() {formmain.TextBoxReNr.Text, formmain.TextBoxReArtikel1.Text, formmain.TextBoxRePreis1.Text}))
+        ' A line the details left empty follows the side panel's rate.
+        p.Auf(Sub() formmain.NumericUpDownReMwst.Value = 7)
+        Assert.Equal(7D, p.Auf(Function() prg.ReZahl(5, 3)))
     End Sub
 
     <Fact>
@@ -235,5 +238,19 @@ Public Class EtikettTest
                                              f.ButtonOk.PerformClick()
                                          End Sub)
         Assert.True(p.Auf(Function() dokument(1).karteRund))
+    End Sub
+
+    <Fact>
+    Public Sub StandardlisteHatBeimZweitenÖffnenEinenPlatzhalter()
+        Dim platzhalter As Integer
+        For Each mal In {1, 2}
+            p.Dialog(Of FrmNeueVisitenkarte)(Sub() formmain.ToolStripMenuItemNew.PerformClick(),
+                                             Sub(f)
+                                                 Dim liste = f.ComboBoxEtiketten.Items
+                                                 platzhalter = liste.Cast(Of Object)().Count(Function(x) x.Equals(liste(0)))
+                                                 f.ButtonAbbruch.PerformClick()
+                                             End Sub)
+        Next
+        Assert.Equal(1, platzhalter)
     End Sub
 End Class
