@@ -389,7 +389,9 @@ Partial Public Class FrmMain
 
     Private Sub GrößeneinstellungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrößeneinstellungToolStripMenuItem.Click
         ' ShowDialog blocks until the dialog closes. Änderung is therefore True only for this
-        ' opening and is False again afterwards on the default instance.
+        ' opening and is False again afterwards on the default instance. The dialog works on the
+        ' prg values, so they first take the open sheet's layout that the Karte fields show.
+        karteÜbernehmen()
         FrmNeueVisitenkarte.Änderung = True
         FrmNeueVisitenkarte.ShowDialog()
         FrmNeueVisitenkarte.Änderung = False

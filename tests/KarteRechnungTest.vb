@@ -58,6 +58,22 @@ Public Class KarteTest
                   prg.KarteRandLinks = vorher(1)
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub GrößeneinstellungÜbernimmtDasGeöffneteBlatt()
+        Dim datei = Path.Combine(Path.GetTempPath(), "KarteTest.vis")
+        p.NeuesDokument()
+        Dim vorher As Single = p.Auf(Function() prg.KarteBreite)
+        ' Saved, another layout made in the program, then the saved sheet opened again.
+        p.Auf(Sub()
+                  daten.speichern(datei)
+                  prg.KarteBreite = vorher + 10
+                  daten.laden(datei)
+              End Sub)
+        File.Delete(datei)
+        p.Dialog(Of FrmNeueVisitenkarte)(Sub() formmain.GrößeneinstellungToolStripMenuItem.PerformClick(), Sub(f) f.ButtonOk.PerformClick())
+        Assert.Equal(vorher, p.Auf(Function() dokument(1).breite))
+    End Sub
 End Class
 
 ''' <summary>
