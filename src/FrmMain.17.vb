@@ -54,9 +54,11 @@ Partial Public Class FrmMain
         OpenFileDialog1.Filter = sprache.GetString(sf.ProgrammName) & " (*." & sf.ProgrammExtension & ")|*." & sf.ProgrammExtension
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            Dim vorher As ClassDokument = dokument(1)
             daten.laden(OpenFileDialog1.FileName)
-            ' The left side shows the settings of the loaded document, as after loading at start.
-            tab.optionenLinks()
+            ' The left side shows the settings of the loaded document, as after loading at start. A
+            ' refused or missing file leaves the document and its selected frames as they were.
+            If dokument(1) IsNot vorher Then tab.optionenLinks()
         End If
     End Sub
 
@@ -66,8 +68,9 @@ Partial Public Class FrmMain
     Private Sub ToolStripMenuItemDatei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemDatei1.Click, ToolStripMenuItemDatei2.Click, ToolStripMenuItemDatei3.Click, ToolStripMenuItemDatei4.Click, ToolStripMenuItemDatei5.Click
         Dim einträge() As Object = {ToolStripMenuItemDatei1, ToolStripMenuItemDatei2, ToolStripMenuItemDatei3, ToolStripMenuItemDatei4, ToolStripMenuItemDatei5}
         Dim dateien() As String = {prg.DateiLast1, prg.DateiLast2, prg.DateiLast3, prg.DateiLast4, prg.DateiLast5}
+        Dim vorher As ClassDokument = dokument(1)
         daten.laden(dateien(Array.IndexOf(einträge, sender)))
-        tab.optionenLinks()
+        If dokument(1) IsNot vorher Then tab.optionenLinks()
     End Sub
 
     ''' <summary>

@@ -224,9 +224,15 @@ Public Class DateiTest
         Dim datei As String = Gespeichert("fremd.kal")
         File.WriteAllText(datei, """SF-Karte""" & vbCrLf & """10""" & vbCrLf)
         p.NeuesDokument()
+        ' A new text stays selected while the file is refused.
+        p.Auf(Sub() formmain.ToolStripMenuItemInsertText.PerformClick())
+        Dim lage As Func(Of String) = Function() p.Auf(Function() rahmen(ClassRahmen.index).x & " " & rahmen(ClassRahmen.index).y & " " & rahmen(ClassRahmen.index).breite & " " & rahmen(ClassRahmen.index).höhe)
+        Dim vorher As String = lage()
         Assert.Contains("nicht kompatibel", Meldung(Sub() formmain.ToolStripMenuItemDatei1.PerformClick()))
-        ' The program goes on working normally with the document it had.
+        ' The program goes on working normally with the document it had; the text keeps its place
+        ' and size.
         Assert.False(prg.optionenSetzen)
+        Assert.Equal(vorher, lage())
     End Sub
 
     <Fact>
