@@ -343,7 +343,8 @@ Partial Public Class ClassProgramm
         End Set
     End Property
     ''' <summary>
-    ''' Also gates saveVorlagen. While it is 0, only the header lines are written.
+    ''' Also gates saveVorlagen, together with the other template counts. While all of them are 0,
+    ''' only the header lines are written.
     ''' </summary>
     Public Property countHintergründe As Integer
         Get
@@ -1261,9 +1262,8 @@ Partial Public Class ClassProgramm
         WriteLine(1, ModInit.sf.ProgrammName)
         WriteLine(1, ModInit.sf.ProgrammVersion)
         ' All four sections and the closing "Ende" line sit inside this check. With no
-        ' backgrounds, the file holds only the two header lines, even when frames, fonts or
-        ' designs exist.
-        If countHintergründe > 0 Then
+        ' backgrounds, frames, fonts or designs, the file holds only the two header lines.
+        If countHintergründe > 0 OrElse countFrames > 0 OrElse countFonts > 0 OrElse countDesign > 0 Then
             ' Each record is a tag line, then the Rahmen part, then its Form or Schrift part.
             ' Sections follow in the order Hintergrund, Frame, Font, Design.
             For i = 1 To countHintergründe
