@@ -144,6 +144,9 @@ Public Class ClassTabPage
         gr.DrawString(text, font, Brushes.Gray, sf.RecToRecF(tempRec), stf)
 
         gr.DrawString(text, font, Brushes.Black, sf.RecToRecF(rec), stf)
+        font.Dispose()
+        lgp.Dispose()
+        stf.Dispose()
 
     End Sub
 
@@ -181,6 +184,11 @@ Public Class ClassTabPage
             'Text in Optionenfarbe ausgeben
             Dim b As New SolidBrush(design.ColorTitelText)
             gr.DrawString(Me.text(button), font, b, sf.RecToRecF(rec), stf)
+            font.Dispose()
+            lgp.Dispose()
+            stf.Dispose()
+            brush.Dispose()
+            b.Dispose()
 
             Exit Sub
         End If
@@ -193,12 +201,16 @@ Public Class ClassTabPage
             gr.FillRectangle(lgp, rec)
 
             'Kopfzeile Zeichnen
+            font.Dispose()
             font = New Font("Arial", 10, FontStyle.Bold)
             'text mittig im Rechteck zeichnen
             Dim sf1 As New StringFormat
             sf1.LineAlignment = StringAlignment.Center
             sf1.Alignment = StringAlignment.Center
             gr.DrawString(Me.text(button), font, Brushes.Black, rec, sf1)
+            font.Dispose()
+            sf1.Dispose()
+            lgp.Dispose()
 
             'den oberen Teil als Kopffläche zeichnen
             rec.Height /= 1.4
@@ -208,6 +220,7 @@ Public Class ClassTabPage
             ' caption, so the gloss also lightens the upper part of the text.
             lgp1.SetBlendTriangularShape(0.3)
             gr.FillRectangle(lgp1, rec)
+            lgp1.Dispose()
 
         Else
 
@@ -217,6 +230,7 @@ Public Class ClassTabPage
             gr.FillRectangle(lgp, rec)
 
             'Kopfzeile Zeichnen
+            font.Dispose()
             font = New Font("Arial", 10, FontStyle.Bold)
 
             'text mittig im Rechteck zeichnen
@@ -224,12 +238,16 @@ Public Class ClassTabPage
             sf1.LineAlignment = StringAlignment.Center
             sf1.Alignment = StringAlignment.Center
             gr.DrawString(Me.text(button), font, Brushes.Black, rec, sf1)
+            font.Dispose()
+            sf1.Dispose()
+            lgp.Dispose()
 
             'den oberen Teil als Kopffläche zeichnen
             rec.Height /= 1.4
             Dim lgp1 As New LinearGradientBrush(rec, Color.FromArgb(0, 0, 0, 0), Color.FromArgb(170, 255, 255, 255), LinearGradientMode.Vertical)
             lgp1.SetBlendTriangularShape(0.3)
             gr.FillRectangle(lgp1, rec)
+            lgp1.Dispose()
 
         End If
     End Sub
@@ -267,6 +285,11 @@ Public Class ClassTabPage
             'Text in Optionenfarbe ausgeben
             Dim b As New SolidBrush(design.ColorTitelText)
             gr.DrawString(Me.textLinks(button), font, b, sf.RecToRecF(rec), stf)
+            font.Dispose()
+            lgp.Dispose()
+            stf.Dispose()
+            brush.Dispose()
+            b.Dispose()
 
             Exit Sub
         End If
@@ -279,18 +302,23 @@ Public Class ClassTabPage
             gr.FillRectangle(lgp, rec)
 
             'Kopfzeile Zeichnen
+            font.Dispose()
             font = New Font("Arial", 10, FontStyle.Bold)
             'text mittig im Rechteck zeichnen
             Dim sf1 As New StringFormat
             sf1.LineAlignment = StringAlignment.Center
             sf1.Alignment = StringAlignment.Center
             gr.DrawString(Me.textLinks(button), font, Brushes.Black, rec, sf1)
+            font.Dispose()
+            sf1.Dispose()
+            lgp.Dispose()
 
             'den oberen Teil als Kopffläche zeichnen
             rec.Height /= 1.4
             Dim lgp1 As New LinearGradientBrush(rec, Color.FromArgb(0, 0, 0, 0), Color.FromArgb(170, 255, 255, 255), LinearGradientMode.Vertical)
             lgp1.SetBlendTriangularShape(0.3)
             gr.FillRectangle(lgp1, rec)
+            lgp1.Dispose()
 
         Else
 
@@ -300,6 +328,7 @@ Public Class ClassTabPage
             gr.FillRectangle(lgp, rec)
 
             'Kopfzeile Zeichnen
+            font.Dispose()
             font = New Font("Arial", 10, FontStyle.Bold)
 
             'text mittig im Rechteck zeichnen
@@ -307,12 +336,16 @@ Public Class ClassTabPage
             sf1.LineAlignment = StringAlignment.Center
             sf1.Alignment = StringAlignment.Center
             gr.DrawString(Me.textLinks(button), font, Brushes.Black, rec, sf1)
+            font.Dispose()
+            sf1.Dispose()
+            lgp.Dispose()
 
             'den oberen Teil als Kopffläche zeichnen
             rec.Height /= 1.4
             Dim lgp1 As New LinearGradientBrush(rec, Color.FromArgb(0, 0, 0, 0), Color.FromArgb(170, 255, 255, 255), LinearGradientMode.Vertical)
             lgp1.SetBlendTriangularShape(0.3)
             gr.FillRectangle(lgp1, rec)
+            lgp1.Dispose()
 
         End If
     End Sub
