@@ -284,7 +284,7 @@ Partial Public Class FrmMain
         Me.ToolStripMenuItemEditOutline.Image = CType(resources.GetObject("ToolStripMenuItemEditOutline.Image"), System.Drawing.Image)
         Me.ToolStripMenuItemEditOutline.ImageTransparentColor = System.Drawing.Color.Fuchsia
         Me.ToolStripMenuItemEditOutline.Name = "ToolStripMenuItemEditOutline"
-        Me.ToolStripMenuItemEditOutline.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.L), System.Windows.Forms.Keys)
+        Me.ToolStripMenuItemEditOutline.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) Or System.Windows.Forms.Keys.L), System.Windows.Forms.Keys)
         Me.ToolStripMenuItemEditOutline.Size = New System.Drawing.Size(159, 22)
         Me.ToolStripMenuItemEditOutline.Text = "Randlinie"
         '
