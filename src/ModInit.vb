@@ -366,16 +366,19 @@ Module ModInit
             ClassKalender.feiertagTagDerDeutschenEinheit = True
             'Individuell Feiertage
             ClassKalender.jahr = Today.Year
-            ' These lines run for every product, after the product branches above. They replace
-            ' the feiertagOwn1 to Own3 dates and the Own1 and Own2 texts set there. The Own3 to
-            ' Own5 texts are left as they are. All dates fall in the current year.
-            ClassKalender.feiertagOwn1Date = New Date(Today.Year, 10, 26)
-            ClassKalender.feiertagOwn2Date = New Date(Today.Year, 12, 8)
-            ClassKalender.feiertagOwn3Date = New Date(Today.Year, 12, 31)
+            ' These lines run for every product, after the product branches above. They set
+            ' the feiertagOwn1 to Own3 dates and the Own1 and Own2 texts, except when the French
+            ' calendar branch above has set them. The Own3 to Own5 texts are left as they are.
+            ' All dates fall in the current year.
+            If Not (sf.ProgrammName = "SF-Kalender" AndAlso prg.sprachKultur = "fr") Then
+                ClassKalender.feiertagOwn1Date = New Date(Today.Year, 10, 26)
+                ClassKalender.feiertagOwn2Date = New Date(Today.Year, 12, 8)
+                ClassKalender.feiertagOwn3Date = New Date(Today.Year, 12, 31)
+                ClassKalender.feiertagOwn1Text = "Nationalfeiertag"
+                ClassKalender.feiertagOwn2Text = "Mariä Empfängnis"
+            End If
             ClassKalender.feiertagOwn4Date = New Date(Today.Year, 12, 31)
             ClassKalender.feiertagOwn5Date = New Date(Today.Year, 12, 31)
-            ClassKalender.feiertagOwn1Text = "Nationalfeiertag"
-            ClassKalender.feiertagOwn2Text = "Mariä Empfängnis"
 
 
             'Farbe leeren
@@ -1076,6 +1079,7 @@ Module ModInit
                 Catch ex As Exception
                     ' Template errors are logged and startup continues.
                     sf.fehlerLog("Vorlagen " & ex.Message)
+                    FileClose(1)
                 End Try
             End If
 
@@ -1144,6 +1148,7 @@ Module ModInit
             ' Run blocks until formmain closes, so everything above must be in place before this
             ' call.
             Application.Run(formmain)
+            GC.KeepAlive(newMutex)
         Catch ex As Exception
             ' Any exception from the startup steps above ends here. The message shows its text and
             ' stack trace, tells the user to start with admin rights or reinstall, and main
