@@ -2,14 +2,15 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Both this handler and FrmMain_Closing run when the window closes. This one asks whenever a
-    ''' file is selected, without checking for changes.
+    ''' Both this handler and FrmMain_Closing run when the window closes, FrmMain_Closing first. This
+    ''' one asks when a file is selected and FrmMain_Closing neither cancelled nor saved or asked,
+    ''' without checking for changes.
     ''' </summary>
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Settings are saved here, so the counters raised during Load are written before the save
         ' question.
         My.Settings.Save()
-        If sf.FileSelect <> "" Then
+        If Not e.Cancel AndAlso sf.FileSelect <> "" AndAlso Not speichernBehandelt Then
             If MessageBox.Show("Wollen Sie die Daten speichern?", "Speichern", System.Windows.Forms.MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes Then
                 daten.speichern(sf.FileSelect)
             End If
@@ -376,6 +377,7 @@ Partial Public Class FrmMain
         ' Pixels per millimetre from the screen resolution. At 96 dpi this is 96 / 25.4 ≈ 3.78.
         anzeige.x_mm = g.DpiX / 25.4F
         anzeige.y_mm = g.DpiY / 25.4F
+        g.Dispose()
 
         ' The flag is cleared before the click, so the video opens by itself only once, even if
         ' starting it fails.
@@ -508,11 +510,14 @@ Partial Public Class FrmMain
     Private Sub FrmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.Refresh()
     End Sub
+    ''' <summary>True while FrmMain_Closing has saved or asked about saving for this close.</summary>
+    Private speichernBehandelt As Boolean
     ''' <summary>
     ''' Saveabfrage wenn Datei noch nicht gespeichert wurde
     ''' </summary>
     Private Sub FrmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim frage As String
+        speichernBehandelt = ClassRahmen.count > 0 AndAlso (sf.FileImmerSpeichern = True OrElse prg.speichernFragen = True)
         ' Nothing is asked or saved while there are no frames.
         If ClassRahmen.count > 0 Then
             ' With always-save set, the file is written without a question, but only if a file is

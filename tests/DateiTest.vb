@@ -252,6 +252,52 @@ Public Class DateiTest
         ' The document that was open stays.
         Assert.Equal(2, Textrahmen().Length)
     End Sub
+
+    ''' <summary>
+    ''' Datei › Ende: answers the first question with the button named erste, every later one with
+    ''' Yes and the other closing windows with their cancel button. Returns the questions asked.
+    ''' </summary>
+    Private Function Beenden(ByVal erste As String) As List(Of String)
+        Dim fragen As New List(Of String)
+        Dim beantwortet As New HashSet(Of Form)
+        Dim ende = formmain.BeginInvoke(Sub() formmain.ToolStripMenuItemExit.PerformClick())
+        Dim bis As Date = Now.AddSeconds(60)
+        Do Until ende.IsCompleted OrElse Now > bis
+            Thread.Sleep(200)
+            p.Auf(Sub()
+                      For Each f In Application.OpenForms.Cast(Of Form).Where(Function(w) w IsNot formmain AndAlso w.Visible AndAlso w.Modal AndAlso beantwortet.Add(w)).ToList()
+                          Dim knopf As IButtonControl = If(f.CancelButton, f.AcceptButton)
+                          If f.GetType().Name = "MessageBoxForm" Then
+                              fragen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                              knopf = ProgrammFixture.Alle(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = If(fragen.Count = 1, erste, "Yes"))
+                          End If
+                          f.BeginInvoke(Sub() If knopf IsNot Nothing Then knopf.PerformClick() Else f.Close())
+                      Next
+                  End Sub)
+        Loop
+        Assert.True(ende.IsCompleted)
+        Return fragen
+    End Function
+
+    <Fact>
+    Public Sub BeendenFragtEinmalUndAbbrechenLässtDieDateiUnverändert()
+        Dim datei As String = Gespeichert("ende.kal")
+        Dim vorher As String = File.ReadAllText(datei)
+        p.Auf(Sub() formmain.ToolStripMenuItemInsertText.PerformClick())
+        Assert.Equal({"Sollen die Daten gespeichert werden?"}, Beenden("Cancel"))
+        Assert.True(p.Auf(Function() formmain.Visible))
+        Assert.Equal(vorher, File.ReadAllText(datei))
+        ' Yes saves without a second question. The test keeps the window open after the program's
+        ' closing handlers have run.
+        Dim offenHalten As FormClosingEventHandler = Sub(s, e) e.Cancel = True
+        p.Auf(Sub() AddHandler formmain.FormClosing, offenHalten)
+        Try
+            Assert.Equal({"Sollen die Daten gespeichert werden?"}, Beenden("Yes"))
+        Finally
+            p.Auf(Sub() RemoveHandler formmain.FormClosing, offenHalten)
+        End Try
+        Assert.NotEqual(vorher, File.ReadAllText(datei))
+    End Sub
 End Class
 
 <Collection("SF-Karte")>
