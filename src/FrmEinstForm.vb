@@ -3,7 +3,7 @@ Imports System.Drawing.Drawing2D
 ''' <summary>
 ''' Settings panel of the "Form" tab: the shape of the selected shape frames. It draws the shapes
 ''' prg.path(1..countPath) four in a row in 40-px cells (the host PanelTabPage3 scrolls by the same
-''' measure, frmmain.10.vb); a click picks the shape.
+''' measure, FrmMain.LadenUndSchließen.vb); a click picks the shape.
 ''' </summary>
 Public Class FrmEinstForm
 
