@@ -243,14 +243,14 @@ Module ModInit
                         ' Kalender spezifische vorgabe
                     Else
                         If sf.ProgrammName = "SF-Kalender" Then
-                            ' prg.sprachKultur is read here, before prg.parameterLaden at 370.
+                            ' prg.sprachKultur is read here, before prg.parameterLaden below.
                             ' This test therefore sees the value held at this point, not one
                             ' loaded later.
                             If prg.sprachKultur = "fr" Then
                                 'Französische feiertage festlegen
                                 ClassKalender.feiertagOwn1 = True
                                 ' Date.Parse reads these strings with the thread's CurrentCulture,
-                                ' which the switch at 374 does not touch.
+                                ' which the culture switch below does not touch.
                                 ClassKalender.feiertagOwn1Date = Date.Parse("08.05.2000")
                                 ClassKalender.feiertagOwn1Text = "Victoire 1945"
                                 ClassKalender.feiertagOwn2 = True
@@ -328,7 +328,7 @@ Module ModInit
             seite_std.randunten = 0
 
 
-            ' sf.deutsch is read here, before the stored culture is applied at 373. This switch
+            ' sf.deutsch is read here, before the stored culture is applied below. This switch
             ' reflects the language flags at this point.
             ClassKalender.feiertageAn = True
             If sf.deutsch = False Then
@@ -424,7 +424,7 @@ Module ModInit
             prg.parameterLaden()
 
 
-            ' Only the UI culture changes here. It steers the ResourceManager lookups from 996 on
+            ' Only the UI culture changes here. It steers the ResourceManager lookups further down
             ' and in datenbankInit. CurrentCulture stays the system one, and Date.Parse and number
             ' formatting use it. An unknown culture name throws here, and the outer Catch then
             ' ends startup.
@@ -1106,7 +1106,7 @@ Module ModInit
             If prg.fensterMaximize = True Then formmain.WindowState = FormWindowState.Maximized
 
             ' The base name must match the full name of the embedded resource. GetString follows
-            ' the CurrentUICulture set at 374 and returns Nothing for a missing key.
+            ' the CurrentUICulture set above and returns Nothing for a missing key.
             sprache = New System.Resources.ResourceManager("CALVILIN.Resource1", GetType(FrmMain).Assembly)
             tab.addLinks(sprache.GetString("Seiteneinstellung"))
             tab.addLinks(sprache.GetString("Bild und Text"))
