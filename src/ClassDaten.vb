@@ -206,7 +206,7 @@ Public Class ClassDaten
     Dim Datenbank As Integer
     Dim rowCount As Integer
 
-    ' Stays True for the whole load and is set back to False only at the end of this method.
+    ' Stays True for the whole load and is set back to False at its end, or where it stops early.
     prg.optionenSetzen = True
 
     Dim testDatei As Boolean = False

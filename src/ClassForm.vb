@@ -854,6 +854,8 @@ Public Class ClassForm
             p_gr.TranslateTransform(rec_Container.X, rec_Container.Y)
             p_gr.TranslateTransform(x, y)
             p_gr.RotateTransform(-winkel)
+            ' (x, y) now holds both translations, which the undo removes together.
+            x += rec_Container.X : y += rec_Container.Y
             ' The origin now sits on the box corner, so every later path, brush and clip is built
             ' at (0, 0) in rotated space.
             rec_Container.X = 0
@@ -989,6 +991,8 @@ Public Class ClassForm
                     Catch ex As Exception
 
                     End Try
+                    ' A pattern that could not be loaded leaves the shadow its black brush.
+                    If IsNothing(imageSchatten) Then Exit Select
 
                     Dim ia As ImageAttributes = New ImageAttributes
                     ia.SetGamma(schattenBildmusterGamma)
@@ -1002,7 +1006,7 @@ Public Class ClassForm
                     'Transparenzfarbe aus den Effekten setzen
                     If rahmen(rahmen(0).getIndex(id)).effekteSichtbar And rahmen(rahmen(0).getIndex(id)).transparenz < 255 Then
                         Dim cm As System.Drawing.Imaging.ColorMatrix = New System.Drawing.Imaging.ColorMatrix()
-                        cm.Matrix33 = 255 - alpha
+                        cm.Matrix33 = CSng(1 - (255 - alpha) / 256)
                         ia.SetColorMatrix(cm)
                     End If
                     Dim tb3 As New TextureBrush(imageSchatten, New Rectangle(0, 0, imageSchatten.Width, imageSchatten.Height), ia)
@@ -1354,6 +1358,8 @@ Public Class ClassForm
                         End If
                     Catch ex As Exception
                     End Try
+                    ' A pattern that could not be loaded leaves the pen its solid rahmenColor1.
+                    If IsNothing(imagerahmen) Then Exit Select
                     Dim ia As ImageAttributes = New ImageAttributes
                     ia.SetGamma(rahmenBildmusterGamma)
                     If rahmenTransparent = True Then
@@ -1365,7 +1371,7 @@ Public Class ClassForm
                     'Transparenzfarbe aus den Effekten setzen
                     If rahmen(rahmen(0).getIndex(id)).effekteSichtbar And rahmen(rahmen(0).getIndex(id)).transparenz < 255 Then
                         Dim cm As System.Drawing.Imaging.ColorMatrix = New System.Drawing.Imaging.ColorMatrix()
-                        cm.Matrix33 = 255 - alpha
+                        cm.Matrix33 = CSng(1 - (255 - alpha) / 256)
                         ia.SetColorMatrix(cm)
                     End If
                     Dim tb2 As New TextureBrush(imagerahmen, New Rectangle(0, 0, imagerahmen.Width, imagerahmen.Height), ia)
@@ -1416,10 +1422,9 @@ Public Class ClassForm
         schattenColor3 = Color.FromArgb(255, schattenColor3)
         'Drehung Rück
         If winkel > 0 Then
-            ' Undoes the rotation steps: rotate back first, then remove both translations. The two
-            ' translations commute, so their order here does not matter.
+            ' Undoes the rotation steps: rotate back first, then remove both translations, which (x,
+            ' y) holds together.
             p_gr.RotateTransform(winkel)
-            p_gr.TranslateTransform(-rahmen(rahmen(0).getIndex(id)).rect.X, -rahmen(rahmen(0).getIndex(id)).rect.Y)
             p_gr.TranslateTransform(-x, -y)
         End If
 

@@ -2453,6 +2453,21 @@ Public Class ClassKalender
             If Me.feiertagOwn5 Then
                 Me.feiertag(Me.feiertagOwn5Date.Month, Me.feiertagOwn5Date.Day) = Me.feiertagOwn5Text
             End If
+            If Me.feiertagOwn6 Then
+                Me.feiertag(Me.feiertagOwn6Date.Month, Me.feiertagOwn6Date.Day) = Me.feiertagOwn6Text
+            End If
+            If Me.feiertagOwn7 Then
+                Me.feiertag(Me.feiertagOwn7Date.Month, Me.feiertagOwn7Date.Day) = Me.feiertagOwn7Text
+            End If
+            If Me.feiertagOwn8 Then
+                Me.feiertag(Me.feiertagOwn8Date.Month, Me.feiertagOwn8Date.Day) = Me.feiertagOwn8Text
+            End If
+            If Me.feiertagOwn9 Then
+                Me.feiertag(Me.feiertagOwn9Date.Month, Me.feiertagOwn9Date.Day) = Me.feiertagOwn9Text
+            End If
+            If Me.feiertagOwn10 Then
+                Me.feiertag(Me.feiertagOwn10Date.Month, Me.feiertagOwn10Date.Day) = Me.feiertagOwn10Text
+            End If
 
         End If
 
@@ -3453,6 +3468,8 @@ Public Class ClassKalender
                     gr.TranslateTransform(-rahmen(rahmen(0).getIndex(Me.id)).rect.X, -rahmen(rahmen(0).getIndex(Me.id)).rect.Y)
                     gr.TranslateTransform(-winkelAnpassungX, -winkelAnpassungY)
                 End If
+                ' The Graphics made on the screen bitmap is released; p_gr belongs to the caller.
+                If Not ModInit.prg.drucken Then gr.Dispose()
 
 
             End If

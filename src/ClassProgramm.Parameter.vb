@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Security.Cryptography
 Partial Public Class ClassProgramm
 
     ''' <summary>
@@ -74,7 +75,8 @@ Partial Public Class ClassProgramm
             ' A string field that is Nothing produces an empty element, not a missing one.
             Call xmlWriter.WriteElementString("Mailadresse", MailAdresse)
             Call xmlWriter.WriteElementString("MailBenutzer", MailBenutzer)
-            Call xmlWriter.WriteElementString("MailPasswort", MailPasswort)
+            ' The mail password is kept protected for the current user, as Base64.
+            Call xmlWriter.WriteElementString("MailPasswort", Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(If(MailPasswort, "")), Nothing, DataProtectionScope.CurrentUser)))
             Call xmlWriter.WriteElementString("MailServer", MailServer)
             Call xmlWriter.WriteElementString("MailVon", MailVon)
             Call xmlWriter.WriteElementString("MailOutlook", MailOutlook.ToString)
@@ -282,7 +284,7 @@ Partial Public Class ClassProgramm
             DateiDefault = wert(p, "DateiDefault", DateiDefault)
             MailAdresse = wert(p, "Mailadresse", MailAdresse)
             MailBenutzer = wert(p, "MailBenutzer", MailBenutzer)
-            MailPasswort = wert(p, "MailPasswort", MailPasswort)
+            MailPasswort = passwortLesen(wert(p, "MailPasswort", MailPasswort))
             MailServer = wert(p, "MailServer", MailServer)
             MailVon = wert(p, "MailVon", MailVon)
             MailOutlook = wert(p, "MailOutlook", MailOutlook)
@@ -366,6 +368,18 @@ Partial Public Class ClassProgramm
     ''' </summary>
     Private Function pfadEinstellungen(ByVal datei As String) As String
         Return My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Beispielsoft\" & My.MySettings.Default.Programmname & "\" & datei
+    End Function
+
+    ''' <summary>
+    ''' The mail password that parameterSpeichern protected. A text that does not unprotect, as
+    ''' older files hold it, is the password itself.
+    ''' </summary>
+    Private Function passwortLesen(ByVal text As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(text), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return text
+        End Try
     End Function
 
     ''' <summary>

@@ -193,6 +193,10 @@ Public Class ClassSchrift
         End Get
         Set(ByVal Value As Integer)
             i11 = Value
+            If Not IsNothing(imagerahmen) Then
+                imagerahmen.Dispose()
+            End If
+            imagerahmen = Nothing
         End Set
     End Property
 
@@ -272,6 +276,10 @@ Public Class ClassSchrift
         End Get
         Set(ByVal Value As String)
             s1 = Value
+            If Not IsNothing(imagerahmen) Then
+                imagerahmen.Dispose()
+            End If
+            imagerahmen = Nothing
         End Set
     End Property
     ''' <summary>
@@ -1521,7 +1529,7 @@ Public Class ClassSchrift
                             If rahmen(rahmen(0).getIndex(id)).effekteSichtbar And rahmen(rahmen(0).getIndex(id)).transparenz < 255 Then
 
                                 av_m = New ColorMatrix()
-                                av_m.Matrix33 = 255 - alphaBuffer
+                                av_m.Matrix33 = CSng(1 - (255 - alphaBuffer) / 256)
 
                                 av_ia.SetColorMatrix(av_m)
 
@@ -1746,7 +1754,7 @@ Public Class ClassSchrift
                             If rahmen(rahmen(0).getIndex(id)).effekteSichtbar And rahmen(rahmen(0).getIndex(id)).transparenz < 255 Then
 
                                 av_m1 = New ColorMatrix()
-                                av_m1.Matrix33 = 255 - alphaBuffer
+                                av_m1.Matrix33 = CSng(1 - (255 - alphaBuffer) / 256)
                                 av_ia1.SetColorMatrix(av_m1)
                             End If
                             '############################
@@ -1862,7 +1870,7 @@ Public Class ClassSchrift
                         If rahmen(rahmen(0).getIndex(id)).effekteSichtbar And rahmen(rahmen(0).getIndex(id)).transparenz < 255 Then
 
                             av_m2 = New ColorMatrix()
-                            av_m2.Matrix33 = 255 - alphaBuffer
+                            av_m2.Matrix33 = CSng(1 - (255 - alphaBuffer) / 256)
                             av_ia2.SetColorMatrix(av_m2)
 
                         End If

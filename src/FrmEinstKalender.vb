@@ -155,10 +155,9 @@ Public Class FrmEinstKalender
                     ' unchecked pass, before RadioButton2's handler sets Woche.
                     kalender(kalender(0).getIndex(rahmen(i).id)).typ = ClassKalender.MyKalendertyp.Monat
                     If RadioButton1.Checked = True Then
-                        ' For a stored monat of 1 to 12, Math.Min returns that month, so
-                        ' montagStart becomes True. For example, monat 5 gives Math.Min(5, 12) =
-                        ' 5, and 5 <> 0 is True. Only a monat of 0 gives False.
-                        kalender(kalender(0).getIndex(rahmen(i).id)).montagStart = (Math.Min(kalender(kalender(0).getIndex(rahmen(i).id)).monat, 12) <> 0)
+                        ' A start week above 12 becomes month 12. For example, week 30 gives
+                        ' Math.Min(30, 12) = 12, and month 5 stays 5.
+                        kalender(kalender(0).getIndex(rahmen(i).id)).monat = Math.Min(kalender(kalender(0).getIndex(rahmen(i).id)).monat, 12)
                     End If
                 End If
             Next
@@ -209,7 +208,7 @@ Public Class FrmEinstKalender
     End Sub
 
     ''' <summary>
-    ''' This overwrites the montagStart value that RadioButton1's handler derives from monat.
+    ''' The panel's one control that sets montagStart of the selected calendars.
     ''' </summary>
     Private Sub CheckBoxMontagStart_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBoxMontagStart.CheckedChanged
         If prg.optionenSetzen = False Then

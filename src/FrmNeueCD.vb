@@ -51,8 +51,8 @@ Public Class FrmNeueCD
         formmain.Check_Menue()
         Dim indexrahmen As Integer
         With dokument(1)
-            If prg.inch = False Then
-                ' All sizes in this branch are in millimetres and the pages have no margins.
+                ' All sizes are in millimetres, also when inch is chosen for the display, and the
+                ' pages have no margins.
                 .randlinks = 0.0!
                 .randoben = 0.0!
                 .randrechts = 0.0!
@@ -135,7 +135,6 @@ Public Class FrmNeueCD
                     .querformat = True
                 End If
                 .seiteIndex = 1
-            End If
         End With
 
         g = Me.CreateGraphics()

@@ -181,11 +181,16 @@ Public Class DateiTest
         Dim vorher As Single = p.Auf(Function() prg.rasterLinieX)
         Try
             p.Auf(Sub() prg.rasterLinieX = 7.5!)
+            p.Auf(Sub() prg.MailPasswort = "Geheim42x")
             ' What closing the main window runs, then what the next start reads.
             p.Auf(Sub() GetType(Form).GetMethod("OnClosed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(formmain, {EventArgs.Empty}))
             p.Auf(Sub() prg.rasterLinieX = 2)
+            p.Auf(Sub() prg.MailPasswort = "")
             p.Auf(Sub() prg.parameterLaden())
             Assert.Equal(7.5!, p.Auf(Function() prg.rasterLinieX))
+            ' The mail password comes back, but the file does not hold it as plain text.
+            Assert.Equal("Geheim42x", p.Auf(Function() prg.MailPasswort))
+            Assert.DoesNotContain("Geheim42x", File.ReadAllText(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Beispielsoft", "SF-Kalender", "config.xml")))
         Finally
             p.Auf(Sub() prg.rasterLinieX = vorher)
         End Try
@@ -337,5 +342,18 @@ Public Class NeueCDTest
                                End Sub)
         Assert.Equal("CD-Standard", p.Auf(Function() dokument(1).Key))
         Assert.Equal(2, p.Auf(Function() dokument(1).seiteAnzahl))
+        ' In inches the same sizes are made; only the display unit changes.
+        Try
+            p.Dialog(Of FrmNeueCD)(Sub() formmain.ToolStripMenuItemNew.PerformClick(),
+                                   Sub(f)
+                                       f.RadioButton1.Checked = True
+                                       f.RadioButtonInch.Checked = True
+                                       f.ButtonOk.PerformClick()
+                                   End Sub)
+            Assert.Equal(2, p.Auf(Function() dokument(1).seiteAnzahl))
+            Assert.Equal(121.5!, p.Auf(Function() seite(1).breite))
+        Finally
+            p.Auf(Sub() prg.inch = False)
+        End Try
     End Sub
 End Class

@@ -247,6 +247,27 @@ Public Class FormatTest
         Dim bild = Seitenbild()
         Dim zeilen = Enumerable.Range(CInt(r.Top * 10), CInt(r.Height * 10)).Where(Function(y) Anzahl(bild, New RectangleF(r.X, y / 10.0!, r.Width, 0.1!), Color.Blue) > 0).ToList()
         Assert.True(Anzahl(bild, New RectangleF(r.X, zeilen(zeilen.Count \ 2) / 10.0!, r.Width, 0.1!), Color.Blue) > 20)
+        ' A red pattern file, drawn once, then a green one: the outline shows the new pattern.
+        Dim muster = Function(farbe As Color)
+                         Dim datei = IO.Path.Combine(IO.Path.GetTempPath(), farbe.Name & Guid.NewGuid().ToString("N") & ".png")
+                         Using b As New Bitmap(20, 20), g = Graphics.FromImage(b)
+                             g.Clear(farbe)
+                             b.Save(datei, Imaging.ImageFormat.Png)
+                         End Using
+                         Return datei
+                     End Function
+        p.Auf(Sub()
+                  With schrift(schrift(0).getIndex(id))
+                      .rahmenFarbart = 7
+                      .rahmenBildmuster = 0
+                      .rahmenBildmusterFile = muster(Color.Red)
+                  End With
+              End Sub)
+        Assert.True(Anzahl(Seitenbild(), r, Color.Red) > 20)
+        p.Auf(Sub() schrift(schrift(0).getIndex(id)).rahmenBildmusterFile = muster(Color.Lime))
+        bild = Seitenbild()
+        Assert.True(Anzahl(bild, r, Color.Lime) > 20)
+        Assert.Equal(0, Anzahl(bild, r, Color.Red))
     End Sub
 
     <Fact>
@@ -306,6 +327,23 @@ Public Class FormatTest
         ' Undo takes the clip back.
         p.Auf(Sub() prg.undo())
         Assert.Equal(0, p.Auf(Function() rahmen(rahmen(0).getIndex(id)).clipProzente))
+        ' Shadow and outline patterns from a file that does not load: the page is still drawn,
+        ' and the colours get their full alpha back after the paint.
+        Dim kaputt = IO.Path.GetTempFileName()
+        p.Auf(Sub()
+                  With formen(formen(0).getIndex(id))
+                      .schattenSichtbar = True
+                      .schattenFarbart = 7
+                      .schattenBildmuster = 0
+                      .schattenBildmusterFile = kaputt
+                      .rahmenSichtbar = True
+                      .rahmenFarbart = 7
+                      .rahmenBildmuster = 0
+                      .rahmenBildmusterFile = kaputt
+                  End With
+              End Sub)
+        Seitenbild()
+        Assert.Equal(255, p.Auf(Function() formen(formen(0).getIndex(id)).füllungColor1.A))
     End Sub
 
     <Fact>

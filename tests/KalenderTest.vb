@@ -250,6 +250,14 @@ Public Class KalenderTest
         p.Auf(Sub() formKalender.NumericUpDownKalDateSpalten.Value = 7)
         Assert.Equal(7, kal.spalten)
         Assert.False(Gleich(vorher, Seitenbild()))
+        ' Week 30, then back to a month calendar: month 12, and the week start stays as it was set.
+        p.Auf(Sub()
+                  formKalender.RadioButton2.Checked = True
+                  formKalender.NumericUpDownKalMonatStart.Value = 30
+                  formKalender.RadioButton1.Checked = True
+              End Sub)
+        Assert.Equal(12, kal.monat)
+        Assert.False(kal.montagStart)
     End Sub
 
     <Fact>
@@ -334,6 +342,12 @@ Public Class KalenderTest
     Public Sub EigenerFeiertagGiltGleichNachOk()
         NeuerKalender()
         p.Auf(Sub() formmain.CheckBoxHolidays.Checked = True)
+        ' Own holidays 6 to 10 come only from the settings file, as the next start reads it.
+        p.Auf(Sub()
+                  ClassKalender.feiertagOwn6 = True
+                  ClassKalender.feiertagOwn6Text = "Opas Tag"
+                  ClassKalender.feiertagOwn6Date = New Date(Today.Year, 1, 16)
+              End Sub)
         p.Dialog(Of FrmOptionen)(Sub() formmain.ButtonFeiertage.PerformClick(),
                                  Sub(f)
                                      f.ComboBoxLand.SelectedIndex = 2
@@ -344,6 +358,10 @@ Public Class KalenderTest
                                  End Sub)
         ' The page is drawn again with the new holidays, without a change of year.
         Assert.Equal("Omas Tag", ClassKalender.feiertag(1, 15))
-        p.Auf(Sub() ClassKalender.feiertagOwn1 = False)
+        Assert.Equal("Opas Tag", ClassKalender.feiertag(1, 16))
+        p.Auf(Sub()
+                  ClassKalender.feiertagOwn1 = False
+                  ClassKalender.feiertagOwn6 = False
+              End Sub)
     End Sub
 End Class
